@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents hsABALL As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblABALL As System.Windows.Forms.Label
+    Friend WithEvents rtbABALL As System.Windows.Forms.RichTextBox
+    Friend WithEvents gbAAUBE As System.Windows.Forms.GroupBox
+    Friend WithEvents gbADEVH As System.Windows.Forms.GroupBox
+    Friend WithEvents hsADEVH As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblADEVH As System.Windows.Forms.Label
+    Friend WithEvents rtbADEVH As System.Windows.Forms.RichTextBox
+    Friend WithEvents gbABALH As System.Windows.Forms.GroupBox
+    Friend WithEvents hsABALH As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblABALH As System.Windows.Forms.Label
+    Friend WithEvents rtbABALH As System.Windows.Forms.RichTextBox
+    Friend WithEvents ProgressBar2 As System.Windows.Forms.ProgressBar
+    Friend WithEvents rbRXSynthLock As System.Windows.Forms.RadioButton
+    Friend WithEvents rbCarDet As System.Windows.Forms.RadioButton
+    Friend WithEvents gbUartRate As System.Windows.Forms.GroupBox
+    Friend WithEvents rbUart2400 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUart4800 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUart9600 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUart19200 As System.Windows.Forms.RadioButton
+    Friend WithEvents rbUart38400 As System.Windows.Forms.RadioButton
+    Friend WithEvents gbRXGain As System.Windows.Forms.GroupBox
+    Friend WithEvents hsData_RX_Gain As System.Windows.Forms.HScrollBar
+    Friend WithEvents lblData_RX_Gain As System.Windows.Forms.Label
+    Friend WithEvents rtbData_RX_Gain As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblTXFreq_2 As System.Windows.Forms.Label
+    Friend WithEvents lblRXFreq_2 As System.Windows.Forms.Label
+    Friend WithEvents tpModem As System.Windows.Forms.TabPage
+    Friend WithEvents gbModemProtocol As System.Windows.Forms.GroupBox
+    Friend WithEvents gbRalredorProt As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox21 As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbRP_PartPacketTimeOut As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRP_DeadCarBefrSymSync As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents rtbRP_TimeOutTime As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRP_MsgRtyLim As System.Windows.Forms.RichTextBox
+    Friend WithEvents lblRetLim As System.Windows.Forms.Label
+    Friend WithEvents lblTimeOutTime As System.Windows.Forms.Label
+    Friend WithEvents chkAckReqd As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
+    Friend WithEvents rtbRP_SUBUNIT_MASK As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRP_UNIT_MASK As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRP_GROUP_MASK As System.Windows.Forms.RichTextBox
+    Friend WithEvents rtbRP_SYSTEM_MASK As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+End Class
