@@ -78,16 +78,16 @@ Partial Public Class frmMain
         Select Case byteVal
             Case &HFF
                 rb.Text = rbUart19200.Text
-                RadioData.ModemPrefs.ModemBaudRate = eBaudRates.s19200
+                RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_19200
             Case &H0
                 rb.Text = rbUart9600.Text
-                RadioData.ModemPrefs.ModemBaudRate = eBaudRates.s9600
+                RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_9600
             Case &H1
                 rb.Text = rbUart4800.Text
-                RadioData.ModemPrefs.ModemBaudRate = eBaudRates.s4800
+                RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_4800
             Case &H2
                 rb.Text = rbUart2400.Text
-                RadioData.ModemPrefs.ModemBaudRate = eBaudRates.s2400
+                RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_2400
         End Select
         SaveBaudRate(rb)
         rb.Dispose()

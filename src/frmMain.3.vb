@@ -610,7 +610,7 @@ resend:
         End If
         ' A remembered file name is kept only if it ends in "cfg" in any case. Otherwise the
         ' dialog opens with an empty name.
-        If UCase(Right(SaveFileDialog1.FileName, 3)) <> "CFG" Then
+        If UCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 3)) <> "CFG" Then
             SaveFileDialog1.FileName = ""
         End If
 

@@ -467,32 +467,32 @@ Partial Public Class frmMain
         Reading = Reading
         ' A baud rate outside the listed values leaves the previous selection and label in place.
         Select Case RadioData.ModemPrefs.ModemBaudRate
-            Case eUartBaudRates.Baud38400
+            Case Modem_Baud_Rate.BR_38400
                 rbUart38400.Checked = True
                 lblUart.Text = rbUart38400.Text
-            Case eUartBaudRates.Baud19200
+            Case Modem_Baud_Rate.BR_19200
                 rbUart19200.Checked = True
                 lblUart.Text = rbUart19200.Text
-            Case eUartBaudRates.Baud9600
+            Case Modem_Baud_Rate.BR_9600
                 rbUart9600.Checked = True
                 lblUart.Text = rbUart9600.Text
-            Case eUartBaudRates.Baud4800
+            Case Modem_Baud_Rate.BR_4800
                 rbUart4800.Checked = True
                 lblUart.Text = rbUart4800.Text
-            Case eUartBaudRates.Baud2400
+            Case Modem_Baud_Rate.BR_2400
                 rbUart2400.Checked = True
                 lblUart.Text = rbUart2400.Text
         End Select
 
         ' Likewise, an unlisted flow control value keeps the previous selection and label.
         Select Case RadioData.ModemPrefs.FlowControl
-            Case eUartFlowControl.None
+            Case FlowCntlModes.MODE_FC_NONE
                 rbFloCntlNone.Checked = True
                 lblFloCntl.Text = rbFloCntlNone.Text
-            Case eUartFlowControl.Hw
+            Case FlowCntlModes.MODE_CTS_RTS
                 rbFloCntlHw.Checked = True
                 lblFloCntl.Text = rbFloCntlHw.Text
-            Case eUartFlowControl.XonXoff
+            Case FlowCntlModes.MODE_XON_XOFF
                 rbFloCntlXonXoff.Checked = True
                 lblFloCntl.Text = rbFloCntlXonXoff.Text
         End Select

@@ -1,0 +1,2 @@
+Public Class ProgB4Exit
+End Class

@@ -1,0 +1,2 @@
+Public Class frmNormExit
+End Class
