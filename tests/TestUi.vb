@@ -54,6 +54,20 @@ Friend Module TestUi
 		Return f
 	End Function
 
+	''' <summary>
+	''' From the splash, reads the radio as a user does the first time: Programmer Configuration's
+	''' OK (COM 3 at the listed speed), then Read Radio. Later calls find the tabs already filled.
+	''' </summary>
+	Function ReadRadio() As DTXM2_PCPS.frmMain
+		Dim f = Main()
+		If f.panSplash.Visible Then
+			OnDialog(Sub(d) CType(d, DTXM2_PCPS.diaProgCfg).OK_Button.PerformClick())
+			f.cmdProgCfg.PerformClick()
+			f.cmdProgRadio.PerformClick()
+		End If
+		Return f
+	End Function
+
 	Private Sub Start()
 		Dim root As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
 		Folder = IO.Path.Combine(IO.Path.GetTempPath(), "dtxm2-tests-" & Process.GetCurrentProcess().Id)
