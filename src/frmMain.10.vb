@@ -450,7 +450,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' Reads the unit's switch state with *96 and sends the signed offset with *16. Then it stores
-    ''' the scaled offset in TX_FR_REF.
+    ''' the same offset in TX_FR_REF.
     ''' </summary>
     Private Sub UpdateTXFreq()
         Dim TXF As Integer
@@ -496,13 +496,13 @@ Partial Public Class frmMain
         End If
 
         'Update Alignment Array
-        TXF = (rtbTXFreq.Text + 150) * 15
-        ' Stores (offset + 150) * 15 with the high byte in column 1 and the low byte in column 0,
-        ' the reverse of the squelch arrays. For an offset of -20, TXF is 130 * 15 = 1950, giving
-        ' 7 in column 1 and 158 in column 0. Both rows get the same pair.
+        TXF = rtbTXFreq.Text
+        ' Stores the offset as the radio keeps it, high byte in column 0 and low byte in column 1,
+        ' as in the squelch arrays. For an offset of -20 (&HFFEC) that gives 255 in column 0 and
+        ' 236 in column 1. Both rows get the same pair.
         For i = 0 To 1
-            currAlignmentData.TX_FR_REF(i, 1) = Int(TXF / 256) And &HFF
-            currAlignmentData.TX_FR_REF(i, 0) = Int(TXF And &HFF)
+            currAlignmentData.TX_FR_REF(i, 0) = Int(TXF / 256) And &HFF
+            currAlignmentData.TX_FR_REF(i, 1) = Int(TXF And &HFF)
         Next i
 
         ' This pause runs on the UI thread, so the form does not respond during it. On the wrapped

@@ -112,8 +112,8 @@ Partial Public Class frmMain
             ' gives 1250, so the high byte is Int(1250 / 256) = 4 and the low byte is 1250 And 255
             ' = 226. Index 0 of PWRL and PWRH is channel 1 and index 1 is channel 2.
             Cvalue = (100 * Val(rtbPWRLCh1.Text))
-            currAlignmentData.PWRL(0, 1) = Int(Cvalue / (2 ^ 8))
-            currAlignmentData.PWRL(0, 0) = Int(Cvalue And 255)
+            currAlignmentData.PWRL(0, 0) = Int(Cvalue / (2 ^ 8))
+            currAlignmentData.PWRL(0, 1) = Int(Cvalue And 255)
             Cursor = Cursors.Default
         End If
     End Sub
@@ -133,8 +133,8 @@ Partial Public Class frmMain
             SendCmd("*18" + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRLCh2.Text))
-            currAlignmentData.PWRL(1, 1) = Int(Cvalue / (2 ^ 8))
-            currAlignmentData.PWRL(1, 0) = Int(Cvalue And 255)
+            currAlignmentData.PWRL(1, 0) = Int(Cvalue / (2 ^ 8))
+            currAlignmentData.PWRL(1, 1) = Int(Cvalue And 255)
             Cursor = Cursors.Default
         End If
     End Sub
@@ -157,8 +157,8 @@ Partial Public Class frmMain
             SendCmd("*17" + formattedString(CStr(sender.Text * 100), 4) + "0" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRHCh1.Text))
-            currAlignmentData.PWRH(0, 1) = Int(Cvalue / (2 ^ 8))
-            currAlignmentData.PWRH(0, 0) = Int(Cvalue And 255)
+            currAlignmentData.PWRH(0, 0) = Int(Cvalue / (2 ^ 8))
+            currAlignmentData.PWRH(0, 1) = Int(Cvalue And 255)
             Cursor = Cursors.Default
         End If
     End Sub
@@ -178,8 +178,8 @@ Partial Public Class frmMain
             SendCmd("*17" + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRHCh2.Text))
-            currAlignmentData.PWRH(1, 1) = Int(Cvalue / (2 ^ 8))
-            currAlignmentData.PWRH(1, 0) = Int(Cvalue And 255)
+            currAlignmentData.PWRH(1, 0) = Int(Cvalue / (2 ^ 8))
+            currAlignmentData.PWRH(1, 1) = Int(Cvalue And 255)
             Cursor = Cursors.Default
         End If
     End Sub

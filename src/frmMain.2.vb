@@ -128,7 +128,7 @@ Partial Public Class frmMain
         ' becomes False and later presses are ignored.
         If Splash = False Then
 
-        ElseIf e.Alt And e.KeyValue = Keys.L And e.Shift Then
+        ElseIf e.Alt And e.KeyCode = Keys.L And e.Shift Then
             ReadFileOnly = True
             Reading = True
             If ReadEEFile() Then

@@ -4,9 +4,9 @@ Partial Public Class frmMain
     Public Sub FixRCPSfile(ByVal sender As Object)
         Dim FreeFileNum As Integer
 
-        ' Only the fifth character of the first list item is kept. sender is late bound, so it
+        ' The port number after "COM " in the first list item is kept. sender is late bound, so it
         ' must expose Items with at least one entry.
-        CurrComPort = Mid$(sender.Items.Item(0), 5, 1)
+        CurrComPort = Mid$(sender.Items.Item(0), 5)
         CurrFingerCode = "ATE"
         ModelName = "DTXM-X60"
         ComSpeed = 38400

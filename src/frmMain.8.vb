@@ -41,7 +41,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewAboutToolStripMenuItem.Click
-
+        MsgBox(My.Application.Info.ProductName & " ver: " & My.Application.Info.Version.ToString(3) & vbCrLf & My.Application.Info.Copyright, MsgBoxStyle.Information, "About")
     End Sub
     Private Sub SaveUsgData()
         Dim OutPut As String

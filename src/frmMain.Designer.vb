@@ -811,11 +811,9 @@ Partial Class frmMain
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(40, 20)
         Me.HelpToolStripMenuItem.Text = "&Help"
-        Me.HelpToolStripMenuItem.Visible = False
         '
         'ViewHelpToolStripMenuItem
         '
-        Me.ViewHelpToolStripMenuItem.Enabled = False
         Me.ViewHelpToolStripMenuItem.Name = "ViewHelpToolStripMenuItem"
         Me.ViewHelpToolStripMenuItem.Size = New System.Drawing.Size(120, 22)
         Me.ViewHelpToolStripMenuItem.Text = "&View Help"

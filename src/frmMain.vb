@@ -24,7 +24,7 @@ Partial Public Class frmMain
     Friend WithEvents ReadFullConfigToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     Public Warnformtxt As String 'used to hold warning text for Alignment forms
-    Public alignwarn As Boolean 'used to show Alignment form text box
+    Public alignwarn As Boolean = True 'used to show Alignment form text box
 
     ''' <summary>
     ''' An Integer field starts at 0, which is also a valid tab index. A stored value of 0 therefore

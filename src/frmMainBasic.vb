@@ -142,14 +142,14 @@ Partial Public Class frmMain
         End If
 
         'DATA  22E1=chnl  22E0=chnl
-        sweCommand = (CDbl(rtbRXFreq.Text) + 150) * 15  'LO REF save
-        ' Both reference slots get the same 16-bit value, (offset + 150) * 15, with the high byte
-        ' in column 1 and the low byte in column 0. For -20 this is 130 * 15 = 1950, so column 1 =
-        ' 7 and column 0 = 158. This also runs when the radio was transmitting. The text was reset
+        sweCommand = CDbl(rtbRXFreq.Text)  'LO REF save
+        ' Both reference slots get the offset as the radio keeps it, a 16-bit word with the high
+        ' byte in column 0 and the low byte in column 1. For -20 this is &HFFEC, so column 0 = 255
+        ' and column 1 = 236. This also runs when the radio was transmitting. The text was reset
         ' to OldValue in that case, so the old offset is stored again.
         For bytChan = 0 To 1 ' REFFR
-            currAlignmentData.RX_FR_REF(bytChan, 1) = Int(sweCommand / 256) And 255 'ModFreq
-            currAlignmentData.RX_FR_REF(bytChan, 0) = Int(sweCommand And 255) 'ModFreq
+            currAlignmentData.RX_FR_REF(bytChan, 0) = Int(sweCommand / 256) And 255 'ModFreq
+            currAlignmentData.RX_FR_REF(bytChan, 1) = Int(sweCommand And 255) 'ModFreq
         Next bytChan
     End Sub
 #End Region

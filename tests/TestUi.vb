@@ -14,6 +14,7 @@ Friend Module TestUi
 	Private UiThread As Thread
 	Private RadioProcess As Process
 	Friend Folder As String
+	Friend SplashAtStart As Boolean
 
 	Sub Run(job As Action)
 		If UiThread Is Nothing Then Start()
@@ -49,7 +50,10 @@ Friend Module TestUi
 	''' <summary>Starts the program as its start does, once, and leaves the splash up.</summary>
 	Function Main() As DTXM2_PCPS.frmMain
 		Dim f = DTXM2_PCPS.My.MyProject.Forms.frmMain
-		If Not f.Visible Then f.Show()
+		If Not f.Visible Then
+			f.Show()
+			SplashAtStart = f.panSplash.Visible
+		End If
 		Application.DoEvents()
 		Return f
 	End Function
@@ -100,7 +104,7 @@ Friend Module TestUi
 
 	Private Sub AnswerDialog(sender As Object, e As EventArgs)
 		Dim answer As Action(Of Form) = Nothing
-		For Each f As Form In Application.OpenForms
+		For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse()
 			If f.Modal AndAlso f.Visible AndAlso Answers.TryDequeue(answer) Then
 				answer(f)
 				Exit For

@@ -266,10 +266,13 @@ Module Radio
 		End Using
 	End Sub
 
-	' Each reply goes out in one write. What the port cannot hold is lost, as on a serial line
-	' that nobody reads.
+	' Each reply goes out as the port takes it. What the port cannot take for a second is lost, as
+	' on a serial line that nobody reads.
 	Sub Reply(ByVal s As String)
 		Dim b() As Byte = Array.ConvertAll(s.ToCharArray(), Function(c) CByte(AscW(c)))
-		write(Master, b, b.Length)
+		Dim pfd() As Integer = {Master, 4} ' POLLOUT
+		Do While b.Length > 0 AndAlso poll(pfd, 1, 1000) > 0
+			b = b.Skip(Math.Max(0, write(Master, b, b.Length))).ToArray()
+		Loop
 	End Sub
 End Module
