@@ -186,15 +186,10 @@ Public Class AlignmentTests
 						End Sub)
 	End Sub
 
-	' Types text into a box and presses Enter.
-	Private Sub Press(ByVal box As Control, ByVal text As String)
-		box.Focus()
-		box.Text = text
-		GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
-	End Sub
 
 	' Moves a slider as a user drags it.
 	Private Sub Scroll(ByVal bar As ScrollBar, ByVal value As Integer)
 		GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, bar.Value, value)})
+		bar.Value = value
 	End Sub
 End Class

@@ -7,6 +7,7 @@ Public Class SettingsTests
 	Sub FrequencyReachesTheRadioAndOutOfBandIsRefused()
 		TestUi.Run(Sub()
 					   Dim f = TestUi.ReadRadio()
+					   f.tcMain.SelectedTab = f.tpFrequency
 					   Press(f.rtbRXFreq_1, "461.0375")
 					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal("461.037500", f.rtbRXFreq_1.Text)
@@ -169,11 +170,4 @@ Public Class SettingsTests
 	Private Function Image(ByVal m() As Byte) As String
 		Return String.Concat(m.Take(6145).Select(Function(b) b.ToString("X2")))
 	End Function
-
-	' Types text into a box and presses Enter.
-	Private Sub Press(ByVal box As Control, ByVal text As String)
-		box.Focus()
-		box.Text = text
-		GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
-	End Sub
 End Class

@@ -72,6 +72,13 @@ Friend Module TestUi
 		Return f
 	End Function
 
+	' Types text into a box and presses Enter.
+	Sub Press(ByVal box As Control, ByVal text As String)
+		box.Focus()
+		box.Text = text
+		GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+	End Sub
+
 	Private Sub Start()
 		Dim root As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
 		Folder = IO.Path.Combine(IO.Path.GetTempPath(), "dtxm2-tests-" & Process.GetCurrentProcess().Id)
