@@ -5,7 +5,7 @@ cd "$(dirname "$0")/.."
 gcc -shared -fPIC -o stubs/modemlines.so stubs/modemlines.c -ldl || exit 1
 dotnet build stubs/Radio/Radio.vbproj -nologo -v q || exit 1
 dotnet build tests/DTXM2PCPS.Tests.vbproj -nologo -v q || exit 1
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 export HOME=$(mktemp -d) RADIO_CTS_FILE=$(mktemp -u)
 log=$(mktemp)
 LD_PRELOAD=$PWD/stubs/modemlines.so MONO_IOMAP=all timeout 3000 xvfb-run -a -s "-screen 0 1280x1024x24" \
