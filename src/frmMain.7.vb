@@ -18,8 +18,8 @@ Partial Public Class frmMain
             Or sender.name = "rtbCOMNLOPWR" _
             Or InStr(sender.name, "rtbPWRLCh") > 0 _
             Or InStr(sender.name, "rtbPWRHCh") > 0 Then
-            ' Setting KeyChar to Chr(0) discards the key. Backspace and Enter are left to pass
-            ' through.
+            ' Setting KeyChar to Chr(0) discards the key. Backspace passes through, and so does
+            ' Enter unless its value is refused.
             If e.KeyChar = Chr(32) Then
                 e.KeyChar = Chr(0)
             ElseIf e.KeyChar = Chr(27) Then 'Esc
@@ -31,13 +31,14 @@ Partial Public Class frmMain
                 'If not in range undo change and exit
                 If CompareMinMaxRTB(sender) Then
                 Else
-                    ' Rejected value: restore the old text and length limit, then reselect it all
-                    ' so the next typing replaces it.
+                    ' Rejected value: restore the old text and length limit, reselect it all so
+                    ' the next typing replaces it, and discard the Enter.
                     sender.Text = OldValue
                     sender.MaxLength = MyLength
                     sender.focus()
                     sender.select(0, sender.text.Length)
                     sender.SelectionAlignment = HorizontalAlignment.Center
+                    e.KeyChar = Chr(0)
                     EnterKeypress = False
                 End If
             ElseIf InStr("0123456789.", e.KeyChar) > 0 Then
@@ -68,6 +69,7 @@ Partial Public Class frmMain
                     sender.focus()
                     sender.select(0, sender.text.Length)
                     sender.SelectionAlignment = HorizontalAlignment.Center
+                    e.KeyChar = Chr(0)
                     EnterKeypress = False
                 End If
             ElseIf InStr("0123456789.-", e.KeyChar) > 0 Then
@@ -103,6 +105,7 @@ Partial Public Class frmMain
                     sender.focus()
                     sender.select(0, sender.text.Length)
                     sender.SelectionAlignment = HorizontalAlignment.Center
+                    e.KeyChar = Chr(0)
                     EnterKeypress = False
                 End If
             ElseIf InStr("0123456789", e.KeyChar) > 0 Then

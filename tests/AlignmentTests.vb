@@ -64,6 +64,20 @@ Public Class AlignmentTests
 	End Sub
 
 	<Fact>
+	Sub RefusedValueKeepsTheOldOne()
+		TestUi.Run(Sub()
+					   Dim f = Align(0)
+					   KeepCustom()
+					   f.cmbSelectChan.SelectedIndex = 3
+					   Dim abal = f.rtbABALL.Text, was = TestUi.RadioImage()(55)
+					   Press(f.rtbABALL, "256")
+					   Assert.Equal(abal, f.rtbABALL.Text)
+					   f.cmdCommitROM.PerformClick()
+					   Assert.Equal(was, TestUi.RadioImage()(55))
+				   End Sub)
+	End Sub
+
+	<Fact>
 	Sub ChannelPowerSavesAsEntered()
 		TestUi.Run(Sub()
 					   Dim f = TestUi.ReadRadio()

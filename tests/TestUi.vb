@@ -72,11 +72,11 @@ Friend Module TestUi
 		Return f
 	End Function
 
-	' Types text into a box and presses Enter.
+	' Types text into a box and presses Enter, which reaches the box as a key's character does.
 	Sub Press(ByVal box As Control, ByVal text As String)
 		box.Focus()
 		box.Text = text
-		GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyPressEventArgs(ChrW(13))})
+		box.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {Message.Create(box.Handle, &H102, New IntPtr(13), IntPtr.Zero)})
 	End Sub
 
 	Private Sub Start()
