@@ -204,6 +204,7 @@ Partial Public Class frmMain
             OldValue = rtbCD_CAL_LOW.Text
             ' Abs drops the sign, so -5.0 and 5.0 both send 50.
             SendCmd("*45" + formattedString(CStr(Abs(Val(rtbCD_CAL_LOW.Text) * 10)), 4) + vbCr, 1, 2, 1)
+            CD_CAL_LOW = 65536 - Abs(Val(rtbCD_CAL_LOW.Text) * 10)
             Cursor = Cursors.Default
         End If
     End Sub
@@ -223,6 +224,7 @@ Partial Public Class frmMain
             rtbCD_CAL_HI.SelectionAlignment = HorizontalAlignment.Center
             OldValue = rtbCD_CAL_HI.Text
             SendCmd("*44" + formattedString(CStr(Abs(Val(rtbCD_CAL_HI.Text) * 10)), 4) + vbCr, 1, 2, 1)
+            CD_CAL_HI = 65536 - Abs(Val(rtbCD_CAL_HI.Text) * 10)
             Cursor = Cursors.Default
         End If
     End Sub

@@ -149,6 +149,9 @@ Public Class AlignmentTests
 					   Dim m = TestUi.RadioImage()
 					   Assert.Equal(65536 - 1205, m(688) * 256 + m(689))
 					   Assert.Equal(65536 - 800, m(692) * 256 + m(693))
+					   ' Save EE to File writes what RadioDataToOutbuf builds from the screen data.
+					   Comm.RadioDataToOutbuf(RadioData, Globals.RadioType, Globals.ModelName, Globals.fwrev, Globals.MemMapId)
+					   Assert.Equal({m(688), m(689), m(692), m(693)}, {outBuf(688), outBuf(689), outBuf(692), outBuf(693)})
 					   Press(f.rtbCD_CAL_LOW, lo)
 					   Press(f.rtbCD_CAL_HI, hi)
 					   f.cmdCommitROM.PerformClick()
