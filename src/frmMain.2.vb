@@ -141,6 +141,10 @@ Partial Public Class frmMain
                     ' ReadEEFile is copied across first.
                     inBuf(currbuffer) = outBuf(currbuffer)
                 Next currbuffer
+                ' A saved file holds the common power words (652-655) high byte first; turn them
+                ' back as a restore does.
+                inBuf(&H28C) = outBuf(&H28D) : inBuf(&H28D) = outBuf(&H28C)
+                inBuf(&H28E) = outBuf(&H28F) : inBuf(&H28F) = outBuf(&H28E)
                 ' Create the structures from the raw data
                 InBuftoRadioData(RadioData, inBuf)
                 ' This must follow InBuftoRadioData, because the form fields are filled from

@@ -129,13 +129,17 @@ Public Class SettingsTests
 	Sub ReadOnlyViewFillsTheTabsFromAFile()
 		TestUi.Run(Sub()
 					   Dim f = TestUi.ReadRadio()
-					   Dim m = TestUi.RadioImage()
-					   Text.Encoding.ASCII.GetBytes("462000000").CopyTo(m, 136)
+					   Dim lo = f.rtbCOMNLOPWR.Text, hi = f.rtbCOMNHIPWR.Text
 					   Dim p = Answer("view.cfg")
-					   IO.File.WriteAllLines(p, {"rrcp1", "DTXM-460-", Image(m)})
+					   f.SaveFileToolStripMenuItem.PerformClick()
+					   Dim lines = IO.File.ReadAllLines(p)
+					   lines(2) = lines(2).Remove(272, 18).Insert(272, Image(Text.Encoding.ASCII.GetBytes("462000000")))
+					   IO.File.WriteAllLines(p, lines)
+					   Answer("view.cfg")
 					   Globals.Splash = True
 					   GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.L Or Keys.Alt Or Keys.Shift)})
 					   Assert.Equal("462.000000", f.rtbTXFreq_1.Text)
+					   Assert.Equal({lo, hi}, {f.rtbCOMNLOPWR.Text, f.rtbCOMNHIPWR.Text})
 					   Assert.False(f.RadioToolStripMenuItem.Enabled)
 					   ' Back to the radio, as after the read-only view's start, for the other tests.
 					   Globals.ReadFileOnly = False
