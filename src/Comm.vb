@@ -491,8 +491,8 @@ L0:
 	Function ListenForcfgData() As Boolean
 		On Error Resume Next
 		' The *08 reply must reach 752 characters within 19 seconds and is stored pair-swapped in
-		' inBuf. The function returns True on every path.
-		SendCmd("*08" & vbCr, 752, 19)
+		' inBuf. A short or late reply returns False and leaves inBuf as it was.
+		If Not SendCmd("*08" & vbCr, 752, 19) Then Return False
 		frmMain.ProgressBar1.Value = 50
 		frmMain.Refresh()
 		Dim i As Short
@@ -556,7 +556,7 @@ L0:
 		On Error Resume Next
 		' The *97 reply waits up to 300 seconds for 168008 characters. It stays in Echo and is not
 		' copied to inBuf.
-		SendCmd("*97" & vbCr, 168008, 300)
+		If Not SendCmd("*97" & vbCr, 168008, 300) Then Return False
 		frmMain.ProgressBar1.Value = 50
 		frmMain.Refresh()
 		
@@ -735,17 +735,17 @@ L0:
 		msgtitle = ""
 		msgtext = ""
 
-        SendCmd("*05004E" & vbCr, 8, 2)
+        If Not SendCmd("*05004E" & vbCr, 8, 2) Then Return False
 		'EE read of 04E
         EEModelNum(0) = hex2num(Mid(Echo, Len(Echo) - 6, 2))
         EEModelNum(1) = hex2num(Mid(Echo, Len(Echo) - 4, 2))
 
-        SendCmd("*050050" & vbCr, 8, 2)
+        If Not SendCmd("*050050" & vbCr, 8, 2) Then Return False
 		'EE read of 050
         EEModelNum(2) = hex2num(Mid(Echo, Len(Echo) - 6, 2))
         EEModelNum(3) = hex2num(Mid(Echo, Len(Echo) - 4, 2))
 
-        SendCmd("*050052" & vbCr, 8, 2)
+        If Not SendCmd("*050052" & vbCr, 8, 2) Then Return False
 		'EE read of 052
         EEModelNum(4) = hex2num(Mid(Echo, Len(Echo) - 6, 2))
         EEModelNum(5) = hex2num(Mid(Echo, Len(Echo) - 4, 2))
@@ -1003,9 +1003,9 @@ L0:
     End Function
 
     ''' <summary>
-    ''' After *20, the byte at Address is read with *05, and bit 7 is set on the byte from
-    ''' characters 5 and 6 of the reply. The result is written back with *53, so a read of &amp;H12
-    ''' is written as &amp;H92. The result is a boxed Boolean.
+    ''' After *20, the flag byte at Address is read with *05, and bit 7 is set on it (characters 3
+    ''' and 4 of the reply; 5 and 6 are the value). The result is written back with *53, so a read
+    ''' of &amp;H12 is written as &amp;H92. The result is a boxed Boolean.
     ''' </summary>
     Function SendCmd20(ByVal Address As String, ByVal DevVal As String, ByVal ChIndex As Byte)
         'Send deviation values over serial port
@@ -1015,7 +1015,7 @@ L0:
         End If
         If Not SendCmd("*20" & DevVal & ChIndex & vbCr) Then GoTo L0
         SendChar("*05" & Address & vbCr, 100)
-        Dim temp As Integer = hex2num(Mid(Echo, 5, 2))
+        Dim temp As Integer = hex2num(Mid(Echo, 3, 2))
         If Not SendCmd("*53" & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
         SendChar("*05" & Address & vbCr, 100)
         temp = hex2num(Mid(Echo, 3, 4))
@@ -1035,7 +1035,7 @@ L0:
         End If
         If Not SendCmd("*19" & BalVal & ChIndex & vbCr) Then GoTo L0
         SendChar("*05" & Address & vbCr, 100)
-        Dim temp As Byte = hex2num(Mid(Echo, 5, 2))
+        Dim temp As Byte = hex2num(Mid(Echo, 3, 2))
         If Not SendCmd("*53" & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
         ReturnBool = True
 L0: 
@@ -1159,6 +1159,7 @@ L0:
         frmMain.SerialPort1.Handshake = IO.Ports.Handshake.None
         Try
             frmMain.SerialPort1.Open()
+            ReturnBool = True
         Catch ex As System.Exception
             frmMain.SerialPort1.Close()
             System.Windows.Forms.MessageBox.Show(ex.Message)

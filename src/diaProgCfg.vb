@@ -7,7 +7,7 @@ Public Class diaProgCfg
             ' TempIniData is copied first so that it cannot overwrite the port and speed set
             ' below.
             Globals.IniData = Globals.TempIniData
-            ' Mid is 1-based, so "COM12" gives "12".
+            ' Mid is 1-based, so "COM 12" gives "12".
             Globals.CurrComPort = Mid(cbComPorts.Text, 5)
             Globals.IniData.CurrComPort = Globals.CurrComPort
             Globals.IniData.ComSpeed = Globals.ComSpeed

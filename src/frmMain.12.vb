@@ -257,6 +257,8 @@ Partial Public Class frmMain
                 isFileOk = True
             Else
                 MsgBox("The file model does not match the radio's model.", MsgBoxStyle.Critical, "Incorrect Model")
+                fileReader.Close()
+                Exit Function
             End If
 
             isFileOk = True

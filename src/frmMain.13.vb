@@ -473,8 +473,9 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SerialPort1_PinChanged(ByVal sender As Object, ByVal e As System.IO.Ports.SerialPinChangedEventArgs) Handles SerialPort1.PinChanged
-        Do
-        Loop While e.EventType = IO.Ports.SerialPinChange.Break
+        If e.EventType = IO.Ports.SerialPinChange.Break Then
+            ' Nothing here changes EventType, so a break is only noted, not waited on.
+        End If
     End Sub
 
     Private Sub SerialPort1_ErrorReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialErrorReceivedEventArgs) Handles SerialPort1.ErrorReceived

@@ -158,10 +158,10 @@ FixSkip3:
             LastPower -= 1
 
             ' The power table holds 13 levels (0 to 12). Each column carries one pot value for
-            ' every frequency row.
+            ' every frequency row (0 to 4).
             For i = PwrTblPwrLvlIndex To 12
                 PwrTblPwrLvl(i) = PwrTblPwrLvl(i + 1)
-                For j = 0 To 3
+                For j = 0 To 4
                     PwrTblPot(j, i) = PwrTblPot(j, i + 1)
                 Next j
             Next i
@@ -182,8 +182,6 @@ FixSkip3:
             PwrTblPwrLvl(PwrTblPwrLvlIndex) = sender.text * 100
 
         Else
-            LastPower += 1
-
             'Determine if the current entry is equal to any of the power levels already present in the table.
             For i = 0 To 12
 
@@ -194,11 +192,11 @@ FixSkip3:
                 If PwrTblPwrLvl(i) > sender.text * 100 Then
 
                     'Once a power larger than the current entry is found, move the power level down one postion.
-                    For k = 12 To i Step -1
-                        ' Levels are shifted from slot 12 down to slot i. When the loop ends, k
-                        ' equals i - 1, so k + 1 is the slot of the first larger level. For
-                        ' example, i = 3 leaves k = 2 and writes slot 3. Whatever was in slot 12
-                        ' is overwritten.
+                    For k = 12 To Math.Max(i, 1) Step -1
+                        ' Levels are shifted from slot 12 down to slot i, or to slot 1 when i is 0
+                        ' as there is no slot -1. Slot i, the first larger level's, then takes the
+                        ' new level with the pots of the level below it, or at slot 0 with its
+                        ' own. Whatever was in slot 12 is overwritten.
                         PwrTblPwrLvl(k) = PwrTblPwrLvl(k - 1)
 
                         For j = 4 To 0 Step -1
@@ -208,12 +206,13 @@ FixSkip3:
                     Next k
 
                     'We are now at the insertion point, add the current entry to the power table
-                    PwrTblPwrLvl(k + 1) = sender.text * 100
+                    PwrTblPwrLvl(i) = sender.text * 100
 
                     Exit For
                 End If
 
             Next i
+            LastPower += 1
 
         End If
 

@@ -26,9 +26,9 @@ Partial Class frmMain
             Ret = formattedString2(Val(sender.text), 9)
             txtFREQLOWLIM.Text = Ret
             text1 = CDbl(Ret)
-            ' Hex rounds the Double to a whole number. The split below only handles 7 or 8 hex
-            ' digits, so the limit must lie between 16,777,216 and 4,294,967,295.
-            temp = Hex(text1)
+            ' Hex rounds the Double to a whole number. It is padded with zeros to 8 digits, so a
+            ' limit below 16,777,216 splits into four bytes as well, e.g. 136 is 00000088.
+            temp = Hex(text1).PadLeft(8, "0"c)
             ' With 7 digits the first byte has one hex digit and the pairs start at position 2.
             ' With 8 digits the pairs start at position 3. Example: 136000000 is 81B3200, written
             ' as 8, 1B, 32, 00 to addresses 27, 26, 25, 24.
@@ -96,7 +96,7 @@ Partial Class frmMain
             Ret = formattedString2(Val(sender.text), 9)
             txtFREQHILIM.Text = Ret
             text1 = CDbl(Ret)
-            temp = Hex(text1)
+            temp = Hex(text1).PadLeft(8, "0"c)
             If Len(temp) = 7 Then
                 TempLength = 0
                 I = 1
@@ -146,9 +146,9 @@ Partial Class frmMain
         If e.KeyChar = Chr(Keys.Back) Then Exit Sub
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            temp = txtAFreqLow.Text
-            ' The text must hold at least three characters. Past the end, Mid returns an empty
-            ' string, and Asc raises an error on it.
+            ' Fewer than three digits are padded with zeros on the left, so "45" is written as
+            ' "045" and Mid never returns the empty string that Asc raises an error on.
+            temp = formattedString(txtAFreqLow.Text, 3)
             If sendcmd(("*53" & formattedHexInt(44, 4) & formattedHex(Asc(Mid(temp, 1, 1)), 2) & vbCr), 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
@@ -183,7 +183,7 @@ Partial Class frmMain
         If e.KeyChar = Chr(Keys.Back) Then Exit Sub
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            temp = txtAFreqHigh.Text
+            temp = formattedString(txtAFreqHigh.Text, 3)
             If sendcmd(("*53" & formattedHexInt(50, 4) & formattedHex(Asc(Mid(temp, 1, 1)), 2) & vbCr), 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub

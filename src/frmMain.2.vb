@@ -396,7 +396,7 @@ Partial Public Class frmMain
                 ComSpeed = RTrim(IniData.ComSpeed)
 
                 iniCfg1 = IniData.iniCfg1
-                iniCfg1 = IniData.iniCfg2
+                iniCfg2 = IniData.iniCfg2
 
                 ' Valid saved ports are 1 to 256. Anything else closes the file and rebuilds it
                 ' through FixRCPSfile.

@@ -233,9 +233,9 @@ Partial Public Class frmMain
             ProgressBar1.Value = 100
             ProgressBar1.Refresh()
             Me.Refresh()
+            ReadRadio = True
 
         End If
-        ReadRadio = True
 
         gbStatus.SendToBack()
         gbStatus.Visible = False
@@ -330,9 +330,9 @@ Partial Public Class frmMain
             ProgressBar1.Value = 100
             ProgressBar1.Refresh()
             Me.Refresh()
+            ReadRadio_All = True
 
         End If
-        ReadRadio_All = True
 
         gbStatus.SendToBack()
         gbStatus.Visible = False

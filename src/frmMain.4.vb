@@ -454,7 +454,8 @@ Partial Public Class frmMain
         rtbData_RX_Offset.SelectionAlignment = HorizontalAlignment.Center
 
         ' These are reset here because Load_PwrTbl only updates them for non-zero table entries.
-        LastFreq = 0
+        ' LastFreq -1 is a table with no frequencies, whose add entry is item 0.
+        LastFreq = -1
         LastPower = 0
         hsPwrTblPot.Enabled = False
 

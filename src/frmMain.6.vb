@@ -151,7 +151,7 @@ Partial Public Class frmMain
                 Else
                     ' Digits are right-padded to nine, so the text is read as MHz with three
                     ' integer digits. Example: "150.5" gives 150500000, which becomes 150.5 below.
-                    While Not Len(Out) = 9
+                    While Len(Out) < 9
                         Out = Out + "0"
                     End While
                 End If
@@ -243,7 +243,7 @@ Partial Public Class frmMain
                                     ' test above looks only at bit &H80. After the write the flag
                                     ' is set to exactly &H80.
                                     If (currAlignmentData.CustMODBAL(ChanIndex - 1) And &HFF) <> &H0 Then
-                                        If Not SendCmd19(formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4), formattedString(CStr(currAlignmentData.MODBAL(ChanIndex - 1, 0)), 4), ChanIndex - 1) Then GoTo FreqSettingError
+                                        If Not SendCmd19(formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4), formattedString(CStr(currAlignmentData.MODBAL(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
                                         currAlignmentData.CustMODBAL(ChanIndex - 1) = &H80
                                     Else
                                         If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError

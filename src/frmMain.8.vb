@@ -506,12 +506,19 @@ WriteErr:
         ' When Init is set the "*47" form is used, otherwise "*53". Both carry address 701
         ' (formattedHexInt, 4 wide) and the baud index. The caller must set ModemBaudRate before
         ' this call.
+        Dim Sent As Boolean
         If Init Then
-            SendCmd("*47" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
+            Sent = SendCmd("*47" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
                  1, 2, 1)
         Else
-            SendCmd("*53" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
+            Sent = SendCmd("*53" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
                  1, 2, 1)
+        End If
+        ' A rate change the radio did not take leaves the PC at the speed the radio still uses.
+        If Not Sent Then
+            ComSpeed = SerialPort1.BaudRate
+            BadWrite()
+            Exit Sub
         End If
 
         ' This order matters. The rate command above still goes out at the old port speed. Only

@@ -137,6 +137,38 @@ Public Class AlignmentTests
 	End Sub
 
 	<Fact>
+	Sub PowerTableAddsAndRemovesLevelsAndFrequencies()
+		TestUi.Run(Sub()
+					   Dim f = Align(1)
+					   Dim was = TestUi.RadioImage().Skip(538).Take(114).ToArray()
+					   ' A level below every other one goes first.
+					   Table(f.cmbPwrTblPwrLvl, "0.5")
+					   Assert.Equal({"0.5", "1", "2"}, f.cmbPwrTblPwrLvl.Items.Cast(Of Object).Take(3).Select(Function(i) i.ToString()))
+					   Table(f.cmbPwrTblFreq, "475000000")
+					   Table(f.cmbPwrTblFreq, "480000000")
+					   Assert.Equal(6, f.cmbPwrTblFreq.Items.Count)
+					   ' Removing a level moves the pots of all five frequencies along with it.
+					   f.cmbPwrTblPwrLvl.SelectedIndex = 0
+					   Table(f.cmbPwrTblPwrLvl, "0")
+					   Dim m = TestUi.RadioImage()
+					   Assert.Equal(m.Skip(564 + 2 * 13).Take(13), m.Skip(564 + 4 * 13).Take(13))
+					   f.cmbPwrTblFreq.SelectedIndex = 4
+					   Table(f.cmbPwrTblFreq, "0")
+					   f.cmbPwrTblFreq.SelectedIndex = 3
+					   Table(f.cmbPwrTblFreq, "0")
+					   Assert.Equal(was, TestUi.RadioImage().Skip(538).Take(114))
+					   ' A table with no frequencies reads with only the add entry listed, both lists on it.
+					   Comm.SendCmd("*53" & "0278" & New String("0"c, 40) & vbCr)
+					   f.cmdReadRadio.PerformClick()
+					   Assert.Equal({1, 0, 6}, {f.cmbPwrTblFreq.Items.Count, f.cmbPwrTblFreq.SelectedIndex, f.cmbPwrTblPwrLvl.SelectedIndex})
+					   Comm.SendCmd("*53" & "0278" & String.Concat(was.Skip(94).Select(Function(b) b.ToString("X2"))) & vbCr)
+					   f.cmdReadRadio.PerformClick()
+					   Assert.Equal(4, f.cmbPwrTblFreq.Items.Count)
+					   f.tcAlign.SelectedIndex = 0
+				   End Sub)
+	End Sub
+
+	<Fact>
 	Sub CarrierDetectCalibrationReachesTheRadio()
 		TestUi.Run(Sub()
 					   Dim f = Align(2)
@@ -203,6 +235,12 @@ Public Class AlignmentTests
 						End Sub)
 	End Sub
 
+
+	' Types into a power table list and presses Enter, as a user adds an entry (or with 0 removes it).
+	Private Sub Table(ByVal list As ComboBox, ByVal text As String)
+		list.Text = text
+		GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New KeyPressEventArgs(ChrW(13))})
+	End Sub
 
 	' Moves a slider as a user drags it.
 	Private Sub Scroll(ByVal bar As ScrollBar, ByVal value As Integer)

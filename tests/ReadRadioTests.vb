@@ -30,7 +30,7 @@ Public Class ReadRadioTests
 					   Assert.Equal({3, 38400}, {BitConverter.ToInt32(b, 0), BitConverter.ToInt32(b, 4)})
 					   Assert.True(f.cmdProgRadio.Enabled)
 					   ' The test closed the port; Read Radio opens it again.
-					   Comm.SetSerialPort(Globals.ComSpeed)
+					   Assert.True(Comm.SetSerialPort(Globals.ComSpeed))
 					   f.Timer1.Enabled = polling
 				   End Sub)
 	End Sub

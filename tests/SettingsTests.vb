@@ -11,17 +11,33 @@ Public Class SettingsTests
 					   Press(f.rtbRXFreq_1, "461.0375")
 					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal("461.037500", f.rtbRXFreq_1.Text)
-					   Dim warning As String = ""
-					   TestUi.OnDialog(Sub(d)
-										   warning = d.Text
-										   d.DialogResult = DialogResult.Cancel
-									   End Sub)
-					   Press(f.rtbRXFreq_1, "500")
-					   Assert.Equal("Warning!", warning)
-					   Assert.Equal("461.037500", f.rtbRXFreq_1.Text)
+					   ' Out of band: 500 MHz, and ten digits (the point deleted and one more typed) as 4610.375 MHz.
+					   For Each typed In {"500", "4610375000"}
+						   Dim warning As String = ""
+						   TestUi.OnDialog(Sub(d)
+											   warning = d.Text
+											   d.DialogResult = DialogResult.Cancel
+										   End Sub)
+						   Press(f.rtbRXFreq_1, typed)
+						   Assert.Equal("Warning!", warning)
+						   Assert.Equal("461.037500", f.rtbRXFreq_1.Text)
+					   Next
 					   Press(f.rtbRXFreq_1, "461.025")
 					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal("461.025000", f.rtbRXFreq_1.Text)
+					   ' A customized channel balance, kept on a frequency change, is written back as set.
+					   Dim bal = f.rtbMODBALCh1.Text
+					   Press(f.rtbMODBALCh1, CStr(CInt(bal) + 3))
+					   TestUi.OnDialog(Sub(d) d.DialogResult = DialogResult.Yes)
+					   Press(f.rtbTXFreq_1, "461.0375")
+					   f.cmdCommitROM.PerformClick()
+					   Assert.Equal({&H80, CInt(bal) + 3}, {CInt(TestUi.RadioImage()(188)), CInt(TestUi.RadioImage()(189))})
+					   Press(f.rtbMODBALCh1, bal)
+					   TestUi.OnDialog(Sub(d) d.DialogResult = DialogResult.Yes)
+					   Press(f.rtbTXFreq_1, "461.025")
+					   Comm.SendCmd("*53" & "00BC" & "00" & vbCr)
+					   f.cmdCommitROM.PerformClick()
+					   f.cmdReadRadio.PerformClick()
 				   End Sub)
 	End Sub
 
@@ -46,6 +62,22 @@ Public Class SettingsTests
 					   TestUi.OnDialog(Sub(d) d.DialogResult = DialogResult.Yes)
 					   f.rbUart38400.Checked = True
 					   Assert.Equal(38400, f.SerialPort1.BaudRate)
+					   ' A rate change the radio does not take (the link is at another speed here) keeps the PC's.
+					   f.SerialPort1.BaudRate = 9600
+					   Dim failed As String = ""
+					   TestUi.OnDialog(Sub(d) d.DialogResult = DialogResult.Yes)
+					   TestUi.OnDialog(Sub(d)
+										   failed = d.Text
+										   d.DialogResult = DialogResult.OK
+									   End Sub)
+					   f.rbUart19200.Checked = True
+					   Assert.Equal("Data Write Error!", failed)
+					   Assert.Equal({9600, 9600}, {f.SerialPort1.BaudRate, Globals.ComSpeed})
+					   f.SerialPort1.BaudRate = 38400
+					   Globals.ComSpeed = 38400
+					   Globals.Reading = True
+					   f.rbUart38400.Checked = True
+					   Globals.Reading = False
 				   End Sub)
 	End Sub
 
@@ -117,6 +149,19 @@ Public Class SettingsTests
 					   Array.Copy(New Byte() {&H46, &H10, &H37, &H46, &H95, 0}, 0, old, 158, 6)
 					   IO.File.WriteAllText(Answer("old.cfg"), Image(old))
 					   f.rbOldRestore.PerformClick()
+					   Assert.Equal("461.037000", f.rtbRXFreq_1.Text)
+					   ' A VHF file (bit 7 of byte 37 clear) is refused for this UHF radio.
+					   old(37) = 0
+					   old(160) = &H50
+					   IO.File.WriteAllText(Answer("old.cfg"), Image(old))
+					   Dim refused As String = ""
+					   TestUi.OnDialog(Sub(d)
+										   refused = d.Text
+										   d.DialogResult = DialogResult.OK
+									   End Sub)
+					   f.rbOldRestore.PerformClick()
+					   Assert.Equal("Incorrect Model", refused)
+					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal("461.037000", f.rtbRXFreq_1.Text)
 					   Answer("restore.cfg")
 					   f.rbFRestore.PerformClick()
