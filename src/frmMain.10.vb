@@ -37,7 +37,7 @@ Partial Public Class frmMain
         ' Leaving the box without pressing Enter discards the typed text and shows the last
         ' committed value again.
         If sender.Text <> OldValue Then
-            sender.Text = Format(Val(OldValue), "###")
+            sender.Text = Format(Val(OldValue), "##0")
         End If
         rtbTXGN.SelectionAlignment = HorizontalAlignment.Center
     End Sub
@@ -131,7 +131,7 @@ Partial Public Class frmMain
 
     Private Sub rtbRXGN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles rtbRXGN.Leave
         If sender.Text <> OldValue Then
-            sender.Text = Format(Val(OldValue), "###")
+            sender.Text = Format(Val(OldValue), "##0")
         End If
         rtbRXGN.SelectionAlignment = HorizontalAlignment.Center
     End Sub

@@ -135,8 +135,8 @@ Partial Public Class frmMain
         End If
 
         ' A remembered file name that is not .cfg is cleared so it is not offered.
-        If UCase(Microsoft.VisualBasic.Right(SaveFileDialog1.FileName, 3)) <> "CFG" Then
-            SaveFileDialog1.FileName = ""
+        If UCase(Microsoft.VisualBasic.Right(OpenFileDialog1.FileName, 3)) <> "CFG" Then
+            OpenFileDialog1.FileName = ""
         End If
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then

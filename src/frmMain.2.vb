@@ -219,7 +219,7 @@ Partial Public Class frmMain
 
             lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & ", Inc. " & CompLocation
         Else
-            lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & CompLocation
+            lblcpyrt.Text = My.Application.Info.Copyright & " " & Application.CompanyName & " " & CompLocation
         End If
 
         ' Make sure all variables in structure RadioData are set to 0

@@ -206,7 +206,7 @@ Partial Public Class frmMain
 
             Case Else
                 rbPwr_Other.Checked = True
-                rtbPower.Enabled = False
+                rtbPower.Enabled = True
                 lbl_Power.Visible = True
                 lbl_Power.Text = Chr(EEModelNum(4))
 

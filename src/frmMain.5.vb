@@ -195,12 +195,12 @@ Partial Public Class frmMain
 
         ' The limits are divided by 1000000 for the MHz label, so 450000000 shows as 450.
         lblFreqRange.Text = CStr(RadioData.ReadOnlys.FREQLOWLIM / 1000000) & " - " & CStr(RadioData.ReadOnlys.FREQHILIM / 1000000) & " MHz"
-        FreqToolTipText = FreqToolTipText & lblFreqRange.Text
+        Dim RangeToolTipText As String = FreqToolTipText & lblFreqRange.Text
 
-        ToolTip1.SetToolTip(rtbTXFreq_1, FreqToolTipText)
-        ToolTip1.SetToolTip(rtbRXFreq_1, FreqToolTipText)
-        ToolTip1.SetToolTip(rtbTXFreq_2, FreqToolTipText)
-        ToolTip1.SetToolTip(rtbRXFreq_2, FreqToolTipText)
+        ToolTip1.SetToolTip(rtbTXFreq_1, RangeToolTipText)
+        ToolTip1.SetToolTip(rtbRXFreq_1, RangeToolTipText)
+        ToolTip1.SetToolTip(rtbTXFreq_2, RangeToolTipText)
+        ToolTip1.SetToolTip(rtbRXFreq_2, RangeToolTipText)
 
         ' This selects the hardware entry by its text, so the string must match the item added
         ' above.

@@ -239,10 +239,9 @@ Partial Public Class frmMain
                                         currAlignmentData.DEVIATION(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                         currAlignmentData.CustDEV(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
                                     End If
-                                    ' This test accepts any nonzero flag byte, while the deviation
-                                    ' test above looks only at bit &H80. After the write the flag
-                                    ' is set to exactly &H80.
-                                    If (currAlignmentData.CustMODBAL(ChanIndex - 1) And &HFF) <> &H0 Then
+                                    ' As for deviation, only bit &H80 marks custom balance. After
+                                    ' the write the flag is set to exactly &H80.
+                                    If (currAlignmentData.CustMODBAL(ChanIndex - 1) And &H80) = &H80 Then
                                         If Not SendCmd19(formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4), formattedString(CStr(currAlignmentData.MODBAL(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
                                         currAlignmentData.CustMODBAL(ChanIndex - 1) = &H80
                                     Else

@@ -626,8 +626,9 @@ Module printfile
             End If
             x = x + 1
         Loop
-        ' This is reached only after the last entry has been drawn. It resets x so that the next
-        ' print job starts from slot 0.
+        ' This is reached only after the last entry has been drawn. It resets x and y so that the
+        ' next print job starts from slot 0 on a fresh page.
         x = 0
+        y = 0
     End Sub
 End Module
