@@ -24,14 +24,15 @@ Partial Public Class frmMain
             LastFreq -= 1
 
             'Determine if the current entry is larger than the last frequency in the power/Frequency table
-        ElseIf PwrTblFreq(LastFreq) < sender.Text Then
+        ElseIf LastFreq < 0 OrElse PwrTblFreq(LastFreq) < sender.Text Then
 
-            ' A new highest frequency starts with a copy of the previous top row's pots.
+            ' A new highest frequency starts with a copy of the previous top row's pots. The first
+            ' one of an empty table (LastFreq -1) keeps its own.
             LastFreq += 1
             PwrTblFreq(LastFreq) = sender.Text
 
             For j = LastPower To 0 Step -1
-                PwrTblPot(LastFreq, j) = PwrTblPot(LastFreq - 1, j)
+                PwrTblPot(LastFreq, j) = PwrTblPot(Math.Max(LastFreq - 1, 0), j)
             Next j
 
             'Replace the selected frequency

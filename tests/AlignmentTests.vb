@@ -161,7 +161,10 @@ Public Class AlignmentTests
 					   Comm.SendCmd("*53" & "0278" & New String("0"c, 40) & vbCr)
 					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal({1, 0, 6}, {f.cmbPwrTblFreq.Items.Count, f.cmbPwrTblFreq.SelectedIndex, f.cmbPwrTblPwrLvl.SelectedIndex})
-					   Comm.SendCmd("*53" & "0278" & String.Concat(was.Skip(94).Select(Function(b) b.ToString("X2"))) & vbCr)
+					   Table(f.cmbPwrTblFreq, "450000000")
+					   Assert.Equal(2, f.cmbPwrTblFreq.Items.Count)
+					   Comm.SendCmd("*53" & "021A" & String.Concat(was.Select(Function(b) b.ToString("X2"))) & vbCr)
+					   Comm.SendCmd("*04" & vbCr)
 					   f.cmdReadRadio.PerformClick()
 					   Assert.Equal(4, f.cmbPwrTblFreq.Items.Count)
 					   f.tcAlign.SelectedIndex = 0
