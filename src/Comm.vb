@@ -1086,8 +1086,8 @@ L0:
             If Ptr >= Count Then
                 ' A reply is accepted once Count bytes are in and the three characters after them
                 ' are not "Not". Otherwise the command is written again, with three sends at most.
-                ' The result is True whenever the last send got Count bytes, even if that reply
-                ' held "Not".
+                ' The result is False when no send was accepted, even if the last reply held Count
+                ' bytes.
                 If Mid(Echo, Count + 1, 3) <> "Not" Then
                     Finished = True
                 End If
@@ -1095,7 +1095,7 @@ L0:
         Loop While Not (i >= 3 Or Finished)
         ' After success, a 50 ms pause lets the rest of the reply arrive, and it is discarded so
         ' it cannot mix into the next reply.
-        If Ptr >= Count Then
+        If Finished Then
             System.Threading.Thread.Sleep(50)
             frmMain.SerialPort1.DiscardInBuffer()
             frmMain.SerialPort1.DiscardOutBuffer()

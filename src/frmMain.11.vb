@@ -20,15 +20,14 @@ Partial Public Class frmMain
         ' Enter.
         If EnterKeypress(rtbDevCh2, e) And e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            ' OldValue and the label change before the write. If the write fails and the handler
-            ' exits, they keep the typed value, while currAlignmentData and ChangesMade are left
-            ' unchanged.
-            OldValue = sender.Text
-            lblDevCh2.Text = sender.Text
+            ' OldValue and the label change only after the write. If the write fails, leaving the
+            ' box brings back the old value.
             If (Not Comm.SendCmd20(formattedHexInt(270, 4), formattedString(sender.Text, 4), 1)) Then
                 BadWrite()
                 Exit Sub
             End If
+            OldValue = sender.Text
+            lblDevCh2.Text = sender.Text
             ' CByte throws for text outside 0 to 255 or non-numeric text. That happens only after
             ' the device write has already succeeded.
             currAlignmentData.DEVIATION(1, 1) = CByte(sender.Text)
@@ -51,12 +50,12 @@ Partial Public Class frmMain
     Private Sub rtbMODBALCh1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbMODBALCh1.KeyPress
         If EnterKeypress(rtbMODBALCh1, e) And e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            OldValue = sender.Text
-            lblMODBALCh1.Text = sender.Text
             If (Not Comm.SendCmd19(formattedHexInt(188, 4), formattedString(sender.Text, 4), 0)) Then
                 BadWrite()
                 Exit Sub
             End If
+            OldValue = sender.Text
+            lblMODBALCh1.Text = sender.Text
             currAlignmentData.MODBAL(0, 1) = CByte(sender.Text)
             ' CustMODBAL uses index 0 for channel 1. The last argument to SendCmd19 is 0 here and
             ' 1 for channel 2.
@@ -75,12 +74,12 @@ Partial Public Class frmMain
     Private Sub rtbMODBALCh2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbMODBALCh2.KeyPress
         If EnterKeypress(rtbMODBALCh2, e) And e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            OldValue = sender.Text
-            lblMODBALCh2.Text = sender.Text
             If (Not Comm.SendCmd19(formattedHexInt(268, 4), formattedString(sender.Text, 4), 1)) Then
                 BadWrite()
                 Exit Sub
             End If
+            OldValue = sender.Text
+            lblMODBALCh2.Text = sender.Text
             currAlignmentData.MODBAL(1, 1) = CByte(sender.Text)
             currAlignmentData.CustMODBAL(1) = 128
             ChangesMade = ChangesMade Or 256

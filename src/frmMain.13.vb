@@ -456,7 +456,7 @@ Partial Public Class frmMain
             ' Echo is replaced, not appended, on every poll, so it holds only the latest reply;
             ' cmdClone reads it right after sending *07.
             Echo = Chr(bytin(0))
-            For i As Integer = 1 To i2_temp
+            For i As Integer = 1 To i2_temp - 1
                 Echo = Echo & Chr(bytin(i))
             Next
 

@@ -360,6 +360,7 @@ Partial Public Class frmMain
             TerminalModeToolStripMenuItem.Checked = False
 
             ReadRadioToolStripMenuItem.Enabled = True
+            ProgramRadioToolStripMenuItem.Enabled = True
             UpgradeFirmwareToolStripMenuItem.Enabled = True
             EditToolStripMenuItem.Enabled = True
             OpenFileToolStripMenuItem.Enabled = True
@@ -474,7 +475,9 @@ startover:
             'if not in boot loader or comm problem on read, prompt user and exit
             If SendCmd("*77", 0, 1, 1) = False Then
                 MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
-                Exit Function
+                gbStatus.Visible = False
+                Me.Cursor = Cursors.Default
+                Return False
             End If
             ' A short pause and a carriage return follow the bootloader check. Only after that
             ' does sending switch to 38400 baud.
@@ -529,8 +532,9 @@ resend:
                 ElseIf Mid$(Echo, 1, 1) <> "G" And ftype = "S7" Then
                     ErrReply = MsgBox("Error updating firmware. Do you want to retry? (Do not power down radio until you are finished retrying.)", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Firmware Update Error")
                     If ErrReply = 1 Then
-                        ' A failure on the S7 record goes back to choosing a file. The port stays
-                        ' at 38400 and BootInProcess stays set while that happens.
+                        ' A failure on the S7 record goes back to choosing a file. The port goes
+                        ' back to its own rate first, while BootInProcess stays set.
+                        SerialPort1.BaudRate = fbaud
                         GoTo startover
                     ElseIf ErrReply = 2 Then
                         BootInProcess = False

@@ -97,9 +97,10 @@ Partial Public Class frmMain
         For ch = 0 To 1
             ' Each channel row holds ASCII digits: bytes 0 to 8 are the TX frequency and bytes 9
             ' to 17 the RX frequency. 48 is the character "0", so a frequency whose first three
-            ' digits are all "0" is shown as dashes and does not update FreqCh.
+            ' digits are all "0" is shown as dashes and its FreqCh is zero.
             If RadioData.ChanStruct(ch, 0) = 48 And RadioData.ChanStruct(ch, 1) = 48 And RadioData.ChanStruct(ch, 2) = 48 Then
                 FreqCh2 = "---.------"
+                FreqCh(ch, 0) = 0
             Else
                 ' The nine digits split as three before the decimal point and six after, so
                 ' "451025000" shows as 451.025000. FreqCh2 carries the TX text and FreqCh1 the RX
@@ -113,6 +114,7 @@ Partial Public Class frmMain
 
             If RadioData.ChanStruct(ch, 9) = 48 And RadioData.ChanStruct(ch, 10) = 48 And RadioData.ChanStruct(ch, 11) = 48 Then
                 FreqCh1 = "---.------"
+                FreqCh(ch, 1) = 0
             Else
                 tempstr = Chr(RadioData.ChanStruct(ch, 9)) & Chr(RadioData.ChanStruct(ch, 10)) & Chr(RadioData.ChanStruct(ch, 11)) & Chr(RadioData.ChanStruct(ch, 12)) & Chr(RadioData.ChanStruct(ch, 13)) & Chr(RadioData.ChanStruct(ch, 14)) & Chr(RadioData.ChanStruct(ch, 15)) & Chr(RadioData.ChanStruct(ch, 16)) & Chr(RadioData.ChanStruct(ch, 17))
                 FreqCh(ch, 1) = CLng(tempstr)

@@ -17,7 +17,7 @@ Partial Public Class frmMain
             cmdTX_RX_Click(sender, e)
         End If
 
-        If Splash Then Exit Sub 'prevents exit from happening until splash screen is done
+        If Splash Then Exit Sub 'no prompts while the splash screen is up: nothing has been read to commit or save
         ' CommitROM runs only if the ProgB4Exit dialog returns OK. The exit dialog below is shown
         ' either way.
         If ChangesMade Then

@@ -418,9 +418,9 @@ Partial Public Class frmMain
             If e.KeyChar = Chr(13) Then
                 e.KeyChar = ""
                 sender.MaxLength = MyLength
+                If Not SendCmd20(formattedHexInt(&HBE, 4), formattedString(sender.Text, 4), 0) Then BadWrite() : Exit Sub
                 OldValue = sender.Text
                 lblDevCh1.Text = sender.Text
-                If Not SendCmd20(formattedHexInt(&HBE, 4), formattedString(sender.Text, 4), 0) Then BadWrite() : Exit Sub
                 ' The text must fit a Byte (0 to 255). The write above has already been sent by
                 ' the time this conversion runs.
                 currAlignmentData.DEVIATION(0, 1) = CType(sender.Text, Byte)

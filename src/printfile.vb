@@ -58,6 +58,10 @@ Module printfile
             ' reads both.
             Load_P_Data()
             docToPrint.Print()
+            ' The fonts made by Load_P_Data are released once the pages are printed.
+            For Each PrintFont As Font In P_Data.P_font
+                If PrintFont IsNot Nothing Then PrintFont.Dispose()
+            Next
         End If
     End Sub
 
