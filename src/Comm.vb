@@ -962,7 +962,7 @@ L0:
         Dim X As Integer
         X = ChanIndex - 1
         FreqSetting = False
-        If CDbl(Val(a)) <> 0 Then
+        If Val(a) <> 0 Then
             a = CStr(CDbl(a) * 1000000.0)
         Else : a = "000000000"
         End If
