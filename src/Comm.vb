@@ -492,7 +492,7 @@ L0:
 		On Error Resume Next
 		' The *08 reply must reach 752 characters within 19 seconds and is stored pair-swapped in
 		' inBuf. A short or late reply returns False and leaves inBuf as it was.
-		If Not SendCmd("*08" & vbCr, 752, 19) Then Return False
+		If Not SendCmd(cmd_Dmp_EE_Term, SZ_MODEM_DATA_STRUCT, 19) Then Return False
 		frmMain.ProgressBar1.Value = 50
 		frmMain.Refresh()
 		Dim i As Short
@@ -517,7 +517,7 @@ L0:
             RXSynthOOL = "0"
             TXSynthOOL = "0"
 
-            SendCmd("*89" & vbCr, 160, 3)
+            SendCmd(cmd_Dmp_RadioUsage, 160, 3)
             If Len(Echo) >= 160 Then
                 ' Each usage field is eight hex digits. Fields sit 13 characters apart starting at
                 ' character 7 (7, 20, 33 and so on). Time fields are seconds, so "00000E10" shows
@@ -556,7 +556,7 @@ L0:
 		On Error Resume Next
 		' The *97 reply waits up to 300 seconds for 168008 characters. It stays in Echo and is not
 		' copied to inBuf.
-		If Not SendCmd("*97" & vbCr, 168008, 300) Then Return False
+		If Not SendCmd(cmd_Dmp_Debug_Term, SZ_All_MODEM_DATA_STRUCT, 300) Then Return False
 		frmMain.ProgressBar1.Value = 50
 		frmMain.Refresh()
 		
@@ -629,7 +629,7 @@ L0:
             frmMain.lblProg.Text = "Resetting Radio"
             frmMain.Refresh()
             SendChar(vbCr, 50)
-            SendChar("*00" & vbCr, 50)
+            SendChar(cmd_Reset, 50)
             TimeUp = Microsoft.VisualBasic.DateAndTime.Timer
             Do
                 ' DoEvents keeps the form responsive during the two second wait.
@@ -711,7 +711,7 @@ L0:
 		End If
 		msgtitle = "Communication Error"
 		msgtext = "Modem is not reading firmware version."
-		SendCmd("*06" & vbCr, 10, 2)
+		SendCmd(cmd_Rd_Firm, 10, 2)
 		If Len(Echo) > 6 Then
 			' The version is the four characters from position 7. If assigning them fails, L0
 			' returns False.
@@ -983,7 +983,7 @@ L0:
             ' The command is "*09", the nine digits, "t" or "r", and the zero-based channel. It
             ' expects 2 characters within 1 second. Bit 1024 of ChangesMade is set only on
             ' success.
-            If SendCmd("*09" & a & "t" & X & vbCr, 2, 1) Then GoTo L0 Else Exit Function '9 got t New TX Freq
+            If SendCmd(cmd_Wrt_Freq & a & "t" & X & vbCr, 2, 1) Then GoTo L0 Else Exit Function '9 got t New TX Freq
         Else
             RadioData.ChanStruct(X, 9) = Asc(Left(a, 1))
             RadioData.ChanStruct(X, 10) = Asc(Mid(a, 2, 1))
@@ -995,7 +995,7 @@ L0:
             RadioData.ChanStruct(X, 16) = Asc(Mid(a, 8, 1))
             RadioData.ChanStruct(X, 17) = Asc(Right(a, 1))
             FreqCh(X, 1) = CLng(a)
-            If Not SendCmd("*09" & a & "r" & X & vbCr, 2, 1) Then Exit Function '9 got r New RX Freq
+            If Not SendCmd(cmd_Wrt_Freq & a & "r" & X & vbCr, 2, 1) Then Exit Function '9 got r New RX Freq
         End If
 L0: 
         FreqSetting = True
@@ -1013,11 +1013,11 @@ L0:
         If frmMain.SerialPort1.CtsHolding = True Then
             If Not PingRadio() Then GoTo L0
         End If
-        If Not SendCmd("*20" & DevVal & ChIndex & vbCr) Then GoTo L0
-        SendChar("*05" & Address & vbCr, 100)
+        If Not SendCmd(cmd_Dev & DevVal & ChIndex & vbCr) Then GoTo L0
+        SendChar(cmd_Rd_RAM & Address & vbCr, 100)
         Dim temp As Integer = hex2num(Mid(Echo, 3, 2))
-        If Not SendCmd("*53" & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
-        SendChar("*05" & Address & vbCr, 100)
+        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
+        SendChar(cmd_Rd_RAM & Address & vbCr, 100)
         temp = hex2num(Mid(Echo, 3, 4))
         ReturnBool = True
 L0: 
@@ -1033,10 +1033,10 @@ L0:
         If frmMain.SerialPort1.CtsHolding = True Then
             If Not PingRadio() Then GoTo L0
         End If
-        If Not SendCmd("*19" & BalVal & ChIndex & vbCr) Then GoTo L0
-        SendChar("*05" & Address & vbCr, 100)
+        If Not SendCmd(cmd_Bal & BalVal & ChIndex & vbCr) Then GoTo L0
+        SendChar(cmd_Rd_RAM & Address & vbCr, 100)
         Dim temp As Byte = hex2num(Mid(Echo, 3, 2))
-        If Not SendCmd("*53" & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
+        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
         ReturnBool = True
 L0: 
         SendCmd19 = ReturnBool
