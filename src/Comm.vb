@@ -70,7 +70,7 @@ Module Comm
 			' Two channel blocks of 80 bytes start at 136 and 216. Offsets 0 to 8 hold the TX
 			' frequency and 9 to 17 the RX frequency as ASCII digits, in the form FreqSetting
 			' writes them.
-			Dim addr As Integer = i * 80 + 136
+			Dim addr As Integer = i * SZ_CHANNEL_STRUCT + EEChanStart
 			For j = 0 To 8
 				RadioData.ChanStruct(i, j) = inbuf(addr + j)
 			Next 
@@ -122,7 +122,7 @@ Module Comm
         ' order, but it is zero exactly when both bytes are.
         PwrTblPwrLvl(0) = inbuf(538) * 256 + inbuf(539) 'get the Power level setting of the primary programmer pot.  It is allways pot 0
 		For i = 1 To 12
-            Dim addr As Integer = 538 + i * 2
+            Dim addr As Integer = EE_PwrTblPwrLvl + i * 2
             Dim val As Integer = inbuf(addr + 1) * &H100 + inbuf(addr)
             If val <> 0 Then
                 PwrTblPwrLvl(i) = inbuf(addr) * &H100 + inbuf(addr + 1) 'There are 12 levels wich are entered each time the 'Auto Power Set'
@@ -132,7 +132,7 @@ Module Comm
         Array.Clear(PwrTblPot, 0, 70)
 		For i = 0 To 4
             ' Five pots by 13 levels, one byte each, fill bytes 564 to 628.
-            Dim addr As Integer = 564 + i * 13
+            Dim addr As Integer = EE_PwrTblPot + i * 13
 			'There are 5 pots and results need to be stored for each pot
 			For j = 0 To 12 'Tehre are 13 Power levels being tested
                 PwrTblPot(i, j) = inbuf(addr + j) ' Pot setting
@@ -141,7 +141,7 @@ Module Comm
         Array.Clear(PwrTblFreq, 0, 5)
 		For i = 0 To 4
             ' Five four-byte frequencies, high byte first, fill bytes 632 to 651.
-            Dim addr As Integer = 632 + i * 4
+            Dim addr As Integer = EE_PwrTblFreq + i * 4
             PwrTblFreq(i) = inbuf(addr + 0) * &H1000000 + inbuf(addr + 1) * &H10000 + inbuf(addr + 2) * &H100 + inbuf(addr + 3)
         Next
 
@@ -154,13 +154,13 @@ Module Comm
 		CD_CAL_LOW = inbuf(688) * &H100 + inbuf(689)
 		CD_CAL_HI = inbuf(692) * &H100 + inbuf(693)
 		
-		RadioData.ModemPrefs.Protocol = inbuf(700)
-		RadioData.ModemPrefs.ModemBaudRate = inbuf(701)
-		RadioData.ModemPrefs.ProgBaudRate = inbuf(702)
-		RadioData.ModemPrefs.OTABaudRate = inbuf(703)
-		RadioData.ModemPrefs.PacketSize = inbuf(704)
-		RadioData.ModemPrefs.PreambleSize = inbuf(705)
-		RadioData.ModemPrefs.NumSymbolsInFSW = inbuf(712)
+		RadioData.ModemPrefs.Protocol = inbuf(Ram_protocol)
+		RadioData.ModemPrefs.ModemBaudRate = inbuf(Ram_modem_baud_rate)
+		RadioData.ModemPrefs.ProgBaudRate = inbuf(Ram_pgmr_baud_rate)
+		RadioData.ModemPrefs.OTABaudRate = inbuf(Ram_ota_baud_rate)
+		RadioData.ModemPrefs.PacketSize = inbuf(Ram_packet_total_size)
+		RadioData.ModemPrefs.PreambleSize = inbuf(Ram_preamble_size)
+		RadioData.ModemPrefs.NumSymbolsInFSW = inbuf(Ram_n_FSW_sym)
 		' 1 byte gets lost in processing minus the last therfore -3.  there are two symbols per byte and one byte was lost so /2-1.
 		' use this method in parsing the other way 2 symbols at a time not one and work the other way. Funnky thing is when we convert
 		' a for-Next statement to 2 symbols at a time it doesn't work right and has to be modified to deal with one symbol.
@@ -173,45 +173,45 @@ Module Comm
 		' a single digit.
 		If (RadioData.ModemPrefs.NumSymbolsInFSW / 2) Mod 2 > 0 Then ' See if we pick up an extra nibble by dividing by 2
 			' and take the mod 2 of the value.
-            j = RadioData.ModemPrefs.NumSymbolsInFSW / 4 + 706 - 1
-            RadioData.ModemPrefs.FSW = Hex(inbuf(706))
+            j = RadioData.ModemPrefs.NumSymbolsInFSW / 4 + Ram_FSW - 1
+            RadioData.ModemPrefs.FSW = Hex(inbuf(Ram_FSW))
             For i = 707 To j
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(i), 2) & RadioData.ModemPrefs.FSW
             Next i
         Else
-            j = RadioData.ModemPrefs.NumSymbolsInFSW / 4 + 706 - 1
-            For i = 706 To j
+            j = RadioData.ModemPrefs.NumSymbolsInFSW / 4 + Ram_FSW - 1
+            For i = Ram_FSW To j
                 RadioData.ModemPrefs.FSW = formattedHex(inbuf(i), 2) & RadioData.ModemPrefs.FSW
             Next i
         End If
-		RadioData.ModemPrefs.FlowControl = inbuf(717)
+		RadioData.ModemPrefs.FlowControl = inbuf(Ram_Flow_Control)
 		
-		currAlignmentData.Data_RX_Gain = inbuf(718)
-		currAlignmentData.Data_RX_Offset = inbuf(719)
+		currAlignmentData.Data_RX_Gain = inbuf(Ram_Data_RX_gain)
+		currAlignmentData.Data_RX_Offset = inbuf(Ram_Data_RX_offset)
 		
-		RadioData.ModemPrefs.RP_SYSTEM_ID = inbuf(720)
-		RadioData.ModemPrefs.RP_GROUP_ID = inbuf(721)
-		RadioData.ModemPrefs.RP_UNIT_ID = inbuf(722)
-		RadioData.ModemPrefs.RP_SUBUNIT_ID = inbuf(723)
+		RadioData.ModemPrefs.RP_SYSTEM_ID = inbuf(Ram_RP_SYSTEM_ID)
+		RadioData.ModemPrefs.RP_GROUP_ID = inbuf(Ram_RP_GROUP_ID)
+		RadioData.ModemPrefs.RP_UNIT_ID = inbuf(Ram_RP_UNIT_ID)
+		RadioData.ModemPrefs.RP_SUBUNIT_ID = inbuf(Ram_RP_SUBUNIT_ID)
 		
-		RadioData.ModemPrefs.RP_DD_SYSTEM_ID = inbuf(726)
-		RadioData.ModemPrefs.RP_DD_GROUP_ID = inbuf(727)
-		RadioData.ModemPrefs.RP_DD_UNIT_ID = inbuf(728)
-		RadioData.ModemPrefs.RP_DD_SUBUNIT_ID = inbuf(729)
+		RadioData.ModemPrefs.RP_DD_SYSTEM_ID = inbuf(Ram_RP_DD_SYSTEM_ID)
+		RadioData.ModemPrefs.RP_DD_GROUP_ID = inbuf(Ram_RP_DD_GROUP_ID)
+		RadioData.ModemPrefs.RP_DD_UNIT_ID = inbuf(Ram_RP_DD_UNIT_ID)
+		RadioData.ModemPrefs.RP_DD_SUBUNIT_ID = inbuf(Ram_RP_DD_SUBUNIT_ID)
 		
-		RadioData.ModemPrefs.RP_SYSTEM_MASK = inbuf(738)
-		RadioData.ModemPrefs.RP_GROUP_MASK = inbuf(739)
-		RadioData.ModemPrefs.RP_UNIT_MASK = inbuf(740)
-		RadioData.ModemPrefs.RP_SUBNET_MASK = inbuf(741)
+		RadioData.ModemPrefs.RP_SYSTEM_MASK = inbuf(Ram_RP_SYSTEM_MASK)
+		RadioData.ModemPrefs.RP_GROUP_MASK = inbuf(Ram_RP_GROUP_MASK)
+		RadioData.ModemPrefs.RP_UNIT_MASK = inbuf(Ram_RP_UNIT_MASK)
+		RadioData.ModemPrefs.RP_SUBNET_MASK = inbuf(Ram_RP_SUBUNET_MASK)
 		
-		RadioData.ModemPrefs.RP_ProtocolCfg = inbuf(742)
+		RadioData.ModemPrefs.RP_ProtocolCfg = inbuf(Ram_RP_ProtocolCfg)
 		' Bit 0 of byte 742 sets SyncMethod and bit 1 sets AckAftTX.
 		SyncMethod = IIf(RadioData.ModemPrefs.RP_ProtocolCfg And 1, True, False)
 		AckAftTX = IIf(RadioData.ModemPrefs.RP_ProtocolCfg And 2, True, False)
-		RadioData.ModemPrefs.RP_MsgRtyLim = inbuf(744)
-		RadioData.ModemPrefs.RP_TimeOutTime = inbuf(743)
-		RadioData.ModemPrefs.RP_DeadCarBefrSymSync = inbuf(745)
-		RadioData.ModemPrefs.RP_PartPacketTimeOut = inbuf(746)
+		RadioData.ModemPrefs.RP_MsgRtyLim = inbuf(Ram_RP_MsgRtyLim)
+		RadioData.ModemPrefs.RP_TimeOutTime = inbuf(Ram_RP_TimeOutTime)
+		RadioData.ModemPrefs.RP_DeadCarBefrSymSync = inbuf(Ram_RP_DeadCarBefrSymSync)
+		RadioData.ModemPrefs.RP_PartPacketTimeOut = inbuf(Ram_RP_PartPacketTimeOut)
 		
 		InBuftoRadioData = True
 		Exit Function
@@ -291,7 +291,7 @@ L1: Resume Next
 		
 		k = 5
 		For i = 0 To 1
-            Dim addr As Integer = i * 80 + 136
+            Dim addr As Integer = i * SZ_CHANNEL_STRUCT + EEChanStart
 			For j = 0 To 8
                 outBuf(addr + j) = RadioData.ChanStruct(i, j)
             Next
@@ -350,13 +350,13 @@ L1: Resume Next
 		End If
 		
 		k = 8
-		outBuf(700) = RadioData.ModemPrefs.Protocol
-		outBuf(701) = RadioData.ModemPrefs.ModemBaudRate
-		outBuf(702) = RadioData.ModemPrefs.ProgBaudRate
-		outBuf(703) = RadioData.ModemPrefs.OTABaudRate
-		outBuf(704) = RadioData.ModemPrefs.PacketSize
-		outBuf(705) = RadioData.ModemPrefs.PreambleSize
-		outBuf(712) = RadioData.ModemPrefs.NumSymbolsInFSW
+		outBuf(Ram_protocol) = RadioData.ModemPrefs.Protocol
+		outBuf(Ram_modem_baud_rate) = RadioData.ModemPrefs.ModemBaudRate
+		outBuf(Ram_pgmr_baud_rate) = RadioData.ModemPrefs.ProgBaudRate
+		outBuf(Ram_ota_baud_rate) = RadioData.ModemPrefs.OTABaudRate
+		outBuf(Ram_packet_total_size) = RadioData.ModemPrefs.PacketSize
+		outBuf(Ram_preamble_size) = RadioData.ModemPrefs.PreambleSize
+		outBuf(Ram_n_FSW_sym) = RadioData.ModemPrefs.NumSymbolsInFSW
 		' 1 byte gets lost in processing minus the last therfore -3.  there are two symbols per byte and one byte was lost so /2-1.
 		' convert the nibbles 2 at a time not one and work the other way. This has to be modified to deal with one symbol. This is
         ' in the Save FSW button command.
@@ -369,40 +369,40 @@ L1: Resume Next
         Else
             i = j
         End If
-        i = i + 706
+        i = i + Ram_FSW
         j = (j * 2) - 1
-        For ii = 706 To i
+        For ii = Ram_FSW To i
             outBuf(ii) = hex2num(Mid(RadioData.ModemPrefs.FSW, j, 2))
             j = j - 2 ' Get the higher order nibble first
         Next
 
-		outBuf(717) = RadioData.ModemPrefs.FlowControl
+		outBuf(Ram_Flow_Control) = RadioData.ModemPrefs.FlowControl
 		
 		k = 9
-		outBuf(718) = currAlignmentData.Data_RX_Gain
-		outBuf(719) = currAlignmentData.Data_RX_Offset
+		outBuf(Ram_Data_RX_gain) = currAlignmentData.Data_RX_Gain
+		outBuf(Ram_Data_RX_offset) = currAlignmentData.Data_RX_Offset
 		If AudioModel Then
 			k = 10
-			outBuf(720) = RadioData.ModemPrefs.RP_SYSTEM_ID
-			outBuf(721) = RadioData.ModemPrefs.RP_GROUP_ID
-			outBuf(722) = RadioData.ModemPrefs.RP_UNIT_ID
-			outBuf(723) = RadioData.ModemPrefs.RP_SUBUNIT_ID
+			outBuf(Ram_RP_SYSTEM_ID) = RadioData.ModemPrefs.RP_SYSTEM_ID
+			outBuf(Ram_RP_GROUP_ID) = RadioData.ModemPrefs.RP_GROUP_ID
+			outBuf(Ram_RP_UNIT_ID) = RadioData.ModemPrefs.RP_UNIT_ID
+			outBuf(Ram_RP_SUBUNIT_ID) = RadioData.ModemPrefs.RP_SUBUNIT_ID
 			
-			outBuf(726) = RadioData.ModemPrefs.RP_DD_SYSTEM_ID
-			outBuf(727) = RadioData.ModemPrefs.RP_DD_GROUP_ID
-			outBuf(728) = RadioData.ModemPrefs.RP_DD_UNIT_ID
-			outBuf(729) = RadioData.ModemPrefs.RP_DD_SUBUNIT_ID
+			outBuf(Ram_RP_DD_SYSTEM_ID) = RadioData.ModemPrefs.RP_DD_SYSTEM_ID
+			outBuf(Ram_RP_DD_GROUP_ID) = RadioData.ModemPrefs.RP_DD_GROUP_ID
+			outBuf(Ram_RP_DD_UNIT_ID) = RadioData.ModemPrefs.RP_DD_UNIT_ID
+			outBuf(Ram_RP_DD_SUBUNIT_ID) = RadioData.ModemPrefs.RP_DD_SUBUNIT_ID
 			
-			outBuf(738) = RadioData.ModemPrefs.RP_SYSTEM_MASK
-			outBuf(739) = RadioData.ModemPrefs.RP_GROUP_MASK
-			outBuf(740) = RadioData.ModemPrefs.RP_UNIT_MASK
-			outBuf(741) = RadioData.ModemPrefs.RP_SUBNET_MASK
+			outBuf(Ram_RP_SYSTEM_MASK) = RadioData.ModemPrefs.RP_SYSTEM_MASK
+			outBuf(Ram_RP_GROUP_MASK) = RadioData.ModemPrefs.RP_GROUP_MASK
+			outBuf(Ram_RP_UNIT_MASK) = RadioData.ModemPrefs.RP_UNIT_MASK
+			outBuf(Ram_RP_SUBUNET_MASK) = RadioData.ModemPrefs.RP_SUBNET_MASK
 			
-			outBuf(742) = RadioData.ModemPrefs.RP_ProtocolCfg
-			outBuf(744) = RadioData.ModemPrefs.RP_MsgRtyLim
-			outBuf(743) = RadioData.ModemPrefs.RP_TimeOutTime
-			outBuf(745) = RadioData.ModemPrefs.RP_DeadCarBefrSymSync
-			outBuf(746) = RadioData.ModemPrefs.RP_PartPacketTimeOut
+			outBuf(Ram_RP_ProtocolCfg) = RadioData.ModemPrefs.RP_ProtocolCfg
+			outBuf(Ram_RP_MsgRtyLim) = RadioData.ModemPrefs.RP_MsgRtyLim
+			outBuf(Ram_RP_TimeOutTime) = RadioData.ModemPrefs.RP_TimeOutTime
+			outBuf(Ram_RP_DeadCarBefrSymSync) = RadioData.ModemPrefs.RP_DeadCarBefrSymSync
+			outBuf(Ram_RP_PartPacketTimeOut) = RadioData.ModemPrefs.RP_PartPacketTimeOut
 		End If
 		
 		If SaveDataErrorCheck = "" Then
