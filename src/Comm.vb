@@ -953,49 +953,49 @@ L0:
     End Function
 
     ''' <summary>
-    ''' a is in MHz and is sent as nine ASCII digits in Hz, so "450.125" becomes "450125000". Each
+    ''' Freq is in MHz and is sent as nine ASCII digits in Hz, so "450.125" becomes "450125000". Each
     ''' digit fills one ChanStruct byte, which assumes exactly nine digits. Blank or zero input
     ''' sends "000000000". ChanIndex is 1-based, and a nonzero TxOrRx selects TX.
     ''' </summary>
-    Function FreqSetting(ByVal TxOrRx As Integer, ByVal a As String)
+    Function FreqSetting(ByVal TxOrRx As Integer, ByVal Freq As String)
         frmMain.Cursor = Cursors.WaitCursor
-        Dim X As Integer
-        X = ChanIndex - 1
+        Dim Chan As Integer
+        Chan = ChanIndex - 1
         FreqSetting = False
-        If Val(a) <> 0 Then
-            a = CStr(CDbl(a) * 1000000.0)
-        Else : a = "000000000"
+        If Val(Freq) <> 0 Then
+            Freq = CStr(CDbl(Freq) * 1000000.0)
+        Else : Freq = "000000000"
         End If
         ' ChanStruct and FreqCh are set before the radio is told. They hold the new value even
         ' when the send fails and False is returned.
         If TxOrRx Then
 
-            RadioData.ChanStruct(X, 0) = Asc(Left(a, 1))
-            RadioData.ChanStruct(X, 1) = Asc(Mid(a, 2, 1))
-            RadioData.ChanStruct(X, 2) = Asc(Mid(a, 3, 1))
-            RadioData.ChanStruct(X, 3) = Asc(Mid(a, 4, 1))
-            RadioData.ChanStruct(X, 4) = Asc(Mid(a, 5, 1))
-            RadioData.ChanStruct(X, 5) = Asc(Mid(a, 6, 1))
-            RadioData.ChanStruct(X, 6) = Asc(Mid(a, 7, 1))
-            RadioData.ChanStruct(X, 7) = Asc(Mid(a, 8, 1))
-            RadioData.ChanStruct(X, 8) = Asc(Right(a, 1))
-            FreqCh(X, 0) = CLng(a)
+            RadioData.ChanStruct(Chan, 0) = Asc(Left(Freq, 1))
+            RadioData.ChanStruct(Chan, 1) = Asc(Mid(Freq, 2, 1))
+            RadioData.ChanStruct(Chan, 2) = Asc(Mid(Freq, 3, 1))
+            RadioData.ChanStruct(Chan, 3) = Asc(Mid(Freq, 4, 1))
+            RadioData.ChanStruct(Chan, 4) = Asc(Mid(Freq, 5, 1))
+            RadioData.ChanStruct(Chan, 5) = Asc(Mid(Freq, 6, 1))
+            RadioData.ChanStruct(Chan, 6) = Asc(Mid(Freq, 7, 1))
+            RadioData.ChanStruct(Chan, 7) = Asc(Mid(Freq, 8, 1))
+            RadioData.ChanStruct(Chan, 8) = Asc(Right(Freq, 1))
+            FreqCh(Chan, 0) = CLng(Freq)
             ' The command is "*09", the nine digits, "t" or "r", and the zero-based channel. It
             ' expects 2 characters within 1 second. Bit 1024 of ChangesMade is set only on
             ' success.
-            If SendCmd(cmd_Wrt_Freq & a & "t" & X & vbCr, 2, 1) Then GoTo L0 Else Exit Function '9 got t New TX Freq
+            If SendCmd(cmd_Wrt_Freq & Freq & "t" & Chan & vbCr, 2, 1) Then GoTo L0 Else Exit Function '9 got t New TX Freq
         Else
-            RadioData.ChanStruct(X, 9) = Asc(Left(a, 1))
-            RadioData.ChanStruct(X, 10) = Asc(Mid(a, 2, 1))
-            RadioData.ChanStruct(X, 11) = Asc(Mid(a, 3, 1))
-            RadioData.ChanStruct(X, 12) = Asc(Mid(a, 4, 1))
-            RadioData.ChanStruct(X, 13) = Asc(Mid(a, 5, 1))
-            RadioData.ChanStruct(X, 14) = Asc(Mid(a, 6, 1))
-            RadioData.ChanStruct(X, 15) = Asc(Mid(a, 7, 1))
-            RadioData.ChanStruct(X, 16) = Asc(Mid(a, 8, 1))
-            RadioData.ChanStruct(X, 17) = Asc(Right(a, 1))
-            FreqCh(X, 1) = CLng(a)
-            If Not SendCmd(cmd_Wrt_Freq & a & "r" & X & vbCr, 2, 1) Then Exit Function '9 got r New RX Freq
+            RadioData.ChanStruct(Chan, 9) = Asc(Left(Freq, 1))
+            RadioData.ChanStruct(Chan, 10) = Asc(Mid(Freq, 2, 1))
+            RadioData.ChanStruct(Chan, 11) = Asc(Mid(Freq, 3, 1))
+            RadioData.ChanStruct(Chan, 12) = Asc(Mid(Freq, 4, 1))
+            RadioData.ChanStruct(Chan, 13) = Asc(Mid(Freq, 5, 1))
+            RadioData.ChanStruct(Chan, 14) = Asc(Mid(Freq, 6, 1))
+            RadioData.ChanStruct(Chan, 15) = Asc(Mid(Freq, 7, 1))
+            RadioData.ChanStruct(Chan, 16) = Asc(Mid(Freq, 8, 1))
+            RadioData.ChanStruct(Chan, 17) = Asc(Right(Freq, 1))
+            FreqCh(Chan, 1) = CLng(Freq)
+            If Not SendCmd(cmd_Wrt_Freq & Freq & "r" & Chan & vbCr, 2, 1) Then Exit Function '9 got r New RX Freq
         End If
 L0: 
         FreqSetting = True
@@ -1015,10 +1015,10 @@ L0:
         End If
         If Not SendCmd(cmd_Dev & DevVal & ChIndex & vbCr) Then GoTo L0
         SendChar(cmd_Rd_RAM & Address & vbCr, 100)
-        Dim temp As Integer = hex2num(Mid(Echo, 3, 2))
-        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
+        Dim FlagByte As Integer = hex2num(Mid(Echo, 3, 2))
+        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or FlagByte, 2) & vbCr) Then GoTo L0
         SendChar(cmd_Rd_RAM & Address & vbCr, 100)
-        temp = hex2num(Mid(Echo, 3, 4))
+        FlagByte = hex2num(Mid(Echo, 3, 4))
         ReturnBool = True
 L0: 
         SendCmd20 = ReturnBool
@@ -1035,8 +1035,8 @@ L0:
         End If
         If Not SendCmd(cmd_Bal & BalVal & ChIndex & vbCr) Then GoTo L0
         SendChar(cmd_Rd_RAM & Address & vbCr, 100)
-        Dim temp As Byte = hex2num(Mid(Echo, 3, 2))
-        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or temp, 2) & vbCr) Then GoTo L0
+        Dim FlagByte As Byte = hex2num(Mid(Echo, 3, 2))
+        If Not SendCmd(cmd_Wrt_RAM_w & formattedHexInt(hex2num(Address), 4) & formattedHexInt(&H80 Or FlagByte, 2) & vbCr) Then GoTo L0
         ReturnBool = True
 L0: 
         SendCmd19 = ReturnBool
@@ -1054,7 +1054,7 @@ L0:
         Dim ReturnBool As Boolean
         Dim Ptr As Integer
         Dim TimeUp As Double
-        Dim TempTime As Double
+        Dim TimeNow As Double
         Dim Bucket As Integer
         If frmMain.SerialPort1.CtsHolding = True Then
             If Not PingRadio() Then Exit Function
@@ -1070,8 +1070,8 @@ L0:
             TimeUp = Microsoft.VisualBasic.DateAndTime.Timer
             Do
                 Ptr = frmMain.SerialPort1.BytesToRead
-                TempTime = Microsoft.VisualBasic.DateAndTime.Timer
-            Loop Until Ptr >= Count Or TempTime > TimeUp + WaitTime
+                TimeNow = Microsoft.VisualBasic.DateAndTime.Timer
+            Loop Until Ptr >= Count Or TimeNow > TimeUp + WaitTime
             ' The array has Ptr + 1 slots but only Ptr bytes are read into it. Echo therefore
             ' always ends with an extra Chr(0), and Len(Echo) is one more than the bytes received.
             ' When nothing arrived, Echo is just Chr(0).
@@ -1183,8 +1183,8 @@ L0:
     Function TestSerialPort() As Boolean
         'Test current setting of the com port to see if it is valid.
         Dim i As Integer
-        Dim B() As Integer = New Integer() {38400, 19200, 9600, 4800, 2400}
-        Dim X As Short = 0
+        Dim BaudRates() As Integer = New Integer() {38400, 19200, 9600, 4800, 2400}
+        Dim SpeedIdx As Short = 0
         Dim ReturnBool As Boolean = False
         If frmMain.SerialPort1.IsOpen Then frmMain.SerialPort1.Close()
         frmMain.SerialPort1.PortName = "COM" & CStr(CurrComPort)
@@ -1195,9 +1195,9 @@ L0:
         frmMain.SerialPort1.StopBits = IO.Ports.StopBits.One
         frmMain.SerialPort1.Handshake = IO.Ports.Handshake.None
 
-        frmMain.SerialPort1.BaudRate = B(X)
+        frmMain.SerialPort1.BaudRate = BaudRates(SpeedIdx)
         Do
-            diaProgCfg.cmdTest.Text = "Testing at " & B(X).ToString
+            diaProgCfg.cmdTest.Text = "Testing at " & BaudRates(SpeedIdx).ToString
             diaProgCfg.Refresh()
             frmMain.SerialPort1.Open()
             For i = 1 To 10 'try turning into the Diag Mode a couple times
@@ -1207,22 +1207,22 @@ L0:
             If frmMain.SerialPort1.CtsHolding = False Then
                 If Not Read_FWVer() Then
                     frmMain.SerialPort1.Close()
-                    X = X + 1
-                    ' X > 4 ends the search before B(X) runs past the five speeds.
-                    If X > 4 Then Exit Do
-                    frmMain.SerialPort1.BaudRate = B(X)
+                    SpeedIdx = SpeedIdx + 1
+                    ' SpeedIdx > 4 ends the search before BaudRates(SpeedIdx) runs past the five speeds.
+                    If SpeedIdx > 4 Then Exit Do
+                    frmMain.SerialPort1.BaudRate = BaudRates(SpeedIdx)
                     Continue Do
                 Else
-                    ComSpeed = B(X)
+                    ComSpeed = BaudRates(SpeedIdx)
                     ReturnBool = True
                     Exit Do
                 End If
             End If
             frmMain.SerialPort1.Close()
-            X = X + 1
-            If X > 4 Then Exit Do
-            frmMain.SerialPort1.BaudRate = B(X)
-        Loop While X <= 5
+            SpeedIdx = SpeedIdx + 1
+            If SpeedIdx > 4 Then Exit Do
+            frmMain.SerialPort1.BaudRate = BaudRates(SpeedIdx)
+        Loop While SpeedIdx <= 5
         Return ReturnBool
     End Function
 
