@@ -574,20 +574,17 @@ L0:
 
         If time_span.Days > 0 Then
             result = result & ", " & time_span.Days.ToString & " days"
-            Dim days_span As New System.TimeSpan(time_span.Days, 0, 0, 0)
-            time_span = time_span.Subtract(days_span)
+            time_span = time_span.Subtract(New System.TimeSpan(time_span.Days, 0, 0, 0))
         End If
 
         If time_span.Hours > 0 Then
             result = result & ", " & time_span.Hours.ToString & " hours"
-            Dim hours_span As New System.TimeSpan(0, time_span.Hours, 0, 0)
-            time_span = time_span.Subtract(hours_span)
+            time_span = time_span.Subtract(New System.TimeSpan(0, time_span.Hours, 0, 0))
         End If
 
         If time_span.Minutes > 0 Then
             result = result & ", " & time_span.Minutes.ToString & " minutes"
-            Dim minutes_span As New TimeSpan(0, 0, time_span.Minutes, 0)
-            time_span = time_span.Subtract(minutes_span)
+            time_span = time_span.Subtract(New TimeSpan(0, 0, time_span.Minutes, 0))
         End If
 
         If whole_seconds Then
