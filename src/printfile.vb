@@ -72,8 +72,8 @@ Module printfile
     ''' unit of a printer Graphics.
     ''' </summary>
     Private Sub Load_P_Data()
-        Dim font1 As New Font("Courier New", 9, FontStyle.Underline)
-        Dim font2 As New Font("Courier New", 9, FontStyle.Bold)
+        Dim fontUnderline As New Font("Courier New", 9, FontStyle.Underline)
+        Dim fontBold As New Font("Courier New", 9, FontStyle.Bold)
         Dim font As New Font("Courier New", 9, FontStyle.Regular)
         Dim y As Integer
         Dim x As Integer
@@ -93,7 +93,7 @@ Module printfile
         ReDim P_Data.P_y(200)
 
         P_Data.P_data(x) = UCase(frmMain.gbSumRadioID.Text) ' Radio ID
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -171,7 +171,7 @@ Module printfile
         LineCount = LineCount + 2 'count lines
         x = x + 1
         P_Data.P_data(x) = UCase("Frequencies:")
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -181,19 +181,19 @@ Module printfile
         ' The Channel, TX and RX headings share one y value. Only the RX heading advances y, so
         ' all three print on one underlined row.
         P_Data.P_data(x) = "Channel"
-        P_Data.P_font(x) = font1
+        P_Data.P_font(x) = fontUnderline
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
         x = x + 1
         P_Data.P_data(x) = "TX"
-        P_Data.P_font(x) = font1
+        P_Data.P_font(x) = fontUnderline
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 150
         x = x + 1
         P_Data.P_data(x) = "RX"
-        P_Data.P_font(x) = font1
+        P_Data.P_font(x) = fontUnderline
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 260
@@ -220,7 +220,7 @@ Module printfile
         LineCount = LineCount + 2 'count lines
         x = x + 1
         P_Data.P_data(x) = UCase("Modem Settings:")
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -302,7 +302,7 @@ Module printfile
         LineCount = LineCount + 2 'count lines
         x = x + 1
         P_Data.P_data(x) = UCase(frmMain.gbSumGenSet.Text)
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -413,7 +413,7 @@ Module printfile
         LineCount = LineCount + 2 'count lines
         x = x + 1
         P_Data.P_data(x) = UCase(frmMain.gbAlignment.Text)  ' Alignment box Header
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -491,7 +491,7 @@ Module printfile
         ' This is a section heading in bold, but unlike the other headings it is not converted to
         ' upper case.
         P_Data.P_data(x) = frmMain.gbSumPerChVal.Text & " " ' Per Channel Values
-        P_Data.P_font(x) = font2
+        P_Data.P_font(x) = fontBold
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 10
@@ -501,13 +501,13 @@ Module printfile
         ' The per-channel column headings sit at x = 120 and 240, while the values below them
         ' start at x = 145 and 265.
         P_Data.P_data(x) = frmMain.lblSumPerChVal1.Text
-        P_Data.P_font(x) = font1
+        P_Data.P_font(x) = fontUnderline
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 120
         x = x + 1
         P_Data.P_data(x) = frmMain.lblSumPerChVal2.Text
-        P_Data.P_font(x) = font1
+        P_Data.P_font(x) = fontUnderline
         P_Data.P_brush(x) = Brushes.Black
         P_Data.P_y(x) = y
         P_Data.P_x(x) = 240
