@@ -27,7 +27,6 @@ Module printfile
     ''' arrays and starts printing. Cancelling leaves every value unchanged and prints nothing.
     ''' </summary>
     Public Sub PrintDoc()
-        Dim result As DialogResult
         Dim TM As Integer 'Top Margin
         Dim BM As Integer 'Bottom Margin
         Dim LM As Integer 'Left Margin
@@ -39,8 +38,7 @@ Module printfile
         ' The document is attached before ShowDialog so that the printer chosen in the dialog is
         ' written into docToPrint's printer settings.
         frmMain.PrintDialog1.Document = docToPrint
-        result = frmMain.PrintDialog1.ShowDialog()
-        If (result = DialogResult.OK) Then
+        If (frmMain.PrintDialog1.ShowDialog() = DialogResult.OK) Then
             ' The top and bottom margins are set after the dialog closes and before they are read
             ' back below, so rpp always uses 10 (0.1 inch) for each, whatever the dialog held.
             frmMain.PrintDialog1.Document.DefaultPageSettings.Margins.Top = 10
