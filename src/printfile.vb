@@ -51,7 +51,7 @@ Module printfile
             Width = frmMain.PrintDialog1.Document.DefaultPageSettings.PaperSize.Width - LM - RM
             Height = frmMain.PrintDialog1.Document.DefaultPageSettings.PaperSize.Height - TM - BM
             ' Example: paper 1100 high with margins of 10 and 10 gives rpp = 1080.
-            rpp = Int(Height) 'net printable height
+            rpp = Height 'net printable height
             ' The arrays and rpp must both be set before Print(), because the PrintPage handler
             ' reads both.
             Load_P_Data()
