@@ -279,7 +279,7 @@ Partial Public Class frmMain
     Public Function FindPorts(sender As Object) As Boolean
 
         Dim Aport As String
-        Dim rounds As Short
+        Dim portNum As Short
 
         FindPorts = False
         comavail = False
@@ -310,26 +310,26 @@ Partial Public Class frmMain
 
         If comavail Then
             ' Only ports 1 to 50 are listed, even when a higher port was found above.
-            For rounds = 1 To 50
-                If AvComPorts(rounds) <> 0 Then
-                    If AvComPorts(rounds) <> 0 Then
-                        sender.Items.Add("COM " & AvComPorts(rounds))
+            For portNum = 1 To 50
+                If AvComPorts(portNum) <> 0 Then
+                    If AvComPorts(portNum) <> 0 Then
+                        sender.Items.Add("COM " & AvComPorts(portNum))
                     End If
                 End If
-            Next rounds
+            Next portNum
         Else
             ' Probing by number is used only when GetPortNames reported nothing usable.
-            For rounds = 1 To 50
-                If IsComPortAvailable(rounds) Then
+            For portNum = 1 To 50
+                If IsComPortAvailable(portNum) Then
 
-                    AvComPorts(rounds) = rounds
+                    AvComPorts(portNum) = portNum
                     ' The "COM n" format must match the text OpenINI assigns, or the saved port
                     ' will not select an item.
-                    sender.Items.Add("COM " & AvComPorts(rounds))
+                    sender.Items.Add("COM " & AvComPorts(portNum))
                     comavail = True
                     FindPorts = True
                 End If
-            Next rounds
+            Next portNum
         End If
 
         ' A placeholder item is selected so the combo box is never empty.
