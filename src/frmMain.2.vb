@@ -143,8 +143,8 @@ Partial Public Class frmMain
                 Next currbuffer
                 ' A saved file holds the common power words (652-655) high byte first; turn them
                 ' back as a restore does.
-                inBuf(&H28C) = outBuf(&H28D) : inBuf(&H28D) = outBuf(&H28C)
-                inBuf(&H28E) = outBuf(&H28F) : inBuf(&H28F) = outBuf(&H28E)
+                inBuf(Ram_COMNLOPWR) = outBuf(&H28D) : inBuf(&H28D) = outBuf(Ram_COMNLOPWR)
+                inBuf(Ram_COMNHIPWR) = outBuf(&H28F) : inBuf(&H28F) = outBuf(Ram_COMNHIPWR)
                 ' Create the structures from the raw data
                 InBuftoRadioData(RadioData, inBuf)
                 ' This must follow InBuftoRadioData, because the form fields are filled from
