@@ -157,9 +157,9 @@ Partial Public Class frmMain
     
     Private Function ReadRadio() As Boolean
 
-        Dim temp As String
-        Dim fwrev As Single
-        Dim model As Byte
+        Dim readName As String
+        Dim readfwrev As Single
+        Dim readRadioType As Byte
 
         ReadRadio = False
         Reading = True
@@ -185,7 +185,7 @@ Partial Public Class frmMain
         gbStatus.Visible = True
         gbStatus.Refresh()
 
-        temp = ""
+        readName = ""
 
         ' With CTS low, the radio is reset before any command is sent. If the reset fails, the
         ' read ends and returns False.
@@ -206,7 +206,7 @@ Partial Public Class frmMain
         lblProg.Text = "Reading Radio"
         Me.Refresh()
 
-        If ListenForModel(model, temp, fwrev, MemMapId) = False Then
+        If ListenForModel(readRadioType, readName, readfwrev, MemMapId) = False Then
             Beep()
             ' msgtext, when set, replaces the default not-detected message.
             If msgtext = "" Then
@@ -251,9 +251,9 @@ Partial Public Class frmMain
     End Sub
     Private Function ReadRadio_All() As Boolean
 
-        Dim temp As String
+        Dim readName As String
         Dim readfwrev As Single
-        Dim model As Byte
+        Dim readRadioType As Byte
 
         ReadRadio_All = False
         Reading = True
@@ -278,7 +278,7 @@ Partial Public Class frmMain
         gbStatus.Visible = True
         gbStatus.Refresh()
 
-        temp = ""
+        readName = ""
 
         If SerialPort1.CtsHolding = False Then
             'assume radio not talking - reset it
@@ -297,7 +297,7 @@ Partial Public Class frmMain
         lblProg.Text = "Reading Radio"
         Me.Refresh()
 
-        If ListenForModel(model, temp, readfwrev, MemMapId) = False Then
+        If ListenForModel(readRadioType, readName, readfwrev, MemMapId) = False Then
             Beep()
             If msgtext = "" Then
                 MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
@@ -401,7 +401,7 @@ Partial Public Class frmMain
 
     End Sub
     Public Function UpgradeFirmwareMCF51QE128() As Boolean
-        Static OpenFileDialog1 As New OpenFileDialog
+        Static fwOpenFileDialog As New OpenFileDialog
         Dim ErrReply As Integer
         Dim Erase_cmd_noechoBack, ftxtlen As Integer
         ' At most 16384 lines are held. Reading stops at the first blank line or when the array is
@@ -421,13 +421,13 @@ startover:
         Do
             UpgradeFirmwareMCF51QE128 = True
             fcount = 0
-            OpenFileDialog1.Filter = "Radio Data Files (*.S19)|*.S19"
-            OpenFileDialog1.FilterIndex = 1
-            OpenFileDialog1.InitialDirectory = Application.StartupPath
-            If OpenFileDialog1.ShowDialog = DialogResult.OK Then
+            fwOpenFileDialog.Filter = "Radio Data Files (*.S19)|*.S19"
+            fwOpenFileDialog.FilterIndex = 1
+            fwOpenFileDialog.InitialDirectory = Application.StartupPath
+            If fwOpenFileDialog.ShowDialog = DialogResult.OK Then
 
-                OpenFileDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
-                FileName = OpenFileDialog1.FileName
+                fwOpenFileDialog.InitialDirectory = System.IO.Path.GetDirectoryName(fwOpenFileDialog.FileName)
+                FileName = fwOpenFileDialog.FileName
 
                 readfile = My.Computer.FileSystem.OpenTextFileReader(FileName)
                 fRADIOver = readfile.ReadLine
@@ -644,7 +644,7 @@ resend:
     Sub Save_ALL()
         Dim i As Integer
         Dim writefile As System.IO.StreamWriter
-        Dim FileName As String
+        Dim dumpFileName As String
         Dim strindex As Integer
         Dim dirData As System.IO.DirectoryInfo
 
@@ -664,21 +664,21 @@ resend:
 
         ' DateString uses the form MM-dd-yyyy. If a file with this name exists, _1, _2 and so on
         ' are tried until a free name is found.
-        FileName = MyDocumentsPath & "\" & RadioData.ReadOnlys.SERIALN & "_" & DateString
+        dumpFileName = MyDocumentsPath & "\" & RadioData.ReadOnlys.SERIALN & "_" & DateString
 
-        If System.IO.File.Exists(FileName & ".txt") = False Then
+        If System.IO.File.Exists(dumpFileName & ".txt") = False Then
 
         Else
             strindex = 0
             Do
                 strindex += 1
-            Loop While System.IO.File.Exists(FileName & "_" & strindex.ToString & ".txt")
-            FileName = FileName & "_" & strindex.ToString
+            Loop While System.IO.File.Exists(dumpFileName & "_" & strindex.ToString & ".txt")
+            dumpFileName = dumpFileName & "_" & strindex.ToString
 
         End If
 
-        FileName = FileName & ".txt"
-        writefile = My.Computer.FileSystem.OpenTextFileWriter(FileName, False)
+        dumpFileName = dumpFileName & ".txt"
+        writefile = My.Computer.FileSystem.OpenTextFileWriter(dumpFileName, False)
         writefile.WriteLine(Mid$(lblModel.Text, 8, 9))
 
 
