@@ -410,11 +410,9 @@ Partial Public Class frmMain
         Dim ftype As String
         Dim fcount, fprogress As Integer
         Dim fsize As Single
-        Dim fsendtxt As String
         Dim fbaud As Integer
         Dim fpass As Boolean
         Dim readfile As System.IO.StreamReader
-        Dim fRADIOver As String
 
 
 startover:
@@ -430,10 +428,9 @@ startover:
                 FileName = fwOpenFileDialog.FileName
 
                 readfile = My.Computer.FileSystem.OpenTextFileReader(FileName)
-                fRADIOver = readfile.ReadLine
                 ' The first line must match this text exactly. The second line is read into ftype
                 ' only to skip it, because ftype is overwritten per record below.
-                If fRADIOver = "RADIOTYPE=DTXM-460" Then
+                If readfile.ReadLine = "RADIOTYPE=DTXM-460" Then
                     ftype = readfile.ReadLine
                     ftxtlen = 0
                     Do
@@ -500,8 +497,7 @@ resend:
                 ' ftxtlen is reused here as the character index, so the line count read above is
                 ' no longer held. The loop below stops at the first empty entry instead.
                 For ftxtlen = 1 To Len(ftxt(fcount))
-                    fsendtxt = Mid$(ftxt(fcount), ftxtlen, 1)
-                    SendChar(fsendtxt, 0)
+                    SendChar(Mid$(ftxt(fcount), ftxtlen, 1), 0)
                 Next ftxtlen
 
                 If fcount = 1 Then
