@@ -467,10 +467,10 @@ startover:
 
             'check for boot mode
             'jump to boot loader
-            SendCmd("*06" & vbCr, 9, 2, 1)
+            SendCmd(cmd_Rd_Firm, 9, 2, 1)
 
             'if not in boot loader or comm problem on read, prompt user and exit
-            If SendCmd("*77", 0, 1, 1) = False Then
+            If SendCmd(cmd_Bootloader, 0, 1, 1) = False Then
                 MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
                 gbStatus.Visible = False
                 Me.Cursor = Cursors.Default
@@ -740,7 +740,7 @@ resend:
                 tcAlignIndex = 1
                             
             ElseIf tcAlign.SelectedIndex = 2 Then
-                SendCmd("*96" & vbCr, 4, 2, 1)
+                SendCmd(cmd_Radio_Status, 4, 2, 1)
                 Me.Cursor = Cursors.Default
                 Dim rx_frequency_index As Byte
                 ' Only the low two bits are kept, so the channel index is always 0 to 3. A value
