@@ -411,11 +411,11 @@ Partial Public Class frmMain
 
         LoadBalTable()
 
-        hsABALL.Value = CInt(currAlignmentData.ABALL)
+        hsABALL.Value = currAlignmentData.ABALL
         rtbABALL.Text = CStr(currAlignmentData.ABALL)
         rtbABALL.SelectionAlignment = HorizontalAlignment.Center
 
-        hsABALH.Value = CInt(currAlignmentData.ABALH)
+        hsABALH.Value = currAlignmentData.ABALH
         rtbABALH.Text = CStr(currAlignmentData.ABALH)
         rtbABALH.SelectionAlignment = HorizontalAlignment.Center
 
