@@ -318,24 +318,24 @@ Partial Public Class frmMain
         ' filled.
         On Error Resume Next
 
-        Dim i As Byte
-        i = currAlignmentData.AuxInGNArray(0, 0)
-        hsTXGN.Value = i
+        Dim gain As Byte
+        gain = currAlignmentData.AuxInGNArray(0, 0)
+        hsTXGN.Value = gain
 
-        If i <> 0 Then
+        If gain <> 0 Then
             ' Format with "###" gives an empty string for zero, hence the explicit "0".
-            rtbTXGN.Text = Format(i, "###")
+            rtbTXGN.Text = Format(gain, "###")
         Else
             rtbTXGN.Text = ("0")
         End If
         lblTXGN2.Text = rtbTXGN.Text
         rtbTXGN.SelectionAlignment = HorizontalAlignment.Center
 
-        i = currAlignmentData.AuxOutGNArray(0, 0)
-        hsRXGN.Value = i
+        gain = currAlignmentData.AuxOutGNArray(0, 0)
+        hsRXGN.Value = gain
 
-        If i <> 0 Then
-            rtbRXGN.Text = Format(i, "###")
+        If gain <> 0 Then
+            rtbRXGN.Text = Format(gain, "###")
         Else
             rtbRXGN.Text = ("0")
         End If
@@ -688,15 +688,15 @@ Partial Public Class frmMain
 
     Public Sub LoadDevTable()
 
-        Dim i As Integer
+        Dim devVal As Integer
 
         ' Load Deviation Values
         If (FreqCh(0, 0) <> 0) Then
             ' This is reached only when channel 1's first frequency byte is non-zero, and column 1
             ' of DEVIATION holds the value.
-            i = currAlignmentData.DEVIATION(0, 1)
-            lblDevCh1.Text = CStr(i)
-            rtbDevCh1.Text = CStr(i)
+            devVal = currAlignmentData.DEVIATION(0, 1)
+            lblDevCh1.Text = CStr(devVal)
+            rtbDevCh1.Text = CStr(devVal)
             rtbDevCh1.SelectionAlignment = HorizontalAlignment.Center
             rtbDevCh1.Enabled = True
         Else
@@ -708,9 +708,9 @@ Partial Public Class frmMain
 
         If (FreqCh(1, 0) <> 0) Then
             ' Same rule for channel 2: a zero first frequency byte shows 0 and locks the box.
-            i = currAlignmentData.DEVIATION(1, 1)
-            lblDevCh2.Text = CStr(i)
-            rtbDevCh2.Text = CStr(i)
+            devVal = currAlignmentData.DEVIATION(1, 1)
+            lblDevCh2.Text = CStr(devVal)
+            rtbDevCh2.Text = CStr(devVal)
             rtbDevCh2.SelectionAlignment = HorizontalAlignment.Center
             rtbDevCh2.Enabled = True
         Else
