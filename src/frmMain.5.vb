@@ -8,15 +8,15 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub LoadLowPowerTable()
 
-        Dim templtvar As String ' temporary low power level variable 
+        Dim lowPwrText As String ' temporary low power level variable 
         ' A channel whose TX frequency in FreqCh is zero shows 0 instead of its stored level, so
         ' Load_Frequency_Data must fill FreqCh first.
         If FreqCh(0, 0) <> 0 Then
             ' The two bytes are joined into one hex string, with element 0 supplying the leading
             ' digits, and the result is divided by 100. A value of 1250 shows as 12.5.
-            templtvar = hex2num(formattedHex(currAlignmentData.PWRL(0, 0), 2) & formattedHex(currAlignmentData.PWRL(0, 1), 2))
-            lblPWRLCh1.Text = CDbl(templtvar) / 100
-            rtbPWRLCh1.Text = CDbl(templtvar) / 100
+            lowPwrText = hex2num(formattedHex(currAlignmentData.PWRL(0, 0), 2) & formattedHex(currAlignmentData.PWRL(0, 1), 2))
+            lblPWRLCh1.Text = CDbl(lowPwrText) / 100
+            rtbPWRLCh1.Text = CDbl(lowPwrText) / 100
             rtbPWRLCh1.SelectionAlignment = HorizontalAlignment.Center
         Else
             lblPWRLCh1.Text = 0
@@ -25,9 +25,9 @@ Partial Public Class frmMain
         End If
 
         If FreqCh(1, 0) <> 0 Then
-            templtvar = hex2num(formattedHex(currAlignmentData.PWRL(1, 0), 2) & formattedHex(currAlignmentData.PWRL(1, 1), 2))
-            lblPWRLCh2.Text = CDbl(templtvar) / 100
-            rtbPWRLCh2.Text = CDbl(templtvar) / 100
+            lowPwrText = hex2num(formattedHex(currAlignmentData.PWRL(1, 0), 2) & formattedHex(currAlignmentData.PWRL(1, 1), 2))
+            lblPWRLCh2.Text = CDbl(lowPwrText) / 100
+            rtbPWRLCh2.Text = CDbl(lowPwrText) / 100
             rtbPWRLCh2.SelectionAlignment = HorizontalAlignment.Center
         Else
             lblPWRLCh2.Text = 0
@@ -44,12 +44,12 @@ Partial Public Class frmMain
     ''' </summary>
     Public Sub LoadHiPowerTable()
 
-        Dim templtvar As String ' temporary high power level variable 
+        Dim hiPwrText As String ' temporary high power level variable 
 
         If FreqCh(0, 0) <> 0 Then
-            templtvar = hex2num(formattedHex(currAlignmentData.PWRH(0, 0), 2) & formattedHex(currAlignmentData.PWRH(0, 1), 2))
-            lblPWRHCh1.Text = CDbl(templtvar) / 100
-            rtbPWRHCh1.Text = CDbl(templtvar) / 100
+            hiPwrText = hex2num(formattedHex(currAlignmentData.PWRH(0, 0), 2) & formattedHex(currAlignmentData.PWRH(0, 1), 2))
+            lblPWRHCh1.Text = CDbl(hiPwrText) / 100
+            rtbPWRHCh1.Text = CDbl(hiPwrText) / 100
             rtbPWRHCh1.SelectionAlignment = HorizontalAlignment.Center
             rtbPWRHCh1.Enabled = True
         Else
@@ -59,9 +59,9 @@ Partial Public Class frmMain
             rtbPWRHCh1.Enabled = False
         End If
         If FreqCh(1, 0) <> 0 Then
-            templtvar = hex2num(formattedHex(currAlignmentData.PWRH(1, 0), 2) & formattedHex(currAlignmentData.PWRH(1, 1), 2))
-            lblPWRHCh2.Text = CDbl(templtvar) / 100
-            rtbPWRHCh2.Text = CDbl(templtvar) / 100
+            hiPwrText = hex2num(formattedHex(currAlignmentData.PWRH(1, 0), 2) & formattedHex(currAlignmentData.PWRH(1, 1), 2))
+            lblPWRHCh2.Text = CDbl(hiPwrText) / 100
+            rtbPWRHCh2.Text = CDbl(hiPwrText) / 100
             rtbPWRHCh2.SelectionAlignment = HorizontalAlignment.Center
             rtbPWRHCh2.Enabled = True
         Else
@@ -78,9 +78,9 @@ Partial Public Class frmMain
         ' With On Error Resume Next, a failing conversion is skipped and loading continues with
         ' the following statements. For example, CLng fails on a non-digit byte.
         On Error Resume Next
-        Dim tempstr, tempFreqlowlim As String
+        Dim tempstr, edgeFreqText As String
         Dim Freq As Long
-        Dim FreqCh1, FreqCh2 As String
+        Dim RXFreqText, TXFreqText As String
 
         Dim FreqFormat As String
 
@@ -99,59 +99,58 @@ Partial Public Class frmMain
             ' to 17 the RX frequency. 48 is the character "0", so a frequency whose first three
             ' digits are all "0" is shown as dashes and its FreqCh is zero.
             If RadioData.ChanStruct(ch, 0) = 48 And RadioData.ChanStruct(ch, 1) = 48 And RadioData.ChanStruct(ch, 2) = 48 Then
-                FreqCh2 = "---.------"
+                TXFreqText = "---.------"
                 FreqCh(ch, 0) = 0
             Else
                 ' The nine digits split as three before the decimal point and six after, so
-                ' "451025000" shows as 451.025000. FreqCh2 carries the TX text and FreqCh1 the RX
-                ' text.
+                ' "451025000" shows as 451.025000.
                 tempstr = Chr(RadioData.ChanStruct(ch, 0)) & Chr(RadioData.ChanStruct(ch, 1)) & Chr(RadioData.ChanStruct(ch, 2)) & Chr(RadioData.ChanStruct(ch, 3)) & Chr(RadioData.ChanStruct(ch, 4)) & Chr(RadioData.ChanStruct(ch, 5)) & Chr(RadioData.ChanStruct(ch, 6)) & Chr(RadioData.ChanStruct(ch, 7)) & Chr(RadioData.ChanStruct(ch, 8))
                 ' FreqCh keeps the nine digits as one whole number. The power tables and
                 ' UpdateRNET treat a FreqCh(ch, 0) of zero as an unused channel.
                 FreqCh(ch, 0) = CLng(tempstr)
-                FreqCh2 = Format(Val(Mid(tempstr, 1, 3) & "." & Mid(tempstr, 4)), FreqFormat)
+                TXFreqText = Format(Val(Mid(tempstr, 1, 3) & "." & Mid(tempstr, 4)), FreqFormat)
             End If 'If chanstruct = zero
 
             If RadioData.ChanStruct(ch, 9) = 48 And RadioData.ChanStruct(ch, 10) = 48 And RadioData.ChanStruct(ch, 11) = 48 Then
-                FreqCh1 = "---.------"
+                RXFreqText = "---.------"
                 FreqCh(ch, 1) = 0
             Else
                 tempstr = Chr(RadioData.ChanStruct(ch, 9)) & Chr(RadioData.ChanStruct(ch, 10)) & Chr(RadioData.ChanStruct(ch, 11)) & Chr(RadioData.ChanStruct(ch, 12)) & Chr(RadioData.ChanStruct(ch, 13)) & Chr(RadioData.ChanStruct(ch, 14)) & Chr(RadioData.ChanStruct(ch, 15)) & Chr(RadioData.ChanStruct(ch, 16)) & Chr(RadioData.ChanStruct(ch, 17))
                 FreqCh(ch, 1) = CLng(tempstr)
 
-                FreqCh1 = Format(Val(Mid(tempstr, 1, 3) & "." & Mid(tempstr, 4)), FreqFormat)
+                RXFreqText = Format(Val(Mid(tempstr, 1, 3) & "." & Mid(tempstr, 4)), FreqFormat)
             End If 'if chanstructlsb =zero
 
             Select Case ch
                 Case 0
-                    rtbTXFreq_1.Text = FreqCh2
-                    rtbRXFreq_1.Text = FreqCh1
+                    rtbTXFreq_1.Text = TXFreqText
+                    rtbRXFreq_1.Text = RXFreqText
                     rtbTXFreq_1.SelectionAlignment = HorizontalAlignment.Center
                     rtbRXFreq_1.SelectionAlignment = HorizontalAlignment.Center
-                    lblTXFreq_1.Text = FreqCh2
-                    lblRXFreq_1.Text = FreqCh1
+                    lblTXFreq_1.Text = TXFreqText
+                    lblRXFreq_1.Text = RXFreqText
 
                 Case 1
-                    rtbTXFreq_2.Text = FreqCh2
-                    rtbRXFreq_2.Text = FreqCh1
+                    rtbTXFreq_2.Text = TXFreqText
+                    rtbRXFreq_2.Text = RXFreqText
                     rtbTXFreq_2.SelectionAlignment = HorizontalAlignment.Center
                     rtbRXFreq_2.SelectionAlignment = HorizontalAlignment.Center
-                    lblTXFreq_2.Text = FreqCh2
-                    lblRXFreq_2.Text = FreqCh1
+                    lblTXFreq_2.Text = TXFreqText
+                    lblRXFreq_2.Text = RXFreqText
             End Select
 
-            cmbSelectChan.Items.Add("Channel " & CStr(ch + 1) & "    TX:   " & FreqCh2 & " MHz,    RX:  " & FreqCh1 & " MHz")
+            cmbSelectChan.Items.Add("Channel " & CStr(ch + 1) & "    TX:   " & TXFreqText & " MHz,    RX:  " & RXFreqText & " MHz")
 
         Next
         cmbSelectChan.Items.Add("Channel Controlled by Hardware")
 
         'Obtain alignment edge frequencies
         'Low edge frequency: 
-        tempFreqlowlim = RadioData.ReadOnlys.RADFRQL 'Read in kHz
+        edgeFreqText = RadioData.ReadOnlys.RADFRQL 'Read in kHz
 
         ' Freq is the edge scaled by 100000 plus 75. For 450 it is 45000075, which leaves a
         ' remainder of 75 against both 625 and 500.
-        Freq = Val(tempFreqlowlim) * 1000 * 100 + 75
+        Freq = Val(edgeFreqText) * 1000 * 100 + 75
 
         Dim div1, div2, mod1, mod2 As Long
 
@@ -162,23 +161,23 @@ Partial Public Class frmMain
         mod1 = Freq - div1 * 625
         mod2 = Freq - div2 * 500
 
-        ' freqlowlim is a Long, so each assignment rounds to a whole number. The first rounds the
+        ' edgeFreq is a Long, so each assignment rounds to a whole number. The first rounds the
         ' step count and the second rounds the value scaled back by 1000, so the edge always shows
         ' as a whole number followed by .00000. The same variable is reused for the upper edge.
-        Dim freqlowlim As Long
+        Dim edgeFreq As Long
         If mod1 < mod2 Then
-            freqlowlim = (Val(tempFreqlowlim) * 1000) / 6.25
-            freqlowlim = freqlowlim * 6.25 / 1000
+            edgeFreq = (Val(edgeFreqText) * 1000) / 6.25
+            edgeFreq = edgeFreq * 6.25 / 1000
         Else
-            freqlowlim = (Val(tempFreqlowlim) * 1000) / 5
-            freqlowlim = freqlowlim * 5 / 1000
+            edgeFreq = (Val(edgeFreqText) * 1000) / 5
+            edgeFreq = edgeFreq * 5 / 1000
         End If
 
-        cmbSelectChan.Items.Add("Lower Edge Alignment Frequency " & Format(freqlowlim, "###.00000") & " MHz")
+        cmbSelectChan.Items.Add("Lower Edge Alignment Frequency " & Format(edgeFreq, "###.00000") & " MHz")
 
-        tempFreqlowlim = RadioData.ReadOnlys.RADFRQH
+        edgeFreqText = RadioData.ReadOnlys.RADFRQH
         ' Same step choice as the lower edge, applied to RADFRQH.
-        Freq = Val(tempFreqlowlim) * 1000 * 100 + 75
+        Freq = Val(edgeFreqText) * 1000 * 100 + 75
 
         div1 = Freq \ 625
         div2 = Freq \ 500
@@ -186,14 +185,14 @@ Partial Public Class frmMain
         mod2 = Freq - div2 * 500
 
         If mod1 < mod2 Then
-            freqlowlim = (Val(tempFreqlowlim) * 1000) / 6.25
-            freqlowlim = freqlowlim * 6.25 / 1000
+            edgeFreq = (Val(edgeFreqText) * 1000) / 6.25
+            edgeFreq = edgeFreq * 6.25 / 1000
         Else
-            freqlowlim = (Val(tempFreqlowlim) * 1000) / 5
-            freqlowlim = freqlowlim * 5 / 1000
+            edgeFreq = (Val(edgeFreqText) * 1000) / 5
+            edgeFreq = edgeFreq * 5 / 1000
         End If
 
-        cmbSelectChan.Items.Add("Upper Edge Alignment Frequency " & Format(freqlowlim, "###.00000") & " MHz")
+        cmbSelectChan.Items.Add("Upper Edge Alignment Frequency " & Format(edgeFreq, "###.00000") & " MHz")
 
         ' The limits are divided by 1000000 for the MHz label, so 450000000 shows as 450.
         lblFreqRange.Text = CStr(RadioData.ReadOnlys.FREQLOWLIM / 1000000) & " - " & CStr(RadioData.ReadOnlys.FREQHILIM / 1000000) & " MHz"
