@@ -119,9 +119,9 @@ Partial Public Class frmMain
         Dim CharCode As String
         ' Static, so one value is shared by every box that routes keys through here.
         Static dPos As Integer
-        Dim Out As String
-        Dim Warnform2 As String
-        Dim Warnform As String
+        Dim FreqStr As String
+        Dim OutOfBandAnswer As String
+        Dim KeepCustAnswer As String
         Dim ValFreq As Double
         Dim FREQREM1 As Long
         Dim FREQREM2 As Long
@@ -136,43 +136,43 @@ Partial Public Class frmMain
             Case cr  ' The user clicks carriage return
                 e.KeyChar = ""
                 sender.MaxLength = MyLength
-                Out = ""
+                FreqStr = ""
                 For j = 1 To Len(sender.Text)
                     CharCode = Mid(sender.Text, j, 1)
                     ' Dashes from the empty-channel display count as zeros.
                     If CharCode = "-" Then
-                        Out = Out & "0"
+                        FreqStr = FreqStr & "0"
                     ElseIf IsNumeric(CharCode) = True Then
-                        Out = Out & CharCode
+                        FreqStr = FreqStr & CharCode
                     End If
                 Next
-                If Out = "" Then
-                    Out = "0"
+                If FreqStr = "" Then
+                    FreqStr = "0"
                 Else
                     ' Digits are right-padded to nine, so the text is read as MHz with three
                     ' integer digits. Example: "150.5" gives 150500000, which becomes 150.5 below.
-                    While Len(Out) < 9
-                        Out = Out + "0"
+                    While Len(FreqStr) < 9
+                        FreqStr = FreqStr + "0"
                     End While
                 End If
-                Out = CDbl(Out) / 1000000.0
+                FreqStr = CDbl(FreqStr) / 1000000.0
                 ' 1 is the MsgBox OK result and stands when no warning is shown. Cancel returns 2,
                 ' which falls through to restoring OldValue.
-                Warnform2 = 1
-                ' The limits are held in Hz and Out is in MHz, hence the division. Zero skips the
+                OutOfBandAnswer = 1
+                ' The limits are held in Hz and FreqStr is in MHz, hence the division. Zero skips the
                 ' warning and takes the empty-channel path below.
-                If ((Val(Out) < RadioData.ReadOnlys.FREQLOWLIM / 1000000 Or Val(Out) > RadioData.ReadOnlys.FREQHILIM / 1000000) And Not (Val(Out) = 0)) Then
+                If ((Val(FreqStr) < RadioData.ReadOnlys.FREQLOWLIM / 1000000 Or Val(FreqStr) > RadioData.ReadOnlys.FREQHILIM / 1000000) And Not (Val(FreqStr) = 0)) Then
                     Warnformtxt = "Warning! The frequency is out of band. Using out of band frequencies may reduce" & CStr(Chr(13)) _
                     & "the radio's performance or render it inoperative on that channel. Select ""OK"" to " & CStr(Chr(13)) & "use the entered frequency, or ""Cancel""."
-                    Warnform2 = MsgBox(Warnformtxt, MsgBoxStyle.OkCancel, "Warning!")
+                    OutOfBandAnswer = MsgBox(Warnformtxt, MsgBoxStyle.OkCancel, "Warning!")
                 End If
-                If CDbl(Warnform2) = 1 And Val(Out) > 0 Then
+                If CDbl(OutOfBandAnswer) = 1 And Val(FreqStr) > 0 Then
                     ' Picks the step whose grid sits closest below the entered value plus 75 Hz,
                     ' and a tie goes to 3.125 kHz. Example: 150.0025 MHz gives 150002575 Hz, with
                     ' remainder 2575 for 3125 and 75 for 2500, so the 2.5 kHz step is used and the
                     ' text becomes 150.002500.
                     If VHFmodel = True Then
-                        ValFreq = (Val(Out) * 1000000) + 75
+                        ValFreq = (Val(FreqStr) * 1000000) + 75
                         FREQRES1 = CLng(ValFreq) \ CLng(3125.0)
                         FREQRES2 = CLng(ValFreq) \ CLng(2500.0)
                         FREQREM1 = CLng(ValFreq - (FREQRES1 * 3125))
@@ -180,22 +180,22 @@ Partial Public Class frmMain
                         If FREQREM1 <= FREQREM2 Then
                             ' Rounds to the nearest 3.125 kHz multiple. Math.Round sends an exact
                             ' half to the even multiple.
-                            sender.Text = Format(Math.Round(0.003125 * Math.Round(CDbl(Out) / 0.003125, 0), 6), "###.000000")
+                            sender.Text = Format(Math.Round(0.003125 * Math.Round(CDbl(FreqStr) / 0.003125, 0), 6), "###.000000")
                         Else
-                            sender.Text = Format(Math.Round(0.0025 * Math.Round(CDbl(Out) / 0.0025, 0), 5), "###.000000")
+                            sender.Text = Format(Math.Round(0.0025 * Math.Round(CDbl(FreqStr) / 0.0025, 0), 5), "###.000000")
                         End If
                     Else
                         ' Here the remainders are taken on 625 Hz and 500 Hz grids, then the value
                         ' is rounded to 6.25 kHz or 5 kHz steps. A tie picks 6.25 kHz.
-                        ValFreq = (Val(Out) * 1000000) + 75
+                        ValFreq = (Val(FreqStr) * 1000000) + 75
                         FREQRES1 = CLng(ValFreq) \ CLng(625.0)
                         FREQRES2 = CLng(ValFreq) \ CLng(500.0)
                         FREQREM1 = CLng(ValFreq - (FREQRES1 * 625))
                         FREQREM2 = CLng(ValFreq - (FREQRES2 * 500))
                         If FREQREM1 <= FREQREM2 Then
-                            sender.Text = Format(Math.Round(0.00625 * Math.Round(CDbl(Out) / 0.00625, 0), 5), "###.000000")    'Step values 0.00625
+                            sender.Text = Format(Math.Round(0.00625 * Math.Round(CDbl(FreqStr) / 0.00625, 0), 5), "###.000000")    'Step values 0.00625
                         Else
-                            sender.Text = Format(Math.Round(0.005 * Math.Round(CDbl(Out) / 0.005, 0), 5), "###.000000")          'Step values 0.005
+                            sender.Text = Format(Math.Round(0.005 * Math.Round(CDbl(FreqStr) / 0.005, 0), 5), "###.000000")          'Step values 0.005
                         End If
                     End If
                     sender.SelectionAlignment = HorizontalAlignment.Center
@@ -221,12 +221,12 @@ Partial Public Class frmMain
                                 ElseIf Not (currAlignmentData.CustMODBAL(ChanIndex - 1) And &H80) = &H80 And (currAlignmentData.CustDEV(ChanIndex - 1) And &H80) = &H80 Then
                                     Warnformtxt = "Warning! This channel has customized Deviation data! " & CStr(Chr(13)) & "Do you wish to keep this data?"
                                 End If
-                                Warnform = MsgBox(Warnformtxt, MsgBoxStyle.YesNo, "Warning!")
+                                KeepCustAnswer = MsgBox(Warnformtxt, MsgBoxStyle.YesNo, "Warning!")
                                 Refresh()
                                 ' 6 is the MsgBox Yes result. Yes writes the kept custom values
                                 ' back, and a value without the custom flag is reread from the
                                 ' radio instead.
-                                If CDbl(Warnform) = 6 Then
+                                If CDbl(KeepCustAnswer) = 6 Then
                                     If (currAlignmentData.CustDEV(ChanIndex - 1) And &H80) = &H80 Then
                                         ' Each channel has an 80-byte block starting at 136, with
                                         ' deviation at offset 54 and balance at 52. Example:
@@ -276,7 +276,7 @@ Partial Public Class frmMain
                         UpdateChanCmbo()
                         Exit Select
                     End If
-                ElseIf Val(Out) = 0 Then
+                ElseIf Val(FreqStr) = 0 Then
                     ' Zero is written to the radio, then shown as dashes. Those dashes read back
                     ' as zeros on the next Enter.
                     sender.Text = "000.000000"
