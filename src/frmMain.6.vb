@@ -11,13 +11,13 @@ Partial Public Class frmMain
         gbRalredorProt.Visible = False
         gbProtocol2.Visible = False
         Select Case RadioData.ModemPrefs.Protocol
-            Case 0 : rbLowLatPro.Checked = True
-            Case 1 : rbStrProt.Checked = True
-            Case 2 : rbBER.Checked = True
-            Case 3 : rbRalredorProt.Checked = True : gbRalredorProt.Visible = True : gbProtocol2.Visible = True
-            Case 4 : rbTestPinModePacket.Checked = True
-            Case 5 : rbSQUARE_GEN.Checked = True
-            Case 6 : rbTXCarrierMode.Checked = True
+            Case ModeProtocols.MODE_LOWLATPRO : rbLowLatPro.Checked = True
+            Case ModeProtocols.MODE_VSP : rbStrProt.Checked = True
+            Case ModeProtocols.MODE_BER : rbBER.Checked = True
+            Case ModeProtocols.MODE_RALREDOR_2_00 : rbRalredorProt.Checked = True : gbRalredorProt.Visible = True : gbProtocol2.Visible = True
+            Case ModeProtocols.MODE_TX_PACKET_GEN : rbTestPinModePacket.Checked = True
+            Case ModeProtocols.MODE_SQUARE_GEN : rbSQUARE_GEN.Checked = True
+            Case ModeProtocols.MODE_TX_CARRIER : rbTXCarrierMode.Checked = True
         End Select
 
         lbl_n_Sym_FSW.Text = RadioData.ModemPrefs.NumSymbolsInFSW
@@ -210,7 +210,7 @@ Partial Public Class frmMain
                         OldValue = sender.Text
                         ' Only TxOrRx = -1 reconciles balance and deviation data and reloads the
                         ' tables.
-                        If TxOrRx = -1 Then
+                        If TxOrRx = TX Then
                             ' Bit &H80 of CustMODBAL and CustDEV marks customized data. ChanIndex
                             ' is 1-based and the arrays are 0-based, so ChanIndex must be at least
                             ' 1.
@@ -231,9 +231,9 @@ Partial Public Class frmMain
                                         ' Each channel has an 80-byte block starting at 136, with
                                         ' deviation at offset 54 and balance at 52. Example:
                                         ' ChanIndex 3 gives 2*80+136+54 = 350.
-                                        If Not SendCmd20(formattedHexInt(((ChanIndex - 1) * 80) + 136 + 54, 4), formattedString(CStr(currAlignmentData.DEVIATION(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
+                                        If Not SendCmd20(formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4), formattedString(CStr(currAlignmentData.DEVIATION(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
                                     Else
-                                        If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 54, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                        If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                         ' The reply in Echo carries the flag byte in characters
                                         ' 3-4 and the value byte in 5-6.
                                         currAlignmentData.DEVIATION(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
@@ -242,28 +242,28 @@ Partial Public Class frmMain
                                     ' As for deviation, only bit &H80 marks custom balance. After
                                     ' the write the flag is set to exactly &H80.
                                     If (currAlignmentData.CustMODBAL(ChanIndex - 1) And &H80) = &H80 Then
-                                        If Not SendCmd19(formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4), formattedString(CStr(currAlignmentData.MODBAL(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
+                                        If Not SendCmd19(formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4), formattedString(CStr(currAlignmentData.MODBAL(ChanIndex - 1, 1)), 4), ChanIndex - 1) Then GoTo FreqSettingError
                                         currAlignmentData.CustMODBAL(ChanIndex - 1) = &H80
                                     Else
-                                        If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                        If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                         currAlignmentData.MODBAL(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                         currAlignmentData.CustMODBAL(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
                                     End If
                                 Else
                                     ' On No, both values are reread so the in-memory copy matches
                                     ' what the radio now holds.
-                                    If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                    If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                     currAlignmentData.MODBAL(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                     currAlignmentData.CustMODBAL(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
-                                    If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 54, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                    If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                     currAlignmentData.DEVIATION(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                     currAlignmentData.CustDEV(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
                                 End If
                             Else
-                                If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 52, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_ModBalOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                 currAlignmentData.MODBAL(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                 currAlignmentData.CustMODBAL(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
-                                If Not SendCmd("*05" & formattedHexInt(((ChanIndex - 1) * 80) + 136 + 54, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
+                                If Not SendCmd(cmd_Rd_RAM & formattedHexInt(((ChanIndex - 1) * SZ_CHANNEL_STRUCT) + EEChanStart + EE_DeviationOffset, 4) & cr, 7, 1, 1) Then GoTo FreqSettingError
                                 currAlignmentData.DEVIATION(ChanIndex - 1, 1) = hex2num(Mid(Echo, 5, 2))
                                 currAlignmentData.CustDEV(ChanIndex - 1) = hex2num(Mid(Echo, 3, 2))
                             End If
