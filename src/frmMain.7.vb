@@ -128,7 +128,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub cmbSelectChan_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSelectChan.SelectedIndexChanged
-        Dim myString As String
+        Dim freqHz As String
 
         'Cancel running changes if needed
         If Reading Then
@@ -171,9 +171,9 @@ Partial Public Class frmMain
                     ' temporary frequencies skip it.
                     If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
                     ' RADFRQL is in MHz and the command takes Hz, e.g. "136" becomes "136000000".
-                    myString = CStr(CDbl(RadioData.ReadOnlys.RADFRQL) * 1000000)
-                    SendCmd("*09" & myString & "t" & vbCr, 1, 2, 1)
-                    SendCmd("*09" & myString & "r" & vbCr, 1, 2, 1)
+                    freqHz = CStr(CDbl(RadioData.ReadOnlys.RADFRQL) * 1000000)
+                    SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
+                    SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
                     TempRamChan = 1
                     LastChannel = 3
                     gbAALBE.Enabled = True
@@ -182,9 +182,9 @@ Partial Public Class frmMain
                 Case 4
                     Me.Cursor = Cursors.WaitCursor
                     If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
-                    myString = CStr(CDbl(RadioData.ReadOnlys.RADFRQH) * 1000000)
-                    SendCmd("*09" & myString & "t" & vbCr, 1, 2, 1)
-                    SendCmd("*09" & myString & "r" & vbCr, 1, 2, 1)
+                    freqHz = CStr(CDbl(RadioData.ReadOnlys.RADFRQH) * 1000000)
+                    SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
+                    SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
                     TempRamChan = 2
                     LastChannel = 4
                     gbAALBE.Enabled = False
@@ -200,10 +200,10 @@ Partial Public Class frmMain
                     Else
                         Me.Cursor = Cursors.WaitCursor
                         If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
-                        myString = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.TRansmit))
-                        SendCmd("*09" & myString & "t" & vbCr, 1, 2, 1)
-                        myString = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Recive))
-                        SendCmd("*09" & myString & "r" & vbCr, 1, 2, 1)
+                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.TRansmit))
+                        SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
+                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Recive))
+                        SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
                         TempRamChan = 2 'Temp Ram
                         LastChannel = cmbSelectChan.SelectedIndex
                         gbAALBE.Enabled = False
