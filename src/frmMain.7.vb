@@ -232,8 +232,7 @@ Partial Public Class frmMain
         Dim TempCustModBAL As Byte = CustModBAL
         Dim TempCustDev As Byte = CustDev
         If (CustDev > 0) Or (CustModBAL > 0) Then
-            Dim result As DialogResult = diaIsCustAutoAlign.ShowDialog()
-            If result = Windows.Forms.DialogResult.Cancel Then
+            If diaIsCustAutoAlign.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Check4CustBalDev = False
             End If
         End If
