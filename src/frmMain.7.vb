@@ -155,7 +155,7 @@ Partial Public Class frmMain
                     ' sends nothing.
                     If Not TempRamChan = 0 Then
                         Me.Cursor = Cursors.WaitCursor
-                        SendCmd("*01" & vbCr, 1, 2, 1)
+                        SendCmd(cmd_En_Ram, 1, 2, 1)
                         EdgeAlignDisable()
                         TempRamChan = 0
                         LastChannel = 2
@@ -169,11 +169,11 @@ Partial Public Class frmMain
                     Me.Cursor = Cursors.WaitCursor
                     ' '*21' is sent only when leaving the preset channel. Later changes between
                     ' temporary frequencies skip it.
-                    If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
+                    If TempRamChan = 0 Then SendCmd(cmd_En_Tmp_Ram, 1, 2, 1)
                     ' RADFRQL is in MHz and the command takes Hz, e.g. "136" becomes "136000000".
                     freqHz = CStr(CDbl(RadioData.ReadOnlys.RADFRQL) * 1000000)
-                    SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
-                    SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_Wrt_Freq & freqHz & "t" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_Wrt_Freq & freqHz & "r" & vbCr, 1, 2, 1)
                     TempRamChan = 1
                     LastChannel = 3
                     gbAALBE.Enabled = True
@@ -181,10 +181,10 @@ Partial Public Class frmMain
                     EdgeAlignEnable()
                 Case 4
                     Me.Cursor = Cursors.WaitCursor
-                    If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
+                    If TempRamChan = 0 Then SendCmd(cmd_En_Tmp_Ram, 1, 2, 1)
                     freqHz = CStr(CDbl(RadioData.ReadOnlys.RADFRQH) * 1000000)
-                    SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
-                    SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_Wrt_Freq & freqHz & "t" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_Wrt_Freq & freqHz & "r" & vbCr, 1, 2, 1)
                     TempRamChan = 2
                     LastChannel = 4
                     gbAALBE.Enabled = False
@@ -199,11 +199,11 @@ Partial Public Class frmMain
                         LastChannel = 2
                     Else
                         Me.Cursor = Cursors.WaitCursor
-                        If TempRamChan = 0 Then SendCmd("*21" & vbCr, 1, 2, 1)
+                        If TempRamChan = 0 Then SendCmd(cmd_En_Tmp_Ram, 1, 2, 1)
                         freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.TRansmit))
-                        SendCmd("*09" & freqHz & "t" & vbCr, 1, 2, 1)
+                        SendCmd(cmd_Wrt_Freq & freqHz & "t" & vbCr, 1, 2, 1)
                         freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Recive))
-                        SendCmd("*09" & freqHz & "r" & vbCr, 1, 2, 1)
+                        SendCmd(cmd_Wrt_Freq & freqHz & "r" & vbCr, 1, 2, 1)
                         TempRamChan = 2 'Temp Ram
                         LastChannel = cmbSelectChan.SelectedIndex
                         gbAALBE.Enabled = False
@@ -291,7 +291,7 @@ Partial Public Class frmMain
                         ' Power tuning needs the temporary channel. TempRamChan is set so the
                         ' restore is not sent twice.
                         If TempRamChan = 0 Then
-                            SendCmd("*21" & vbCr, 1, 2, 1) 'Restore Preset Channel
+                            SendCmd(cmd_En_Tmp_Ram, 1, 2, 1) 'Restore Preset Channel
                             TempRamChan = 1
                         End If
                         If debugEn Then
@@ -300,11 +300,11 @@ Partial Public Class frmMain
                         End If
 
                         'Frequency
-                        SendCmd("*09" & PwrTblFreq(cmbPwrTblFreq.SelectedIndex) & "t" & vbCr, 1, 2, 1)
+                        SendCmd(cmd_Wrt_Freq & PwrTblFreq(cmbPwrTblFreq.SelectedIndex) & "t" & vbCr, 1, 2, 1)
                         'Set to Xmit Freq
-                        SendCmd("*13" & vbCr, 1, 2, 1)
+                        SendCmd(cmd_KEY_PTT, 1, 2, 1)
                         'Pot Setting
-                        SendCmd("*46" & formattedHexInt(CInt(rtbPwrTblPot.Text), 2) & vbCr, 1, 2, 1)
+                        SendCmd(cmd_Set_Pwr_Pot & formattedHexInt(CInt(rtbPwrTblPot.Text), 2) & vbCr, 1, 2, 1)
 
                         cmdTX_RX.BackColor = SystemColors.ButtonHighlight
                         cmdTX_RX.Text = "Transmitting"
@@ -317,7 +317,7 @@ Partial Public Class frmMain
                     ' The pot slider is active only while transmitting.
                     hsPwrTblPot.Enabled = False
                     'If pressed to stop transmit PA table Data
-                    SendCmd("*14" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_UN_KEY_PTT, 1, 2, 1)
 
                     cmdTX_RX.BackColor = SystemColors.ButtonFace
                     cmdTX_RX.Text = "Receiving"
@@ -332,12 +332,12 @@ Partial Public Class frmMain
                 'for other alignments
                 If cmdTX_RX.Text = "Receiving" Then
                     'If pressed to transmit
-                    SendCmd("*13" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_KEY_PTT, 1, 2, 1)
                     cmdTX_RX.BackColor = SystemColors.ButtonHighlight
                     cmdTX_RX.Text = "Transmitting"
                 Else
                     'If pressed to stop transmit
-                    SendCmd("*14" & vbCr, 1, 2, 1)
+                    SendCmd(cmd_UN_KEY_PTT, 1, 2, 1)
                     cmdTX_RX.BackColor = SystemColors.ButtonFace
                     cmdTX_RX.Text = "Receiving"
                 End If
@@ -347,12 +347,12 @@ Partial Public Class frmMain
         Else
             If cmdTX_RX.Text = "Receiving" Then
                 'If pressed to transmit
-                SendCmd("*13" & vbCr, 1, 2, 1)
+                SendCmd(cmd_KEY_PTT, 1, 2, 1)
                 cmdTX_RX.BackColor = SystemColors.ButtonHighlight
                 cmdTX_RX.Text = "Transmitting"
             Else
                 'If pressed to stop transmit
-                SendCmd("*14" & vbCr, 1, 2, 1)
+                SendCmd(cmd_UN_KEY_PTT, 1, 2, 1)
                 cmdTX_RX.BackColor = SystemColors.ButtonFace
                 cmdTX_RX.Text = "Receiving"
             End If
@@ -369,12 +369,12 @@ Partial Public Class frmMain
         Select Case cmdMonitor.Text
 
             Case "Open Squelch"
-                SendCmd("*480" & vbCr, 1, 2, 1)
+                SendCmd(cmd_Set_Norm_SQ, 1, 2, 1)
                 cmdMonitor.BackColor = SystemColors.ButtonFace
                 cmdMonitor.Text = "Monitor"
 
             Case "Monitor"
-                SendCmd("*481" & vbCr, 1, 2, 1)
+                SendCmd(cmd_Set_Open_SQ, 1, 2, 1)
                 cmdMonitor.BackColor = SystemColors.ButtonHighlight
                 cmdMonitor.Text = "Open Squelch"
         End Select
