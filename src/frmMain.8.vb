@@ -9,7 +9,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Temp As Windows.Forms.DialogResult
+        Dim Answer As Windows.Forms.DialogResult
 
         ' Transmission is stopped first, so a cancelled exit still leaves the radio out of
         ' transmit.
@@ -21,18 +21,18 @@ Partial Public Class frmMain
         ' CommitROM runs only if the ProgB4Exit dialog returns OK. The exit dialog below is shown
         ' either way.
         If ChangesMade Then
-            Temp = ProgB4Exit.ShowDialog
-            If Temp = Windows.Forms.DialogResult.OK Then
+            Answer = ProgB4Exit.ShowDialog
+            If Answer = Windows.Forms.DialogResult.OK Then
                 CommitROM()
             End If
         End If
         ' OK saves the configuration and ends the process. Yes ends it without saving. Any other
         ' answer cancels the close.
-        Temp = frmNormExit.ShowDialog
-        If Temp = Windows.Forms.DialogResult.OK Then
+        Answer = frmNormExit.ShowDialog
+        If Answer = Windows.Forms.DialogResult.OK Then
             SaveCFG()
             End
-        ElseIf Temp = Windows.Forms.DialogResult.Yes Then
+        ElseIf Answer = Windows.Forms.DialogResult.Yes Then
             End
         Else
             ' Any nonzero value converts to True here and keeps the form open.
@@ -44,7 +44,7 @@ Partial Public Class frmMain
         MsgBox(My.Application.Info.ProductName & " ver: " & My.Application.Info.Version.ToString(3) & vbCrLf & My.Application.Info.Copyright, MsgBoxStyle.Information, "About")
     End Sub
     Private Sub SaveUsgData()
-        Dim OutPut As String
+        Dim outPath As String
         Dim outfileNum As Integer
         ' FreeFile takes the next unused file number. It is closed again only on the save path.
         outfileNum = FreeFile()
@@ -59,14 +59,14 @@ Partial Public Class frmMain
         ' No overwrite prompt is shown because records are appended to an existing file.
         saveFile.OverwritePrompt = False
         If saveFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            OutPut = saveFile.FileName
+            outPath = saveFile.FileName
             ' An existing file gets a blank line first, so each record is separated from the
             ' previous one.
-            If IO.File.Exists(OutPut) Then
-                FileOpen(outfileNum, OutPut, OpenMode.Append)
+            If IO.File.Exists(outPath) Then
+                FileOpen(outfileNum, outPath, OpenMode.Append)
                 PrintLine(outfileNum, "")
             Else
-                FileOpen(outfileNum, OutPut, OpenMode.Append)
+                FileOpen(outfileNum, outPath, OpenMode.Append)
             End If
             ' Each record holds a date,time line, the model and serial lines, then one
             ' "caption,value" line per statistic.
