@@ -175,7 +175,6 @@ Partial Public Class frmMain
     ''' Returns True only if every SendCmd succeeded.
     ''' </summary>
     Private Function ProgEEFLAG() As Boolean
-        Dim StrTemp As String
         ProgEEFLAG = False
         Me.Cursor = Cursors.WaitCursor
         EEFlag1_0 = 0
@@ -205,10 +204,9 @@ Partial Public Class frmMain
         ' first. The other path sends two "*53" writes: EEFlag1_0 to address 0001 and EEFlag1_1 to
         ' address 0000.
         If Init Then
-            StrTemp = "*47" & formattedHex(&H0, 4) & _
+            If SendCmd("*47" & formattedHex(&H0, 4) & _
                                                  formattedHex(EEFlag1_0, 2) & _
-                                                 formattedHex(EEFlag1_1, 2) & vbCr
-            If SendCmd(StrTemp, 2, 2, 1) = False Then GoTo WriteErr
+                                                 formattedHex(EEFlag1_1, 2) & vbCr, 2, 2, 1) = False Then GoTo WriteErr
         Else
             If SendCmd("*53" & formattedHex(&H1, 4) & formattedHex(EEFlag1_0, 2) & vbCr, 2, 2, 1) = False Then
                 GoTo WriteErr
