@@ -111,7 +111,7 @@ Partial Public Class frmMain
     Private Sub rtbTXFreq_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTXFreq_1.KeyPress
         ' TX boxes pass -1 and RX boxes pass 0 to EnterFreq. The label mirrors the box after every
         ' key.
-        EnterFreq(e, -1, sender)
+        EnterFreq(e, TX, sender)
         rtbTXFreq_1.SelectionAlignment = HorizontalAlignment.Center
         lblTXFreq_1.Text = rtbTXFreq_1.Text
 
@@ -128,7 +128,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbRXFreq_1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbRXFreq_1.KeyPress
-        EnterFreq(e, 0, sender)
+        EnterFreq(e, RX, sender)
         rtbRXFreq_1.SelectionAlignment = HorizontalAlignment.Center
         lblRXFreq_1.Text = rtbRXFreq_1.Text
     End Sub
@@ -144,7 +144,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbTXFreq_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTXFreq_2.KeyPress
-        EnterFreq(e, -1, sender)
+        EnterFreq(e, TX, sender)
         rtbTXFreq_2.SelectionAlignment = HorizontalAlignment.Center
         lblTXFreq_2.Text = rtbTXFreq_2.Text
     End Sub
@@ -160,7 +160,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbRXFreq_2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbRXFreq_2.KeyPress
-        EnterFreq(e, 0, sender)
+        EnterFreq(e, RX, sender)
         rtbRXFreq_2.SelectionAlignment = HorizontalAlignment.Center
         lblRXFreq_2.Text = rtbRXFreq_2.Text
     End Sub
@@ -204,15 +204,15 @@ Partial Public Class frmMain
         ' first. The other path sends two "*53" writes: EEFlag1_0 to address 0001 and EEFlag1_1 to
         ' address 0000.
         If Init Then
-            If SendCmd("*47" & formattedHex(&H0, 4) & _
+            If SendCmd(cmd_Wrt_RAM_woRst & formattedHex(&H0, 4) & _
                                                  formattedHex(EEFlag1_0, 2) & _
                                                  formattedHex(EEFlag1_1, 2) & vbCr, 2, 2, 1) = False Then GoTo WriteErr
         Else
-            If SendCmd("*53" & formattedHex(&H1, 4) & formattedHex(EEFlag1_0, 2) & vbCr, 2, 2, 1) = False Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHex(&H1, 4) & formattedHex(EEFlag1_0, 2) & vbCr, 2, 2, 1) = False Then
                 GoTo WriteErr
 
             End If
-            If SendCmd("*53" & formattedHex(&H0, 4) & formattedHex(EEFlag1_1, 2) & vbCr, 2, 2, 1) = False Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHex(&H0, 4) & formattedHex(EEFlag1_1, 2) & vbCr, 2, 2, 1) = False Then
                 GoTo WriteErr
             End If
         End If
@@ -506,10 +506,10 @@ WriteErr:
         ' this call.
         Dim Sent As Boolean
         If Init Then
-            Sent = SendCmd("*47" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
+            Sent = SendCmd(cmd_Wrt_RAM_woRst & formattedHexInt(Ram_modem_baud_rate, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
                  1, 2, 1)
         Else
-            Sent = SendCmd("*53" & formattedHexInt(701, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
+            Sent = SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_modem_baud_rate, 4) & formattedHex(RadioData.ModemPrefs.ModemBaudRate, 2) & vbCr, _
                  1, 2, 1)
         End If
         ' A rate change the radio did not take leaves the PC at the speed the radio still uses.
@@ -525,7 +525,7 @@ WriteErr:
         ' A sender with an empty name skips "*04" and leaves ChangesMade untouched. The new rate
         ' is still stored locally and in the ini file.
         If sender.name <> "" Then
-            SendCmd("*04" & vbCr, 1, 2, 1) ' Send Com Speed Change and return to Command State
+            SendCmd(cmd_Update_EE, 1, 2, 1) ' Send Com Speed Change and return to Command State
             ' The confirmation prompt says this step also updates pending programming, so
             ' ChangesMade is cleared and the exit prompt does not offer it again.
             ChangesMade = 0
