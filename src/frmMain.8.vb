@@ -386,7 +386,7 @@ WriteErr:
             lblGreenLed.Text = rbGrOFF.Text
             ' Green LED commands are "*42" followed by GreenLedCntl (0 to 4). The red LED group is
             ' enabled in every mode except power-on.
-            GreenLedCntl = 0
+            GreenLedCntl = eGreenLedCntl.Off
             gbRedLed.Enabled = True
             If SendCmd("*420" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
@@ -402,7 +402,7 @@ WriteErr:
         If Reading Then Exit Sub
         If rbPowerOn.Checked Then
             lblGreenLed.Text = rbPowerOn.Text
-            GreenLedCntl = 1
+            GreenLedCntl = eGreenLedCntl.Power_ON
             ' Setting rbRdOff here fires rbRdOff_CheckedChanged at once, because Reading is False,
             ' so "*410" is sent and ChangesMade is flagged before "*421" goes out below.
             rbRdOff.Checked = True
@@ -421,7 +421,7 @@ WriteErr:
         If Reading Then Exit Sub
         If rbCarDet.Checked Then
             lblGreenLed.Text = rbCarDet.Text
-            GreenLedCntl = 2
+            GreenLedCntl = eGreenLedCntl.CarDet
             gbRedLed.Enabled = True
             If SendCmd("*422" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
@@ -435,7 +435,7 @@ WriteErr:
         If Reading Then Exit Sub
         If rbRXSynthLock.Checked Then
             lblGreenLed.Text = rbRXSynthLock.Text
-            GreenLedCntl = 3
+            GreenLedCntl = eGreenLedCntl.RXSynth_Lock
             gbRedLed.Enabled = True
             If SendCmd("*423" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
@@ -449,7 +449,7 @@ WriteErr:
         If Reading Then Exit Sub
         If rbRXData.Checked Then
             lblGreenLed.Text = rbRXData.Text
-            GreenLedCntl = 4
+            GreenLedCntl = eGreenLedCntl.RXData
             gbRedLed.Enabled = True
             If SendCmd("*424" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
@@ -465,7 +465,7 @@ WriteErr:
         If rbRdOff.Checked Then
             lblRedLed.Text = rbRdOff.Text
             ' Red LED commands are "*41" followed by RedLedCntl.
-            RedLedCntl = 0
+            RedLedCntl = eRedLedCntl.Off
             If SendCmd("*410" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             End If
@@ -480,7 +480,7 @@ WriteErr:
         If Reading Then Exit Sub
         If rbTX.Checked Then
             lblRedLed.Text = rbTX.Text
-            RedLedCntl = 1
+            RedLedCntl = eRedLedCntl.TX
             If SendCmd("*411" & vbCr, 1, 2, 1) = False Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             End If
@@ -559,15 +559,15 @@ WriteErr:
                 ' Baud index mapping: 0 = 38400, 1 = 19200, 2 = 9600, 3 = 4800, 4 = 2400. Any
                 ' other value leaves the new button checked.
                 Select Case RadioData.ModemPrefs.ModemBaudRate
-                    Case 0
+                    Case Modem_Baud_Rate.BR_38400
                         rbUart38400.Checked = True
-                    Case 1
+                    Case Modem_Baud_Rate.BR_19200
                         rbUart19200.Checked = True
-                    Case 2
+                    Case Modem_Baud_Rate.BR_9600
                         rbUart9600.Checked = True
-                    Case 3
+                    Case Modem_Baud_Rate.BR_4800
                         rbUart4800.Checked = True
-                    Case 4
+                    Case Modem_Baud_Rate.BR_2400
                         rbUart2400.Checked = True
                 End Select
                 Reading = False
@@ -575,7 +575,7 @@ WriteErr:
             End If
             ' The index is stored before SaveBaudRate because SaveBaudRate sends
             ' RadioData.ModemPrefs.ModemBaudRate, not the caption.
-            RadioData.ModemPrefs.ModemBaudRate = 0
+            RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_38400
             SaveBaudRate(sender)
         End If
     End Sub
@@ -592,21 +592,21 @@ WriteErr:
             If Response = vbNo Then
                 Reading = True
                 Select Case RadioData.ModemPrefs.ModemBaudRate
-                    Case 0
+                    Case Modem_Baud_Rate.BR_38400
                         rbUart38400.Checked = True
-                    Case 1
+                    Case Modem_Baud_Rate.BR_19200
                         rbUart19200.Checked = True
-                    Case 2
+                    Case Modem_Baud_Rate.BR_9600
                         rbUart9600.Checked = True
-                    Case 3
+                    Case Modem_Baud_Rate.BR_4800
                         rbUart4800.Checked = True
-                    Case 4
+                    Case Modem_Baud_Rate.BR_2400
                         rbUart2400.Checked = True
                 End Select
                 Reading = False
                 Exit Sub
             End If
-            RadioData.ModemPrefs.ModemBaudRate = 1
+            RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_19200
             SaveBaudRate(sender)
         End If
     End Sub
@@ -623,21 +623,21 @@ WriteErr:
             If Response = vbNo Then
                 Reading = True
                 Select Case RadioData.ModemPrefs.ModemBaudRate
-                    Case 0
+                    Case Modem_Baud_Rate.BR_38400
                         rbUart38400.Checked = True
-                    Case 1
+                    Case Modem_Baud_Rate.BR_19200
                         rbUart19200.Checked = True
-                    Case 2
+                    Case Modem_Baud_Rate.BR_9600
                         rbUart9600.Checked = True
-                    Case 3
+                    Case Modem_Baud_Rate.BR_4800
                         rbUart4800.Checked = True
-                    Case 4
+                    Case Modem_Baud_Rate.BR_2400
                         rbUart2400.Checked = True
                 End Select
                 Reading = False
                 Exit Sub
             End If
-            RadioData.ModemPrefs.ModemBaudRate = 2
+            RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_9600
             SaveBaudRate(sender)
         End If
     End Sub
@@ -654,21 +654,21 @@ WriteErr:
             If Response = vbNo Then
                 Reading = True
                 Select Case RadioData.ModemPrefs.ModemBaudRate
-                    Case 0
+                    Case Modem_Baud_Rate.BR_38400
                         rbUart38400.Checked = True
-                    Case 1
+                    Case Modem_Baud_Rate.BR_19200
                         rbUart19200.Checked = True
-                    Case 2
+                    Case Modem_Baud_Rate.BR_9600
                         rbUart9600.Checked = True
-                    Case 3
+                    Case Modem_Baud_Rate.BR_4800
                         rbUart4800.Checked = True
-                    Case 4
+                    Case Modem_Baud_Rate.BR_2400
                         rbUart2400.Checked = True
                 End Select
                 Reading = False
                 Exit Sub
             End If
-            RadioData.ModemPrefs.ModemBaudRate = 3
+            RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_4800
             SaveBaudRate(sender)
         End If
     End Sub
