@@ -49,7 +49,7 @@ Partial Public Class frmMain
             Me.Cursor = Cursors.WaitCursor
             ' 717 is sent with 0, 1 or 2 for none, hardware and XON/XOFF. These match the
             ' FlowControl values stored below.
-            SendCmd("*53" & TuningComm.formattedHexInt(717, 4) & TuningComm.formattedHex(0, 2) & Chr(13), 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_Flow_Control, 4) & TuningComm.formattedHex(0, 2) & Chr(13), 1, 2, 1)
             ' Each area has its own ChangesMade bit: 2048 flow control, 4 TX timer, 512 power, 8
             ' data receive gain and offset. The bit is only set here, never cleared.
             ChangesMade = ChangesMade Or 2048
@@ -62,7 +62,7 @@ Partial Public Class frmMain
     Private Sub rbFloCntlHw_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbFloCntlHw.CheckedChanged
         If Not Reading AndAlso rbFloCntlHw.Checked Then
             Me.Cursor = Cursors.WaitCursor
-            SendCmd("*53" & TuningComm.formattedHexInt(717, 4) & TuningComm.formattedHex(1, 2) & Chr(13), 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_Flow_Control, 4) & TuningComm.formattedHex(1, 2) & Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or 2048
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlHw.Text
@@ -73,7 +73,7 @@ Partial Public Class frmMain
     Private Sub rbFloCntlXonXoff_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rbFloCntlXonXoff.CheckedChanged
         If Not Reading AndAlso rbFloCntlXonXoff.Checked Then
             Me.Cursor = Cursors.WaitCursor
-            SendCmd("*53" & TuningComm.formattedHexInt(717, 4) & TuningComm.formattedHex(2, 2) & Chr(13), 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_Flow_Control, 4) & TuningComm.formattedHex(2, 2) & Chr(13), 1, 2, 1)
             ChangesMade = ChangesMade Or 2048
             Me.Cursor = Cursors.Default
             lblFloCntl.Text = rbFloCntlXonXoff.Text
@@ -93,7 +93,7 @@ Partial Public Class frmMain
             ' form.
             Me.Refresh()
             Me.Cursor = Cursors.WaitCursor
-            SendCmd("*53" & TuningComm.formattedHex(23, 4) & "00" & Chr(13), 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHex(23, 4) & "00" & Chr(13), 1, 2, 1)
             Me.Cursor = Cursors.Default
             ChangesMade = ChangesMade Or 4
         End If
@@ -114,7 +114,7 @@ Partial Public Class frmMain
             lblTXTimer.Text = rtbTXTimeOut.Text & " s"
             Me.Cursor = Cursors.WaitCursor
             ' The value is sent as two hex digits, so the text must convert to a Byte (0..255).
-            SendCmd("*53" & TuningComm.formattedHex(23, 4) & TuningComm.formattedHex(CByte(rtbTXTimeOut.Text), 2) & Chr(13), 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHex(23, 4) & TuningComm.formattedHex(CByte(rtbTXTimeOut.Text), 2) & Chr(13), 1, 2, 1)
             Me.Cursor = Cursors.Default
             ChangesMade = ChangesMade Or 4
         End If
@@ -154,7 +154,7 @@ Partial Public Class frmMain
                 TX_TimeOut = CUShort(rtbTXTimeOut.Text)
                 OldValue = CStr(TX_TimeOut)
                 Me.Cursor = Cursors.WaitCursor
-                SendCmd("*53" & TuningComm.formattedHex(23, 4) & TuningComm.formattedHex(CByte(rtbTXTimeOut.Text), 2) & Chr(13), 1, 2, 1)
+                SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHex(23, 4) & TuningComm.formattedHex(CByte(rtbTXTimeOut.Text), 2) & Chr(13), 1, 2, 1)
                 Me.Cursor = Cursors.Default
                 ChangesMade = ChangesMade Or 4
             End If
@@ -310,20 +310,20 @@ Partial Public Class frmMain
         ' command.
         StrPWR = Mid(PWR, Len(PWR) - 1, 2)
         StrPWR = StrPWR + Mid(PWR, Len(PWR) - 3, 2)
-        SendCmd("*53" & TuningComm.formattedHexInt(652, 4) & StrPWR & Chr(13), 1, 2, 1)
+        SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_COMNLOPWR, 4) & StrPWR & Chr(13), 1, 2, 1)
         ' The *18 command takes the hundredths as decimal digits, not hex. For 12.34 that is
         ' "1234".
         StrPWR = TuningComm.formattedString(CStr(CDbl(rtbCOMNLOPWR.Text) * 100.0#), 4)
 
         ' The level is sent for channels 0 and 1, then once more with no channel digit.
         For J = 0 To 1
-            SendCmd("*18" & StrPWR & CStr(J) & Chr(13), 2, 2, 1)
+            SendCmd(cmd_Lo_Power & StrPWR & CStr(J) & Chr(13), 2, 2, 1)
             ' Here element 0 is the high byte and element 1 the low byte. This is the reverse of
             ' the order sent in the *53 command above.
             currAlignmentData.PWRL(J, 0) = CByte(TuningComm.hex2num(Mid(TuningComm.formattedHexInt(CInt(Val(rtbCOMNLOPWR.Text) * 100.0#), 4), 1, 2)))
             currAlignmentData.PWRL(J, 1) = CByte(TuningComm.hex2num(Mid(TuningComm.formattedHexInt(CInt(Val(rtbCOMNLOPWR.Text) * 100.0#), 4), 3, 2)))
         Next
-        SendCmd("*18" & StrPWR & Chr(13), 2, 2, 1)
+        SendCmd(cmd_Lo_Power & StrPWR & Chr(13), 2, 2, 1)
 
         I = CInt(100.0 * Val(rtbCOMNLOPWR.Text))
         ' High byte, then low byte. For example, 1234 gives 4 and 210.
@@ -387,17 +387,17 @@ Partial Public Class frmMain
 
         STrPWR = Mid(PWR, Len(PWR) - 1, 2)
         STrPWR = STrPWR + Mid(PWR, Len(PWR) - 3, 2)
-        SendCmd("*53" & TuningComm.formattedHexInt(654, 4) & STrPWR & Chr(13), 1, 2, 1)
+        SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_COMNHIPWR, 4) & STrPWR & Chr(13), 1, 2, 1)
         STrPWR = TuningComm.formattedString(CStr(CDbl(rtbCOMNHIPWR.Text) * 100.0#), 4)
 
         For J = 0 To 1
 
-            SendCmd("*17" & STrPWR & CStr(J) & Chr(13), 2, 2, 1)
+            SendCmd(cmd_Hi_Power & STrPWR & CStr(J) & Chr(13), 2, 2, 1)
             currAlignmentData.PWRH(J, 0) = CByte(TuningComm.hex2num(Mid(TuningComm.formattedHexInt(CInt(Val(rtbCOMNHIPWR.Text) * 100.0#), 4), 1, 2)))
             currAlignmentData.PWRH(J, 1) = CByte(TuningComm.hex2num(Mid(TuningComm.formattedHexInt(CInt(Val(rtbCOMNHIPWR.Text) * 100.0#), 4), 3, 2)))
         Next
 
-        SendCmd("*17" & STrPWR & Chr(13), 2, 2, 1)
+        SendCmd(cmd_Hi_Power & STrPWR & Chr(13), 2, 2, 1)
 
         ' For example, 12.34 gives I = 1234, so the bytes are 4 and 210.
         I = CInt(100.0 * Val(rtbCOMNHIPWR.Text))
@@ -456,7 +456,7 @@ Partial Public Class frmMain
     Private Sub UpdateData_RX_Gain()
         ' CByte limits gain to 0..255, and a value outside that range throws before anything is
         ' sent.
-        SendCmd("*53" & TuningComm.formattedHexInt(718, 4) & TuningComm.formattedHex(CByte(rtbData_RX_Gain.Text), 2) & Chr(13), 1, 2, 1)
+        SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_Data_RX_gain, 4) & TuningComm.formattedHex(CByte(rtbData_RX_Gain.Text), 2) & Chr(13), 1, 2, 1)
         currAlignmentData.Data_RX_Gain = CByte(rtbData_RX_Gain.Text)
     End Sub
 
@@ -504,7 +504,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub UpdateData_RX_Offset()
         ' The offset goes through CByte, so it must be 0..255. A negative value throws.
-        SendCmd("*53" & TuningComm.formattedHexInt(719, 4) & TuningComm.formattedHex(CByte(rtbData_RX_Offset.Text), 2) & Chr(13), 1, 2, 1)
+        SendCmd(cmd_Wrt_RAM_w & TuningComm.formattedHexInt(Ram_Data_RX_offset, 4) & TuningComm.formattedHex(CByte(rtbData_RX_Offset.Text), 2) & Chr(13), 1, 2, 1)
         currAlignmentData.Data_RX_Offset = CByte(rtbData_RX_Offset.Text)
     End Sub
 
