@@ -302,7 +302,7 @@ Partial Public Class frmMain
         'Outputs:   None
         Dim PWR, StrPWR As String
         Dim J As Short
-        Dim I As Integer
+        Dim PwrHundredths As Integer
 
         ' The level is kept in hundredths. For example, 12.34 becomes 1234.
         PWR = TuningComm.HexFormat(CInt(CDbl(rtbCOMNLOPWR.Text) * 100.0#), "0000")
@@ -325,10 +325,10 @@ Partial Public Class frmMain
         Next
         SendCmd(cmd_Lo_Power & StrPWR & Chr(13), 2, 2, 1)
 
-        I = CInt(100.0 * Val(rtbCOMNLOPWR.Text))
+        PwrHundredths = CInt(100.0 * Val(rtbCOMNLOPWR.Text))
         ' High byte, then low byte. For example, 1234 gives 4 and 210.
-        currAlignmentData.COMNLOPWR(0) = CUShort(Int(I / 256))
-        currAlignmentData.COMNLOPWR(1) = CUShort(Int(I And 255))
+        currAlignmentData.COMNLOPWR(0) = CUShort(Int(PwrHundredths / 256))
+        currAlignmentData.COMNLOPWR(1) = CUShort(Int(PwrHundredths And 255))
 
     End Sub
 
@@ -379,7 +379,7 @@ Partial Public Class frmMain
         'Outputs:   None
         Dim PWR, STrPWR As String
         Dim J As Short
-        Dim I As Integer
+        Dim PwrHundredths As Integer
 
 
         ' Same byte swap as in UpdateCOMNLOPWR. 1234 ("04D2") is sent as "D204".
@@ -399,10 +399,10 @@ Partial Public Class frmMain
 
         SendCmd(cmd_Hi_Power & STrPWR & Chr(13), 2, 2, 1)
 
-        ' For example, 12.34 gives I = 1234, so the bytes are 4 and 210.
-        I = CInt(100.0 * Val(rtbCOMNHIPWR.Text))
-        currAlignmentData.COMNHIPWR(0) = CUShort(Int(I / 256))
-        currAlignmentData.COMNHIPWR(1) = CUShort(Int(I And 255))
+        ' For example, 12.34 gives PwrHundredths = 1234, so the bytes are 4 and 210.
+        PwrHundredths = CInt(100.0 * Val(rtbCOMNHIPWR.Text))
+        currAlignmentData.COMNHIPWR(0) = CUShort(Int(PwrHundredths / 256))
+        currAlignmentData.COMNHIPWR(1) = CUShort(Int(PwrHundredths And 255))
 
     End Sub
 
