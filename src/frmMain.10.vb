@@ -90,7 +90,7 @@ Partial Public Class frmMain
         End If
 
         'Send to Controller   Comm: *15xxx{cR}
-        SendCmd("*15" & TXGN_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_Aux_In_Lvl & TXGN_Sent & vbCr, 1, 2, 1)
 
         'Update Alignment Array
         currAlignmentData.AuxInGNArray(0, 0) = CByte(Val(rtbTXGN.Text))
@@ -178,7 +178,7 @@ Partial Public Class frmMain
         End If
 
         'Send to Controller   Comm: *10xxx{cR}
-        SendCmd("*10" & RXGN_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_Aux_Out_Lvl & RXGN_Sent & vbCr, 1, 2, 1)
 
         'Update Alignment Array
         currAlignmentData.AuxOutGNArray(0, 0) = CByte(Val(rtbRXGN.Text))
@@ -262,7 +262,7 @@ Partial Public Class frmMain
         '   Comm: *11xxxx{cR}
         HiSq_Sent = formattedString(Math.Abs(Val(rtbHiSq.Text) * 10), 4)
 
-        SendCmd("*11" & HiSq_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_CD_On & HiSq_Sent & vbCr, 1, 2, 1)
 
         'Update Alignment Array
         HiSq = rtbHiSq.Text * 10
@@ -351,7 +351,7 @@ Partial Public Class frmMain
         '   Comm: *12xxxx{cR}
         LoSqSet_Sent = formattedString(Math.Abs(Val(rtbLoSqSet.Text) * 10), 4)
 
-        SendCmd("*12" & LoSqSet_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_CD_Off & LoSqSet_Sent & vbCr, 1, 2, 1)
 
         LoSqSet = rtbLoSqSet.Text * 10
 
@@ -462,7 +462,7 @@ Partial Public Class frmMain
         'still based on the old frequency versus the set frequency.
 
         'Get the RXTX Switch to var RXTX
-        SendCmd("*96" & vbCr, 6, 2, 1)
+        SendCmd(cmd_Radio_Status, 6, 2, 1)
         ' Bit 3 of the hex digit in the second character of Echo decides the path below. When it
         ' is set, the *16 command is sent alone. When it is clear, *16 is wrapped between *13 and
         ' *14 with 100 ms pauses.
@@ -472,26 +472,26 @@ Partial Public Class frmMain
             If (RXTX And &H8) = &H8 Then
                 ' Negative offsets go out as a minus sign plus the magnitude, so -20 is sent as
                 ' "*16-" followed by 20 formatted to width 4.
-                SendCmd("*16-" & formattedString(Math.Abs(Val(rtbTXFreq.Text)), 4) & vbCr, 1, 2, 1)
+                SendCmd(cmd_Neg_Freq_Trm & formattedString(Math.Abs(Val(rtbTXFreq.Text)), 4) & vbCr, 1, 2, 1)
             Else
                 'Send to Controller
-                SendCmd("*13" & vbCr, 1, 2, 1)
+                SendCmd(cmd_KEY_PTT, 1, 2, 1)
                 Thread.Sleep(100)
-                SendCmd("*16-" & formattedString(Math.Abs(Val(rtbTXFreq.Text)), 4) & vbCr, 1, 2, 1)
+                SendCmd(cmd_Neg_Freq_Trm & formattedString(Math.Abs(Val(rtbTXFreq.Text)), 4) & vbCr, 1, 2, 1)
                 Thread.Sleep(100)
-                SendCmd("*14" & vbCr, 1, 2, 1)
+                SendCmd(cmd_UN_KEY_PTT, 1, 2, 1)
             End If
         Else
             If (RXTX And &H8) = &H8 Then
                 'Send to Controller
-                SendCmd("*16+" & formattedString(Val(rtbTXFreq.Text), 4) & vbCr, 1, 1, 1)
+                SendCmd(cmd_Pos_Freq_Trm & formattedString(Val(rtbTXFreq.Text), 4) & vbCr, 1, 1, 1)
             Else
                 'Send to Controller
-                SendCmd("*13" & vbCr, 1, 2, 1)
+                SendCmd(cmd_KEY_PTT, 1, 2, 1)
                 Thread.Sleep(100)
-                SendCmd("*16+" & formattedString(Val(rtbTXFreq.Text), 4) & vbCr, 1, 1, 1)
+                SendCmd(cmd_Pos_Freq_Trm & formattedString(Val(rtbTXFreq.Text), 4) & vbCr, 1, 1, 1)
                 Thread.Sleep(100)
-                SendCmd("*14" & vbCr, 1, 2, 1)
+                SendCmd(cmd_UN_KEY_PTT, 1, 2, 1)
             End If
         End If
 
