@@ -5,10 +5,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub rtbTXGN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTXGN.KeyPress
-        Dim Success As Boolean
-
-        Success = EnterKeypress(sender, e)
-        If Success = True And e.KeyChar = vbCr Then    ' Check for Enter
+        If EnterKeypress(sender, e) And e.KeyChar = vbCr Then    ' Check for Enter
             e.KeyChar = ""
             sender.MaxLength = MyLength
             ' Hold value in case OK message box
@@ -103,12 +100,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbRXGN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbRXGN.KeyPress
-        Dim Success As Boolean
-
         'Pass the keystroke to the underlying control.
-        Success = EnterKeypress(rtbRXGN, e)
-
-        If Success = True And e.KeyChar = vbCr Then    ' Check for Enter
+        If EnterKeypress(rtbRXGN, e) And e.KeyChar = vbCr Then    ' Check for Enter
             e.KeyChar = ""
             sender.MaxLength = MyLength
             ' Hold value in case OK message box
@@ -191,11 +184,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbHiSq_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbHiSq.KeyPress
-        Dim Success As Boolean
-
         'Pass the keystroke to the underlying control.
-        Success = EnterKeypress(rtbHiSq, e)
-        If Success = True And e.KeyChar = vbCr Then    ' Check for Enter
+        If EnterKeypress(rtbHiSq, e) And e.KeyChar = vbCr Then    ' Check for Enter
             e.KeyChar = ""
             sender.MaxLength = MyLength
             ' Hold value in case OK message box
@@ -254,15 +244,12 @@ Partial Public Class frmMain
     ''' command.
     ''' </summary>
     Private Sub UpdateHiSq()
-        Dim HiSq_Sent As String
         Dim HiSq As Integer
         Dim i As Integer
 
         'Send to Controller
         '   Comm: *11xxxx{cR}
-        HiSq_Sent = formattedString(Math.Abs(Val(rtbHiSq.Text) * 10), 4)
-
-        SendCmd(cmd_CD_On & HiSq_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_CD_On & formattedString(Math.Abs(Val(rtbHiSq.Text) * 10), 4) & vbCr, 1, 2, 1)
 
         'Update Alignment Array
         HiSq = rtbHiSq.Text * 10
@@ -281,12 +268,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtbLoSqSet_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbLoSqSet.KeyPress
-        Dim Success As Boolean
-
         'Pass the keystroke to the underlying control.
-        Success = EnterKeypress(rtbLoSqSet, e)
-
-        If Success = True And e.KeyChar = vbCr Then    ' Check for Enter
+        If EnterKeypress(rtbLoSqSet, e) And e.KeyChar = vbCr Then    ' Check for Enter
             e.KeyChar = ""
             sender.MaxLength = MyLength
             ' Hold value in case OK message box
@@ -343,15 +326,12 @@ Partial Public Class frmMain
     ''' Same as UpdateHiSq, but with command *12 and CarDetOffSet.
     ''' </summary>
     Private Sub UpdateLoSqSet()
-        Dim LoSqSet_Sent As String
         Dim LoSqSet As Single
         Dim i As Integer
 
         'Send to Controller
         '   Comm: *12xxxx{cR}
-        LoSqSet_Sent = formattedString(Math.Abs(Val(rtbLoSqSet.Text) * 10), 4)
-
-        SendCmd(cmd_CD_Off & LoSqSet_Sent & vbCr, 1, 2, 1)
+        SendCmd(cmd_CD_Off & formattedString(Math.Abs(Val(rtbLoSqSet.Text) * 10), 4) & vbCr, 1, 2, 1)
 
         LoSqSet = rtbLoSqSet.Text * 10
 
