@@ -105,7 +105,7 @@ Partial Public Class frmMain
             ' The last digit of the command picks the channel: "0" for channel 1 and "1" for
             ' channel 2. Multiplying the Text by 100 converts the string to a number, so
             ' non-numeric text throws here, before anything is sent.
-            SendCmd("*18" + formattedString(CStr(sender.Text * 100), 4) + "0" + vbCr, 1, 2, 1)
+            SendCmd(cmd_Lo_Power + formattedString(CStr(sender.Text * 100), 4) + "0" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             ' Power is sent and stored in hundredths, split into two bytes. For example, 12.5
             ' gives 1250, so the high byte is Int(1250 / 256) = 4 and the low byte is 1250 And 255
@@ -129,7 +129,7 @@ Partial Public Class frmMain
             e.KeyChar = ""
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*18" + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
+            SendCmd(cmd_Lo_Power + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRLCh2.Text))
             currAlignmentData.PWRL(1, 0) = Int(Cvalue / (2 ^ 8))
@@ -153,7 +153,7 @@ Partial Public Class frmMain
             e.KeyChar = ""
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*17" + formattedString(CStr(sender.Text * 100), 4) + "0" + vbCr, 1, 2, 1)
+            SendCmd(cmd_Hi_Power + formattedString(CStr(sender.Text * 100), 4) + "0" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRHCh1.Text))
             currAlignmentData.PWRH(0, 0) = Int(Cvalue / (2 ^ 8))
@@ -174,7 +174,7 @@ Partial Public Class frmMain
             e.KeyChar = ""
             sender.MaxLength = MyLength
             OldValue = sender.Text
-            SendCmd("*17" + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
+            SendCmd(cmd_Hi_Power + formattedString(CStr(sender.Text * 100), 4) + "1" + vbCr, 1, 2, 1)
             ChangesMade = ChangesMade Or 512
             Cvalue = (100 * Val(rtbPWRHCh2.Text))
             currAlignmentData.PWRH(1, 0) = Int(Cvalue / (2 ^ 8))
@@ -202,7 +202,7 @@ Partial Public Class frmMain
             rtbCD_CAL_LOW.SelectionAlignment = HorizontalAlignment.Center
             OldValue = rtbCD_CAL_LOW.Text
             ' Abs drops the sign, so -5.0 and 5.0 both send 50.
-            SendCmd("*45" + formattedString(CStr(Abs(Val(rtbCD_CAL_LOW.Text) * 10)), 4) + vbCr, 1, 2, 1)
+            SendCmd(cmd_CD_Lo_Cal_Pnt + formattedString(CStr(Abs(Val(rtbCD_CAL_LOW.Text) * 10)), 4) + vbCr, 1, 2, 1)
             CD_CAL_LOW = 65536 - Abs(Val(rtbCD_CAL_LOW.Text) * 10)
             Cursor = Cursors.Default
         End If
@@ -222,7 +222,7 @@ Partial Public Class frmMain
             rtbCD_CAL_HI.Text = Format(Val(rtbCD_CAL_HI.Text), "###.0")
             rtbCD_CAL_HI.SelectionAlignment = HorizontalAlignment.Center
             OldValue = rtbCD_CAL_HI.Text
-            SendCmd("*44" + formattedString(CStr(Abs(Val(rtbCD_CAL_HI.Text) * 10)), 4) + vbCr, 1, 2, 1)
+            SendCmd(cmd_CD_Hi_Cal_Pnt + formattedString(CStr(Abs(Val(rtbCD_CAL_HI.Text) * 10)), 4) + vbCr, 1, 2, 1)
             CD_CAL_HI = 65536 - Abs(Val(rtbCD_CAL_HI.Text) * 10)
             Cursor = Cursors.Default
         End If
