@@ -94,7 +94,7 @@ Partial Public Class frmMain
                 InitOldSettingInfo()
                 ' Sent after all channel and setting writes, then the form is reset and refilled
                 ' from the radio.
-                SendChar("*04" & vbCr, 500)
+                SendChar(cmd_Update_EE, 500)
 
                 'users at this point have the choice of saving tuning info
                 'or not.  Saving tuning info is recommended to keep the 
@@ -284,7 +284,7 @@ Partial Public Class frmMain
             InitSettingInfo()
             InitTuneInfo()
             Refresh()
-            SendChar("*04" & vbCr, 500)
+            SendChar(cmd_Update_EE, 500)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Reset()
@@ -307,11 +307,11 @@ Partial Public Class frmMain
             ChanIndex = i + 1
             ' Each channel has an 80-byte block starting at byte 136 (channel 1 at 136, channel 2
             ' at 216). Its first 9 bytes are ASCII digits, so "450125000" / 1000000 gives 450.125.
-            freq = Chr(outBuf((i * 80) + 136 + 0)) & Chr(outBuf((i * 80) + 136 + 1)) & _
-                    Chr(outBuf((i * 80) + 136 + 2)) & Chr(outBuf((i * 80) + 136 + 3)) & _
-                    Chr(outBuf((i * 80) + 136 + 4)) & Chr(outBuf((i * 80) + 136 + 5)) & _
-                    Chr(outBuf((i * 80) + 136 + 6)) & Chr(outBuf((i * 80) + 136 + 7)) & _
-                    Chr(outBuf((i * 80) + 136 + 8))
+            freq = Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 0)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 1)) & _
+                    Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 2)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 3)) & _
+                    Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 4)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 5)) & _
+                    Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 6)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 7)) & _
+                    Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 8))
 
             FreqSetting(-1, CDbl(freq) / 1000000)
             System.Threading.Thread.Sleep(10)
@@ -326,11 +326,11 @@ Partial Public Class frmMain
             ChanIndex = i + 1
             ' Bytes 9 to 17 of the same block hold the stored-channel frequency in the same
             ' 9-digit text form.
-            freq = Chr(outBuf((i * 80) + 136 + 9)) & Chr(outBuf((i * 80) + 136 + 10)) & _
-                   Chr(outBuf((i * 80) + 136 + 11)) & Chr(outBuf((i * 80) + 136 + 12)) & _
-                   Chr(outBuf((i * 80) + 136 + 13)) & Chr(outBuf((i * 80) + 136 + 14)) & _
-                   Chr(outBuf((i * 80) + 136 + 15)) & Chr(outBuf((i * 80) + 136 + 16)) & _
-                   Chr(outBuf((i * 80) + 136 + 17))
+            freq = Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 9)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 10)) & _
+                   Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 11)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 12)) & _
+                   Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 13)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 14)) & _
+                   Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 15)) & Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 16)) & _
+                   Chr(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + 17))
 
             FreqSetting(0, CDbl(freq) / 1000000)
             System.Threading.Thread.Sleep(10)
@@ -406,118 +406,118 @@ Partial Public Class frmMain
         Dim card As Integer
         ' Bytes 4 and 5 form a big-endian value sent as decimal text. &H01 &H2C sends "300".
         txt = CStr(outBuf(4) * 256 + outBuf(5))
-        SendCmd("*41" & txt & vbCr, 1, 2, 1)
+        SendCmd(cmd_Set_Red_LED & txt & vbCr, 1, 2, 1)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
 
         txt = CStr(outBuf(6) * 256 + outBuf(7))
-        SendCmd("*42" & txt & vbCr, 1, 2, 1)
+        SendCmd(cmd_Set_Grn_LED & txt & vbCr, 1, 2, 1)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
 
         ' *53 writes one byte: a 4-character address, then a 2-character value taken from the same
         ' offset in outBuf.
-        SendChar("*53" & formattedHex(23, 4) & formattedHex(outBuf(23), 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHex(23, 4) & formattedHex(outBuf(23), 2) & vbCr, 300)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
 
-        SendChar("*53" & formattedHexInt(700, 4) & formattedHex(outBuf(700), 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_protocol, 4) & formattedHex(outBuf(Ram_protocol), 2) & vbCr, 300)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
-        SendChar("*53" & formattedHexInt(717, 4) & formattedHex(outBuf(717), 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_Flow_Control, 4) & formattedHex(outBuf(Ram_Flow_Control), 2) & vbCr, 300)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
         ' Covers addresses 706 to 711.
         For card = 0 To 5
-            SendChar("*53" & formattedHexInt(706 + card, 4) & formattedHex(outBuf(706 + card), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW + card, 4) & formattedHex(outBuf(Ram_FSW + card), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
         Next card
 
-        SendChar("*53" & formattedHexInt(712, 4) & formattedHex(outBuf(712), 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_n_FSW_sym, 4) & formattedHex(outBuf(Ram_n_FSW_sym), 2) & vbCr, 300)
         ProgressBar1.Value += ProgBar1Num
         ProgressBar1.Refresh()
         Refresh()
 
-        ' Audio-level bytes are written only on audio models. Other models skip them.
+        ' Repeater-protocol bytes are written only on audio models. Other models skip them.
         If AudioModel Then
-            SendChar("*53" & formattedHexInt(720, 4) & formattedHex(outBuf(720), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SYSTEM_ID, 4) & formattedHex(outBuf(Ram_RP_SYSTEM_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(721, 4) & formattedHex(outBuf(721), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_GROUP_ID, 4) & formattedHex(outBuf(Ram_RP_GROUP_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(722, 4) & formattedHex(outBuf(722), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_UNIT_ID, 4) & formattedHex(outBuf(Ram_RP_UNIT_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(723, 4) & formattedHex(outBuf(723), 2) & vbCr, 300)
-            ProgressBar1.Value += ProgBar1Num
-            ProgressBar1.Refresh()
-            Refresh()
-
-            SendChar("*53" & formattedHexInt(726, 4) & formattedHex(outBuf(726), 2) & vbCr, 300)
-            ProgressBar1.Value += ProgBar1Num
-            ProgressBar1.Refresh()
-            Refresh()
-            SendChar("*53" & formattedHexInt(727, 4) & formattedHex(outBuf(727), 2) & vbCr, 300)
-            ProgressBar1.Value += ProgBar1Num
-            ProgressBar1.Refresh()
-            Refresh()
-            SendChar("*53" & formattedHexInt(728, 4) & formattedHex(outBuf(728), 2) & vbCr, 300)
-            ProgressBar1.Value += ProgBar1Num
-            ProgressBar1.Refresh()
-            Refresh()
-            SendChar("*53" & formattedHexInt(729, 4) & formattedHex(outBuf(729), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNIT_ID, 4) & formattedHex(outBuf(Ram_RP_SUBUNIT_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
 
-            SendChar("*53" & formattedHexInt(738, 4) & formattedHex(outBuf(738), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_SYSTEM_ID, 4) & formattedHex(outBuf(Ram_RP_DD_SYSTEM_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(739, 4) & formattedHex(outBuf(739), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_GROUP_ID, 4) & formattedHex(outBuf(Ram_RP_DD_GROUP_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(740, 4) & formattedHex(outBuf(740), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_UNIT_ID, 4) & formattedHex(outBuf(Ram_RP_DD_UNIT_ID), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(741, 4) & formattedHex(outBuf(741), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_SUBUNIT_ID, 4) & formattedHex(outBuf(Ram_RP_DD_SUBUNIT_ID), 2) & vbCr, 300)
+            ProgressBar1.Value += ProgBar1Num
+            ProgressBar1.Refresh()
+            Refresh()
+
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SYSTEM_MASK, 4) & formattedHex(outBuf(Ram_RP_SYSTEM_MASK), 2) & vbCr, 300)
+            ProgressBar1.Value += ProgBar1Num
+            ProgressBar1.Refresh()
+            Refresh()
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_GROUP_MASK, 4) & formattedHex(outBuf(Ram_RP_GROUP_MASK), 2) & vbCr, 300)
+            ProgressBar1.Value += ProgBar1Num
+            ProgressBar1.Refresh()
+            Refresh()
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_UNIT_MASK, 4) & formattedHex(outBuf(Ram_RP_UNIT_MASK), 2) & vbCr, 300)
+            ProgressBar1.Value += ProgBar1Num
+            ProgressBar1.Refresh()
+            Refresh()
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNET_MASK, 4) & formattedHex(outBuf(Ram_RP_SUBUNET_MASK), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
             ' Address 742 goes through SendCmd with the same arguments as the *41 and *42 writes,
             ' unlike its neighbours.
-            SendCmd("*53" & formattedHexInt(742, 4) & formattedHex(outBuf(742), 2) & vbCr, 1, 2, 1)
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_ProtocolCfg, 4) & formattedHex(outBuf(Ram_RP_ProtocolCfg), 2) & vbCr, 1, 2, 1)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
 
             ' The sequence writes 744 before 743, then 745 and 746.
-            SendChar("*53" & formattedHexInt(744, 4) & formattedHex(outBuf(744), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_MsgRtyLim, 4) & formattedHex(outBuf(Ram_RP_MsgRtyLim), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(743, 4) & formattedHex(outBuf(743), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_TimeOutTime, 4) & formattedHex(outBuf(Ram_RP_TimeOutTime), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar("*53" & formattedHexInt(745, 4) & formattedHex(outBuf(745), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DeadCarBefrSymSync, 4) & formattedHex(outBuf(Ram_RP_DeadCarBefrSymSync), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             Refresh()
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(746, 4) & formattedHex(outBuf(746), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_PartPacketTimeOut, 4) & formattedHex(outBuf(Ram_RP_PartPacketTimeOut), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
@@ -526,19 +526,19 @@ Partial Public Class frmMain
         ' Index 0 to 4 maps to 38400 down to 2400. Any other value leaves the text empty, yet the
         ' raw byte is still stored as ModemBaudRate.
         ctl = New RadioButton
-        Select Case outBuf(701)
-            Case 0
+        Select Case outBuf(Ram_modem_baud_rate)
+            Case Modem_Baud_Rate.BR_38400
                 ctl.Text = rbUart38400.Text
-            Case 1
+            Case Modem_Baud_Rate.BR_19200
                 ctl.Text = rbUart19200.Text
-            Case 2
+            Case Modem_Baud_Rate.BR_9600
                 ctl.Text = rbUart9600.Text
-            Case 3
+            Case Modem_Baud_Rate.BR_4800
                 ctl.Text = rbUart4800.Text
-            Case 4
+            Case Modem_Baud_Rate.BR_2400
                 ctl.Text = rbUart2400.Text
         End Select
-        Structures.RadioData.ModemPrefs.ModemBaudRate = outBuf(701)
+        Structures.RadioData.ModemPrefs.ModemBaudRate = outBuf(Ram_modem_baud_rate)
         SaveBaudRate(ctl)
 
 
