@@ -403,7 +403,7 @@ Partial Public Class frmMain
         ProgressBar1.Refresh()
         Refresh()
 
-        Dim card As Integer
+        Dim i As Integer
         ' Bytes 4 and 5 form a big-endian value sent as decimal text. &H01 &H2C sends "300".
         txt = CStr(outBuf(4) * 256 + outBuf(5))
         SendCmd(cmd_Set_Red_LED & txt & vbCr, 1, 2, 1)
@@ -433,12 +433,12 @@ Partial Public Class frmMain
         ProgressBar1.Refresh()
         Refresh()
         ' Covers addresses 706 to 711.
-        For card = 0 To 5
-            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW + card, 4) & formattedHex(outBuf(Ram_FSW + card), 2) & vbCr, 300)
+        For i = 0 To 5
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW + i, 4) & formattedHex(outBuf(Ram_FSW + i), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-        Next card
+        Next i
 
         SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_n_FSW_sym, 4) & formattedHex(outBuf(Ram_n_FSW_sym), 2) & vbCr, 300)
         ProgressBar1.Value += ProgBar1Num
