@@ -46,7 +46,7 @@ Partial Public Class frmMain
         ProgressBar1.Refresh()
         Me.Refresh()
         'Protocol ALREADY set Do we want to Remove the protocol difference 
-        SendChar("*53" & formattedHex(23, 4) & formattedHex(outBuf(&H146), 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHex(23, 4) & formattedHex(outBuf(&H146), 2) & vbCr, 300)
 
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
@@ -58,17 +58,17 @@ Partial Public Class frmMain
         ' to 2 (rbBER), &H02 to 3 (rbRalredorProt), &H84 to 6 (rbTXCarrierMode). Anything else is
         ' forced to 3.
         Select Case byteVal
-            Case &H81, &H80
-                TestPinMode = 2
-            Case &H2
-                TestPinMode = 3
-            Case &H84
-                TestPinMode = 6
+            Case ModeProtocols.Old_MODE_TX_BER, ModeProtocols.Old_MODE_RX_BER
+                TestPinMode = ModeProtocols.MODE_BER
+            Case ModeProtocols.Old_MODE_RALREDOR_2_00
+                TestPinMode = ModeProtocols.MODE_RALREDOR_2_00
+            Case ModeProtocols.Old_MODE_TX_CARRIER
+                TestPinMode = ModeProtocols.MODE_TX_CARRIER
             Case Else
                 MsgBox("Modem Protocol can not be converted. The Modem Protocol is being set to ""Protocol 2.00""", MsgBoxStyle.Information, "Modem Protocol Error")
-                TestPinMode = 3
+                TestPinMode = ModeProtocols.MODE_RALREDOR_2_00
         End Select
-        SendChar("*53" & formattedHexInt(&H2BC, 4) & formattedHex(TestPinMode, 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2BC, 4) & formattedHex(TestPinMode, 2) & vbCr, 300)
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
 
@@ -76,16 +76,16 @@ Partial Public Class frmMain
         rb = New RadioButton
         byteVal = outBuf(&H17D)
         Select Case byteVal
-            Case &HFF
+            Case Modem_Baud_Rate.Old_BR_19200
                 rb.Text = rbUart19200.Text
                 RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_19200
-            Case &H0
+            Case Modem_Baud_Rate.Old_BR_9600
                 rb.Text = rbUart9600.Text
                 RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_9600
-            Case &H1
+            Case Modem_Baud_Rate.Old_BR_4800
                 rb.Text = rbUart4800.Text
                 RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_4800
-            Case &H2
+            Case Modem_Baud_Rate.Old_BR_2400
                 rb.Text = rbUart2400.Text
                 RadioData.ModemPrefs.ModemBaudRate = Modem_Baud_Rate.BR_2400
         End Select
@@ -100,11 +100,11 @@ Partial Public Class frmMain
         ' value sends nothing.
         Select Case byteVal
             Case &H1
-                SendChar("*53" & formattedHexInt(&H2CD, 4) & formattedHex(0, 2) & vbCr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2CD, 4) & formattedHex(0, 2) & vbCr, 300)
             Case &HFF
-                SendChar("*53" & formattedHexInt(&H2CD, 4) & formattedHex(1, 2) & vbCr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2CD, 4) & formattedHex(1, 2) & vbCr, 300)
             Case &H0
-                SendChar("*53" & formattedHexInt(&H2CD, 4) & formattedHex(2, 2) & vbCr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2CD, 4) & formattedHex(2, 2) & vbCr, 300)
         End Select
         ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         ProgressBar1.Refresh()
@@ -113,41 +113,41 @@ Partial Public Class frmMain
         If AudioModel = True Then
             ' Each setting is one byte copied from outBuf to a radio address. outBuf &H15E..&H161
             ' go to &H2D0..&H2D3, and &H164..&H167 go to &H2D6..&H2D9.
-            SendChar("*53" & formattedHexInt(&H2D0, 4) & formattedHex(outBuf(&H15E), 2) & vbCr, 300) 'XMIT Total Time LSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D0, 4) & formattedHex(outBuf(&H15E), 2) & vbCr, 300) 'XMIT Total Time LSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D1, 4) & formattedHex(outBuf(&H15F), 2) & vbCr, 300) 'XMIT Time MSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D1, 4) & formattedHex(outBuf(&H15F), 2) & vbCr, 300) 'XMIT Time MSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D2, 4) & formattedHex(outBuf(&H160), 2) & vbCr, 300) 'XMIT Stagger LSB Time
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D2, 4) & formattedHex(outBuf(&H160), 2) & vbCr, 300) 'XMIT Stagger LSB Time
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D3, 4) & formattedHex(outBuf(&H161), 2) & vbCr, 300) 'XMIT Stagger MSB Time
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D3, 4) & formattedHex(outBuf(&H161), 2) & vbCr, 300) 'XMIT Stagger MSB Time
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D6, 4) & formattedHex(outBuf(&H164), 2) & vbCr, 300) 'XMIT Stagger Percent MSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D6, 4) & formattedHex(outBuf(&H164), 2) & vbCr, 300) 'XMIT Stagger Percent MSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D7, 4) & formattedHex(outBuf(&H165), 2) & vbCr, 300) 'XMIT Stagger Percent LSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D7, 4) & formattedHex(outBuf(&H165), 2) & vbCr, 300) 'XMIT Stagger Percent LSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D8, 4) & formattedHex(outBuf(&H166), 2) & vbCr, 300) 'XMIT Min On Time MSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D8, 4) & formattedHex(outBuf(&H166), 2) & vbCr, 300) 'XMIT Min On Time MSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2D9, 4) & formattedHex(outBuf(&H167), 2) & vbCr, 300) 'XMIT Min On Time LSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2D9, 4) & formattedHex(outBuf(&H167), 2) & vbCr, 300) 'XMIT Min On Time LSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
-            SendChar("*53" & formattedHexInt(&H2E2, 4) & formattedHex(outBuf(&H179), 2) & vbCr, 300) 'CW Volume
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E2, 4) & formattedHex(outBuf(&H179), 2) & vbCr, 300) 'CW Volume
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2E3, 4) & formattedHex(outBuf(&H17A), 2) & vbCr, 300) 'CW ID Transmit Interval
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E3, 4) & formattedHex(outBuf(&H17A), 2) & vbCr, 300) 'CW ID Transmit Interval
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2E4, 4) & formattedHex(outBuf(&H17B), 2) & vbCr, 300) 'CW Tone Freq MSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E4, 4) & formattedHex(outBuf(&H17B), 2) & vbCr, 300) 'CW Tone Freq MSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2E5, 4) & formattedHex(outBuf(&H17C), 2) & vbCr, 300) 'CW Tone Freq LSB
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E5, 4) & formattedHex(outBuf(&H17C), 2) & vbCr, 300) 'CW Tone Freq LSB
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
@@ -160,18 +160,18 @@ Partial Public Class frmMain
             ProgressBar1.Refresh()
 
 
-            SendChar("*53" & formattedHexInt(&H2E8, 4) & formattedHex(outBuf(&H175), 2) & vbCr, 300) 'Repeater Protocol Timeout Time
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E8, 4) & formattedHex(outBuf(&H175), 2) & vbCr, 300) 'Repeater Protocol Timeout Time
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
-            SendChar("*53" & formattedHexInt(&H2E7, 4) & formattedHex(outBuf(&H178), 2) & vbCr, 300) 'Repeater Protocol Message Retry Limit
-            ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
-            ProgressBar1.Refresh()
-
-            SendChar("*53" & formattedHexInt(&H2E9, 4) & formattedHex(outBuf(&H170), 2) & vbCr, 300) 'Hang Time Value
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E7, 4) & formattedHex(outBuf(&H178), 2) & vbCr, 300) 'Repeater Protocol Message Retry Limit
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
-            SendChar("*53" & formattedHexInt(&H2EA, 4) & formattedHex(outBuf(&H15D), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2E9, 4) & formattedHex(outBuf(&H170), 2) & vbCr, 300) 'Hang Time Value
+            ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
+            ProgressBar1.Refresh()
+
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(&H2EA, 4) & formattedHex(outBuf(&H15D), 2) & vbCr, 300)
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
         End If
@@ -186,29 +186,29 @@ Partial Public Class frmMain
             For i = 0 To 1
                 ' Offset (i * 80) + 136 + 68 is 204 (&HCC) for i = 0 and 284 for i = 1. The two
                 ' bytes are joined high byte first into four hex digits before hex2num.
-                resp = hex2num(formattedHex(outBuf((i * 80) + 136 + 68), 2) & formattedHex(outBuf((i * 80) + 136 + 68 + 1), 2))
-                SendCmd("*17" & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Tx Freq Offset autocal
+                resp = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset + 1), 2))
+                SendCmd(cmd_Hi_Power & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Tx Freq Offset autocal
                 ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
                 ProgressBar1.Refresh()
             Next
 
             '*** corrected code added 4/21/06 ***
             resp = formattedHex(outBuf(&H28F), 2) & formattedHex(outBuf(&H28E), 2)
-            SendCmd("*53" & formattedHexInt(&H28E, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNHIPWR, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
             For i = 0 To 1
                 ' Same layout as the Tx loop but two bytes earlier: offsets 202 and 282.
-                resp = hex2num(formattedHex(outBuf((i * 80) + 136 + 66), 2) & formattedHex(outBuf((i * 80) + 136 + 66 + 1), 2))
-                SendCmd("*18" & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Rx Freq Offset autocal
+                resp = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset + 1), 2))
+                SendCmd(cmd_Lo_Power & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Rx Freq Offset autocal
                 ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
                 ProgressBar1.Refresh()
             Next
 
             '*** corrected code added 4/21/06 ***
             resp = formattedHex(outBuf(&H28D), 2) & formattedHex(outBuf(&H28C), 2)
-            SendCmd("*53" & formattedHexInt(&H28C, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNLOPWR, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
@@ -240,7 +240,7 @@ Partial Public Class frmMain
             Else
                 resp = formattedString(outBuf(&HC0), 3)
             End If
-            SendCmd("*15" & resp & vbCr, 1, 2, 1)
+            SendCmd(cmd_Aux_In_Lvl & resp & vbCr, 1, 2, 1)
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
 
 
@@ -249,11 +249,11 @@ Partial Public Class frmMain
             Else
                 resp = formattedString(outBuf(&HC4), 3)
             End If
-            SendCmd("*10" & resp & vbCr, 1, 2, 1)
+            SendCmd(cmd_Aux_Out_Lvl & resp & vbCr, 1, 2, 1)
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         End If
 
-        SendChar("*04" & vbCr, 500)
+        SendChar(cmd_Update_EE, 500)
     End Sub
 
     Sub InitOldTuneInfo()
@@ -268,7 +268,7 @@ Partial Public Class frmMain
 
         ' Codes 2, 4, 5 and 6 are the test-pattern modes (BER, packet, square wave, TX carrier)
         ' and need confirmation. Codes 0, 1 and 3 commit without asking.
-        If TestPinMode = 2 Or TestPinMode = 4 Or TestPinMode = 5 Or TestPinMode = 6 Then
+        If TestPinMode = ModeProtocols.MODE_BER Or TestPinMode = ModeProtocols.MODE_TX_PACKET_GEN Or TestPinMode = ModeProtocols.MODE_SQUARE_GEN Or TestPinMode = ModeProtocols.MODE_TX_CARRIER Then
             Dim answer As Integer
             answer = MsgBox("Modem Protocol is set to a Test Pattern. Do you want to Update Radio with a test pattern?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Modem Protocol")
             If answer = MsgBoxResult.No Then Exit Sub
@@ -276,7 +276,7 @@ Partial Public Class frmMain
 
         Me.Cursor = Cursors.WaitCursor
         If cmbSelectChan.SelectedIndex <> 2 Then cmbSelectChan.SelectedIndex = 2
-        SendChar("*04" & vbCr, 500)
+        SendChar(cmd_Update_EE, 500)
         ' Committing clears every pending-change flag, including &H800 set by the protocol
         ' handlers.
         ChangesMade = 0
@@ -289,7 +289,7 @@ Partial Public Class frmMain
         For i = 0 To 4
             ' Addresses are 632 + i * 4, i.e. 632, 636 … 648. Each value is sent as 8 hex digits,
             ' most significant first, e.g. &H12345678 goes as "12345678".
-            SendChar("*53" & formattedHexInt(632 + (i * 4), 4) & Mid(formattedHexInt(PwrTblFreq(i), 8), 1, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 3, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 5, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 7, 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(EE_PwrTblFreq + (i * 4), 4) & Mid(formattedHexInt(PwrTblFreq(i), 8), 1, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 3, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 5, 2) & Mid(formattedHexInt(PwrTblFreq(i), 8), 7, 2) & vbCr, 300)
         Next i
 
     End Sub
@@ -299,8 +299,8 @@ Partial Public Class frmMain
         For i = 0 To 12
             ' The index must be selected with *61 before *65 writes that level. Entries 0..12 are
             ' written, 13 in all.
-            SendChar("*61" & formattedHexInt(i, 2) & vbCr, 300)
-            SendChar("*65" & formattedHexInt(PwrTblPwrLvl(i), 4) & vbCr, 300)
+            SendChar(cmd_Set_Pwr_Idx & formattedHexInt(i, 2) & vbCr, 300)
+            SendChar(cmd_Set_Pwr_Ary_Val & formattedHexInt(PwrTblPwrLvl(i), 4) & vbCr, 300)
         Next i
     End Sub
 
@@ -316,7 +316,7 @@ Partial Public Class frmMain
                 If FreqPnts >= LastFreq + 1 Or LevelPnts >= LastPower + 1 Then
                     PwrTblPot(FreqPnts, LevelPnts) = 0
                 End If
-                SendCmd("*68" & formattedHexInt(FreqPnts, 2) & formattedHexInt(LevelPnts, 2) & formattedHexInt(PwrTblPot(FreqPnts, LevelPnts), 2) & vbCr, 1, 2, 1)
+                SendCmd(cmd_Wr_Pwr_Val & formattedHexInt(FreqPnts, 2) & formattedHexInt(LevelPnts, 2) & formattedHexInt(PwrTblPot(FreqPnts, LevelPnts), 2) & vbCr, 1, 2, 1)
             Next
         Next
 
@@ -338,7 +338,7 @@ Partial Public Class frmMain
                 TempRamChan = 0
                 WritePwrTblPots()
 
-                SendChar("*04" & vbCr, 500)
+                SendChar(cmd_Update_EE, 500)
 
                 ' Reading stays True while the table is reloaded, so handlers that check Reading
                 ' do not send the loaded values back to the radio.
@@ -384,7 +384,7 @@ Partial Public Class frmMain
             End If
         End If
 
-        SendChar("*07" & vbCr, 200)
+        SendChar(cmd_Rd_Model, 200)
 
         ' Only three characters, starting at position 13, are compared between the radio's reply
         ' and the model label.
@@ -410,7 +410,7 @@ Partial Public Class frmMain
         ' The bar is forced to 100 at the end regardless of how many steps were taken.
         ProgressBar1.Value = 100
         ProgressBar1.Refresh()
-        SendChar("*04" & vbCr, 500)
+        SendChar(cmd_Update_EE, 500)
         Comm.Reset()
         ' The radio is read back after cloning, so the screen shows what it actually holds.
         ReadRadio()
@@ -491,7 +491,7 @@ Partial Public Class frmMain
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
             rbLowLatPro2.Checked = True
-            TestPinMode = 0
+            TestPinMode = ModeProtocols.MODE_LOWLATPRO
             ' Every other mode clears rbTXCarrierMode explicitly, and the TX carrier handler does
             ' not clear the others.
             rbTXCarrierMode.Checked = False
@@ -518,7 +518,7 @@ Partial Public Class frmMain
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
             rbStrProt2.Checked = True
-            TestPinMode = 1
+            TestPinMode = ModeProtocols.MODE_VSP
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbStrProt.Text
             If Reading = False Then
@@ -536,7 +536,7 @@ Partial Public Class frmMain
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
             rbBER2.Checked = True
-            TestPinMode = 2
+            TestPinMode = ModeProtocols.MODE_BER
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbBER.Text
             If Reading = False Then
@@ -556,7 +556,7 @@ Partial Public Class frmMain
             gbRalredorProt.Visible = True
             gbProtocol2.Visible = True
             rbRalredorProt2.Checked = True
-            TestPinMode = 3
+            TestPinMode = ModeProtocols.MODE_RALREDOR_2_00
             rbTXCarrierMode.Checked = False
             lblModemProtocol.Text = rbRalredorProt.Text
             If Reading = False Then
@@ -571,7 +571,7 @@ Partial Public Class frmMain
 
     Private Sub rbTestPinModePacket_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbTestPinModePacket.CheckedChanged
         If rbTestPinModePacket.Checked = True Then
-            TestPinMode = 4
+            TestPinMode = ModeProtocols.MODE_TX_PACKET_GEN
             gbRalredorProt.Visible = False
             gbProtocol2.Visible = False
             rbTestPinModePacket2.Checked = True
@@ -589,7 +589,7 @@ Partial Public Class frmMain
 
     Private Sub rbSQUARE_GEN_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbSQUARE_GEN.CheckedChanged
         If rbSQUARE_GEN.Checked = True Then
-            TestPinMode = 5
+            TestPinMode = ModeProtocols.MODE_SQUARE_GEN
             lblModemProtocol.Text = rbSQUARE_GEN.Text
             rbSQUARE_GEN2.Checked = True
             gbRalredorProt.Visible = False
@@ -607,7 +607,7 @@ Partial Public Class frmMain
 
     Private Sub rbTXCarrierMode_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbTXCarrierMode.CheckedChanged
         If rbTXCarrierMode.Checked = True Then
-            TestPinMode = 6
+            TestPinMode = ModeProtocols.MODE_TX_CARRIER
             lblModemProtocol.Text = rbTXCarrierMode.Text
             rbTXCarrierMode2.Checked = True
             gbRalredorProt.Visible = False
@@ -626,7 +626,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
 
         ' Same address (&H2BC) that InitOldSettingInfo uses for the converted protocol.
-        SendChar("*53" & formattedHexInt(&H2BC, 4) & formattedHex(TestPinMode, 2) & vbCr, 300)
+        SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_protocol, 4) & formattedHex(TestPinMode, 2) & vbCr, 300)
 
         ' Bit &H800 marks a protocol change; UpdateProtocolCfg sets the same bit.
         ChangesMade = ChangesMade Or (&H800)
@@ -670,9 +670,9 @@ Partial Public Class frmMain
         End If
         ' During Init the same address is written with *47 instead of *53.
         If Init = True Then
-            SendCmd("*47" & formattedHexInt(&H2E6, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & vbCr, 1, 2, 1) 'Repeater Protocol Config
+            SendCmd(cmd_Wrt_RAM_woRst & formattedHexInt(Ram_RP_ProtocolCfg, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & vbCr, 1, 2, 1) 'Repeater Protocol Config
         Else
-            SendCmd("*53" & formattedHexInt(&H2E6, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & vbCr, 1, 2, 1) 'Repeater Protocol Config
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_ProtocolCfg, 4) & formattedHex(RadioData.ModemPrefs.RP_ProtocolCfg, 2) & vbCr, 1, 2, 1) 'Repeater Protocol Config
         End If
         ChangesMade = ChangesMade Or (&H800)
         Me.Cursor = Cursors.Default
