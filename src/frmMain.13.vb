@@ -179,36 +179,36 @@ Partial Public Class frmMain
 
     Sub InitTuneInfo()
         Dim i As Integer
-        Dim temp As Single
-        Dim resp As String
+        Dim sqLevel As Single
+        Dim cmdVal As String
 
         If full_restore = True Then
             For i = 0 To 1
                 ' Offset (i * 80) + 136 + 68 is 204 (&HCC) for i = 0 and 284 for i = 1. The two
                 ' bytes are joined high byte first into four hex digits before hex2num.
-                resp = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset + 1), 2))
-                SendCmd(cmd_Hi_Power & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Tx Freq Offset autocal
+                cmdVal = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowHiOffset + 1), 2))
+                SendCmd(cmd_Hi_Power & formattedString(cmdVal, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Tx Freq Offset autocal
                 ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
                 ProgressBar1.Refresh()
             Next
 
             '*** corrected code added 4/21/06 ***
-            resp = formattedHex(outBuf(&H28F), 2) & formattedHex(outBuf(&H28E), 2)
-            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNHIPWR, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
+            cmdVal = formattedHex(outBuf(&H28F), 2) & formattedHex(outBuf(&H28E), 2)
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNHIPWR, 4) & cmdVal & vbCr, 1, 2, 1) 'ADDED 4-21-06
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
             For i = 0 To 1
                 ' Same layout as the Tx loop but two bytes earlier: offsets 202 and 282.
-                resp = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset + 1), 2))
-                SendCmd(cmd_Lo_Power & formattedString(resp, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Rx Freq Offset autocal
+                cmdVal = hex2num(formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset), 2) & formattedHex(outBuf((i * SZ_CHANNEL_STRUCT) + EEChanStart + EE_PowLowOffset + 1), 2))
+                SendCmd(cmd_Lo_Power & formattedString(cmdVal, 4) & i & vbCr, 2, 2, 1) 'Part of code to fix Rx Freq Offset autocal
                 ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
                 ProgressBar1.Refresh()
             Next
 
             '*** corrected code added 4/21/06 ***
-            resp = formattedHex(outBuf(&H28D), 2) & formattedHex(outBuf(&H28C), 2)
-            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNLOPWR, 4) & resp & vbCr, 1, 2, 1) 'ADDED 4-21-06
+            cmdVal = formattedHex(outBuf(&H28D), 2) & formattedHex(outBuf(&H28C), 2)
+            SendCmd(cmd_Wrt_RAM_w & formattedHexInt(Ram_COMNLOPWR, 4) & cmdVal & vbCr, 1, 2, 1) 'ADDED 4-21-06
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
             ProgressBar1.Refresh()
 
@@ -218,16 +218,16 @@ Partial Public Class frmMain
                 ' Two bytes, high byte first, e.g. &HFF,&H38 = 65336; the next line turns it into
                 ' (65536 - 65336) * -1 / 10 = -20. The stored value is taken as a negative number
                 ' in tenths.
-                temp = (currAlignmentData.CarDetOnSet(0, 0) * 256) + currAlignmentData.CarDetOnSet(0, 1)
-                temp = (65536 - temp) * -1 / 10
-                rtbHiSq.Text = temp.ToString
+                sqLevel = (currAlignmentData.CarDetOnSet(0, 0) * 256) + currAlignmentData.CarDetOnSet(0, 1)
+                sqLevel = (65536 - sqLevel) * -1 / 10
+                rtbHiSq.Text = sqLevel.ToString
                 UpdateHiSq()
 
                 currAlignmentData.CarDetOffSet(0, 0) = outBuf(&HD4)
                 currAlignmentData.CarDetOffSet(0, 1) = outBuf(&HD4 + 1)
-                temp = (currAlignmentData.CarDetOffSet(0, 0) * 256) + currAlignmentData.CarDetOffSet(0, 1)
-                temp = (65536 - temp) * -1 / 10
-                rtbLoSqSet.Text = temp.ToString
+                sqLevel = (currAlignmentData.CarDetOffSet(0, 0) * 256) + currAlignmentData.CarDetOffSet(0, 1)
+                sqLevel = (65536 - sqLevel) * -1 / 10
+                rtbLoSqSet.Text = sqLevel.ToString
                 UpdateLoSqSet()
             End If
         End If
@@ -236,20 +236,20 @@ Partial Public Class frmMain
             ' A zero byte is sent as "000"; other values go through formattedString to three
             ' characters.
             If outBuf(&HC0) = 0 Then
-                resp = "000"
+                cmdVal = "000"
             Else
-                resp = formattedString(outBuf(&HC0), 3)
+                cmdVal = formattedString(outBuf(&HC0), 3)
             End If
-            SendCmd(cmd_Aux_In_Lvl & resp & vbCr, 1, 2, 1)
+            SendCmd(cmd_Aux_In_Lvl & cmdVal & vbCr, 1, 2, 1)
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
 
 
             If outBuf(&HC4) = 0 Then
-                resp = "000"
+                cmdVal = "000"
             Else
-                resp = formattedString(outBuf(&HC4), 3)
+                cmdVal = formattedString(outBuf(&HC4), 3)
             End If
-            SendCmd(cmd_Aux_Out_Lvl & resp & vbCr, 1, 2, 1)
+            SendCmd(cmd_Aux_Out_Lvl & cmdVal & vbCr, 1, 2, 1)
             ProgressBar1.Value = ProgressBar1.Value + ProgBar1Num
         End If
 
@@ -431,32 +431,32 @@ Partial Public Class frmMain
         Dim RxCount As Integer
         RxCount = SerialPort1.BytesToRead
         If RxCount > 0 Then
-            Dim i_temp As Integer
-            Dim i2_temp As Integer
-            i_temp = 0
+            Dim idlePolls As Integer
+            Dim byteCount As Integer
+            idlePolls = 0
             ' Any new byte resets the idle count, so this loop returns only after ten polls in a
             ' row (10 × 50 ms = 500 ms) with no growth in BytesToRead, and it blocks the UI thread
             ' while it waits.
             Do 'basically to let any remaining data in the serial register load into the buffer
-                i2_temp = SerialPort1.BytesToRead
-                If i2_temp > RxCount Then
-                    RxCount = i2_temp
-                    i_temp = 0
+                byteCount = SerialPort1.BytesToRead
+                If byteCount > RxCount Then
+                    RxCount = byteCount
+                    idlePolls = 0
                 Else
-                    i_temp = i_temp + 1
+                    idlePolls = idlePolls + 1
                     System.Threading.Thread.Sleep(50)
                 End If
-            Loop Until i_temp = 10
+            Loop Until idlePolls = 10
 
-            Dim bytin(i2_temp) As Byte
+            Dim bytin(byteCount) As Byte
 
 
-            SerialPort1.Read(bytin, 0, i2_temp)
+            SerialPort1.Read(bytin, 0, byteCount)
 
             ' Echo is replaced, not appended, on every poll, so it holds only the latest reply;
             ' cmdClone reads it right after sending *07.
             Echo = Chr(bytin(0))
-            For i As Integer = 1 To i2_temp - 1
+            For i As Integer = 1 To byteCount - 1
                 Echo = Echo & Chr(bytin(i))
             Next
 
