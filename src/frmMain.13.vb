@@ -269,9 +269,7 @@ Partial Public Class frmMain
         ' Codes 2, 4, 5 and 6 are the test-pattern modes (BER, packet, square wave, TX carrier)
         ' and need confirmation. Codes 0, 1 and 3 commit without asking.
         If TestPinMode = ModeProtocols.MODE_BER Or TestPinMode = ModeProtocols.MODE_TX_PACKET_GEN Or TestPinMode = ModeProtocols.MODE_SQUARE_GEN Or TestPinMode = ModeProtocols.MODE_TX_CARRIER Then
-            Dim answer As Integer
-            answer = MsgBox("Modem Protocol is set to a Test Pattern. Do you want to Update Radio with a test pattern?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Modem Protocol")
-            If answer = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Modem Protocol is set to a Test Pattern. Do you want to Update Radio with a test pattern?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Modem Protocol") = MsgBoxResult.No Then Exit Sub
         End If
 
         Me.Cursor = Cursors.WaitCursor
