@@ -74,7 +74,7 @@ Partial Public Class frmMain
             ' CByte throws above 255 and on empty text, so the range check above has to keep the
             ' value within 0 to 255. The four ID boxes differ only in this number: 720 system, 721
             ' group, 722 unit, 723 subunit.
-            SendChar("*53" + formattedHexInt(720, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
+            SendChar(cmd_Wrt_RAM_w + formattedHexInt(Ram_RP_SYSTEM_ID, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
             Me.Cursor = Cursors.Default
             Structures.RadioData.ModemPrefs.RP_SYSTEM_ID = CByte(sender.Text)
             ' The Or sets bit 2048 and keeps the other pending flags. Repeating it on a second
@@ -139,7 +139,7 @@ Partial Public Class frmMain
                 rtbRP_SUBUNIT_ID.Text
 
             Me.Cursor = Cursors.WaitCursor
-            SendChar("*53" + formattedHexInt(721, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
+            SendChar(cmd_Wrt_RAM_w + formattedHexInt(Ram_RP_GROUP_ID, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
             Me.Cursor = Cursors.Default
             Structures.RadioData.ModemPrefs.RP_GROUP_ID = CByte(sender.Text)
             ChangesMade = ChangesMade Or 2048
@@ -202,7 +202,7 @@ Partial Public Class frmMain
                 rtbRP_SUBUNIT_ID.Text
 
             Me.Cursor = Cursors.WaitCursor
-            SendChar("*53" + formattedHexInt(722, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
+            SendChar(cmd_Wrt_RAM_w + formattedHexInt(Ram_RP_UNIT_ID, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
             Me.Cursor = Cursors.Default
             Structures.RadioData.ModemPrefs.RP_UNIT_ID = CByte(sender.Text)
             ChangesMade = ChangesMade Or 2048
@@ -265,7 +265,7 @@ Partial Public Class frmMain
                 rtbRP_SUBUNIT_ID.Text
 
             Me.Cursor = Cursors.WaitCursor
-            SendChar("*53" + formattedHexInt(723, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
+            SendChar(cmd_Wrt_RAM_w + formattedHexInt(Ram_RP_SUBUNIT_ID, 4) + formattedHex(CByte(sender.Text), 2) + Chr(13), 300)
             Me.Cursor = Cursors.Default
             Structures.RadioData.ModemPrefs.RP_SUBUNIT_ID = CByte(sender.Text)
             ChangesMade = ChangesMade Or 2048
