@@ -59,7 +59,7 @@ Partial Public Class frmMain
                 ' CByte throws OverflowException for text above 255, so only values that fit in a
                 ' byte can be sent or stored. The command is "*53", then the parameter number 726
                 ' (2D6 in hex) and the value, then a carriage return.
-                SendChar("*53" & formattedHexInt(726, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_SYSTEM_ID, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
                 Me.Cursor = Cursors.Default
                 'this is not really necessary but keeps everything in sync 
                 RadioData.ModemPrefs.RP_DD_SYSTEM_ID = CByte(sender.Text)
@@ -127,7 +127,7 @@ Partial Public Class frmMain
                 Me.Cursor = Cursors.WaitCursor
                 ' Group uses parameter 727, unit 728 and subunit 729. Each box must keep its own
                 ' number or the value lands in another field.
-                SendChar("*53" & formattedHexInt(727, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_GROUP_ID, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
                 Me.Cursor = Cursors.Default
                 'this is not really necessary but keeps everything in sync 
                 RadioData.ModemPrefs.RP_DD_GROUP_ID = CByte(sender.Text)
@@ -181,7 +181,7 @@ Partial Public Class frmMain
                 lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & _
                                       rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                 Me.Cursor = Cursors.WaitCursor
-                SendChar("*53" & formattedHexInt(728, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_UNIT_ID, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
                 Me.Cursor = Cursors.Default
                 'this is not really necessary but keeps everything in sync 
                 RadioData.ModemPrefs.RP_DD_UNIT_ID = CByte(sender.Text)
@@ -235,7 +235,7 @@ Partial Public Class frmMain
                 lblDDStationID.Text = rtbRP_DD_SYSTEM_ID.Text & "." & rtbRP_DD_GROUP_ID.Text & "." & _
                                       rtbRP_DD_UNIT_ID.Text & "." & rtbRP_DD_SUBUNIT_ID.Text
                 Me.Cursor = Cursors.WaitCursor
-                SendChar("*53" & formattedHexInt(729, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DD_SUBUNIT_ID, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300)
                 Me.Cursor = Cursors.Default
                 'this is not really necessary but keeps everything in sync 
                 RadioData.ModemPrefs.RP_DD_SUBUNIT_ID = CByte(sender.Text)
