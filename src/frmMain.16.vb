@@ -54,10 +54,10 @@ Partial Public Class frmMain
                 lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text
                 'send data
                 Me.Cursor = Cursors.WaitCursor
-                ' Concatenating the integer 53 yields the text "53", so every command here begins
+                ' cmd_Wrt_RAM_w is the text "*53", so every command here begins
                 ' "*53" and ends with a carriage return; only the second field and the value
                 ' differ between the four boxes.
-                SendChar("*" & 53 & formattedHexInt(738, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SYSTEM_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
                 ' The preference is written only after the command has been sent.
                 Structures.RadioData.ModemPrefs.RP_SYSTEM_MASK = CByte(sender.Text)
@@ -122,7 +122,7 @@ Partial Public Class frmMain
                 'send data
                 Me.Cursor = Cursors.WaitCursor
                 ' Same command as the system mask, with 739 as the second field.
-                SendChar("*" & 53 & formattedHexInt(739, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_GROUP_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
                 Structures.RadioData.ModemPrefs.RP_GROUP_MASK = CByte(sender.Text)
                 ChangesMade = ChangesMade Or 2048
@@ -178,7 +178,7 @@ Partial Public Class frmMain
                 'send data
                 Me.Cursor = Cursors.WaitCursor
                 ' Same command as the system mask, with 740 as the second field.
-                SendChar("*" & 53 & formattedHexInt(740, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_UNIT_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
                 Structures.RadioData.ModemPrefs.RP_UNIT_MASK = CByte(sender.Text)
                 ChangesMade = ChangesMade Or 2048
@@ -233,7 +233,7 @@ Partial Public Class frmMain
                 'send data
                 Me.Cursor = Cursors.WaitCursor
                 ' Same command as the system mask, with 741 as the second field.
-                SendChar("*" & 53 & formattedHexInt(741, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNET_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
                 Structures.RadioData.ModemPrefs.RP_SUBNET_MASK = CByte(sender.Text)
                 ChangesMade = ChangesMade Or 2048
