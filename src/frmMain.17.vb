@@ -82,9 +82,9 @@ Partial Public Class frmMain
 
         ' Command is "*" + 53 + ADR + DATA + CR. The word is sent in its paired, reordered form
         ' from FormatFSW, not as typed.
-        Comm.SendChar("*53" & formattedHexInt(706, 4) & tstr2 & Chr(13), 300)
+        Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW, 4) & tstr2 & Chr(13), 300)
         ' The symbol count goes to a separate address and must match the word sent just above.
-        Comm.SendChar("*53" & formattedHexInt(712, 4) & formattedHex(CByte(NumSymbolsFSW), 2) & Chr(13), 300)
+        Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_n_FSW_sym, 4) & formattedHex(CByte(NumSymbolsFSW), 2) & Chr(13), 300)
 
         Cursor = Cursors.Default
 
@@ -171,7 +171,7 @@ Partial Public Class frmMain
 
                 ' The device is written before ModemPrefs is updated, so ModemPrefs only changes
                 ' once the send line has run.
-                Comm.SendChar("*53" & formattedHexInt(744, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
+                Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_MsgRtyLim, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
 
                 Cursor = Cursors.Default
 
@@ -245,7 +245,7 @@ Partial Public Class frmMain
                 Cursor = Cursors.WaitCursor
 
                 ' Same command layout as the other retry fields, but at address 743.
-                Comm.SendChar("*53" & formattedHexInt(743, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
+                Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_TimeOutTime, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
 
                 Cursor = Cursors.Default
 
@@ -316,7 +316,7 @@ Partial Public Class frmMain
 
                 ' Same command layout at address 745. This box also recentres its text after each
                 ' accepted digit and after Escape.
-                Comm.SendChar("*53" & formattedHexInt(745, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
+                Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_DeadCarBefrSymSync, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
 
                 Cursor = Cursors.Default
 
@@ -386,7 +386,7 @@ Partial Public Class frmMain
                 Cursor = Cursors.WaitCursor
 
                 ' Same command layout at address 746.
-                Comm.SendChar("*53" & formattedHexInt(746, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
+                Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_PartPacketTimeOut, 4) & formattedHex(CByte(sender.Text), 2) & Chr(13), 300) '* + 53 + ADR + DATA
 
                 Cursor = Cursors.Default
 
