@@ -75,14 +75,14 @@ Partial Public Class frmMain
         lblFSW3.Text = RadioData.ModemPrefs.FSW
         lblFSW.Text = RadioData.ModemPrefs.FSW
 
-        Dim tstr2 As String = cbFSW.Text
-        FormatFSW(tstr2)
+        Dim fswToSend As String = cbFSW.Text
+        FormatFSW(fswToSend)
 
         Cursor = Cursors.WaitCursor
 
         ' Command is "*" + 53 + ADR + DATA + CR. The word is sent in its paired, reordered form
         ' from FormatFSW, not as typed.
-        Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW, 4) & tstr2 & Chr(13), 300)
+        Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_FSW, 4) & fswToSend & Chr(13), 300)
         ' The symbol count goes to a separate address and must match the word sent just above.
         Comm.SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_n_FSW_sym, 4) & formattedHex(CByte(NumSymbolsFSW), 2) & Chr(13), 300)
 
@@ -91,33 +91,33 @@ Partial Public Class frmMain
     End Sub
 #End Region
 
-#Region "Sub FormatFSW(ByRef tstr2 As String)"
+#Region "Sub FormatFSW(ByRef fsw As String)"
     ''' <summary>
     ''' Reverses the pairs of characters. An odd length first emits "0" and the last character. For
     ''' example, "ABCDE" becomes "0ECDAB" and "ABCD" becomes "CDAB". The characters inside each pair
     ''' keep their order.
     ''' </summary>
-    Private Sub FormatFSW(ByRef tstr2 As String)
+    Private Sub FormatFSW(ByRef fsw As String)
 
-        Dim Ji As Integer
-        Dim tstr3 As String = ""
+        Dim pos As Integer
+        Dim reversed As String = ""
 
-        If Len(tstr2) Mod 2 > 0 Then
-            Ji = Len(tstr2) - 2
-            tstr3 = tstr3 & "0" & Microsoft.VisualBasic.Right(tstr2, 1)
-            Do While Ji > 0
-                tstr3 = tstr3 & Mid(tstr2, Ji, 2)
-                Ji = Ji - 2
+        If Len(fsw) Mod 2 > 0 Then
+            pos = Len(fsw) - 2
+            reversed = reversed & "0" & Microsoft.VisualBasic.Right(fsw, 1)
+            Do While pos > 0
+                reversed = reversed & Mid(fsw, pos, 2)
+                pos = pos - 2
             Loop
         Else
-            Ji = Len(tstr2) - 1
-            Do While Ji > 0
-                tstr3 = tstr3 & Mid(tstr2, Ji, 2)
-                Ji = Ji - 2
+            pos = Len(fsw) - 1
+            Do While pos > 0
+                reversed = reversed & Mid(fsw, pos, 2)
+                pos = pos - 2
             Loop
         End If
 
-        tstr2 = tstr3
+        fsw = reversed
 
     End Sub
 #End Region
