@@ -11,10 +11,10 @@ Partial Class frmMain
     ''' </summary>
     Private Sub txtFREQLOWLIM_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFREQLOWLIM.KeyPress
         Dim Ret As String
-        Dim temp As String
-        Dim text1 As Double
-        Dim TempLength As Byte
-        Dim I As Byte
+        Dim LimitHex As String
+        Dim Limit As Double
+        Dim HexPos As Byte
+        Dim FirstDigits As Byte
         ' Space and Escape are discarded. Enter is consumed and starts the write instead of
         ' reaching the box.
         If e.KeyChar = Chr(Keys.Space) Then e.KeyChar = ""
@@ -25,50 +25,46 @@ Partial Class frmMain
             sender.MaxLength = MyLength
             Ret = formattedString2(Val(sender.text), 9)
             txtFREQLOWLIM.Text = Ret
-            text1 = CDbl(Ret)
+            Limit = CDbl(Ret)
             ' Hex rounds the Double to a whole number. It is padded with zeros to 8 digits, so a
             ' limit below 16,777,216 splits into four bytes as well, e.g. 136 is 00000088.
-            temp = Hex(text1).PadLeft(8, "0"c)
+            LimitHex = Hex(Limit).PadLeft(8, "0"c)
             ' With 7 digits the first byte has one hex digit and the pairs start at position 2.
             ' With 8 digits the pairs start at position 3. Example: 136000000 is 81B3200, written
             ' as 8, 1B, 32, 00 to addresses 27, 26, 25, 24.
-            If Len(temp) = 7 Then
-                TempLength = 0
-                I = 1
+            If Len(LimitHex) = 7 Then
+                HexPos = 0
+                FirstDigits = 1
             Else
-                TempLength = 1
-                I = 2
+                HexPos = 1
+                FirstDigits = 2
             End If
             ' The most significant byte goes to the highest address, 27, and the least significant
             ' to 24. A failed write stops the sequence. Bytes already written stay on the device,
             ' and *04 is not sent.
-            If sendcmd(("*53" & formattedHexInt(27, 4) & formattedString(Mid(temp, 1, I), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQLOW + 3, 4) & formattedString(Mid(LimitHex, 1, FirstDigits), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
             ' Each step moves two hex digits along. Example: 400000000 is 17D78400, so after "17"
             ' the positions 3, 5 and 7 give D7, 84 and 00.
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(26, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQLOW + 2, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(25, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQLOW + 1, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(24, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQLOW, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
             ' *04 follows only when all four writes succeeded. Its own result is not checked.
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
             Cursor = Cursors.Default
             Refresh()
         Else
@@ -83,10 +79,10 @@ Partial Class frmMain
     ''' </summary>
     Private Sub txtFREQHILIM_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFREQHILIM.KeyPress
         Dim Ret As String
-        Dim temp As String
-        Dim text1 As Double
-        Dim TempLength As Byte
-        Dim I As Byte
+        Dim LimitHex As String
+        Dim Limit As Double
+        Dim HexPos As Byte
+        Dim FirstDigits As Byte
 
         If e.KeyChar = Chr(Keys.Space) Then e.KeyChar = ""
         If e.KeyChar = Chr(Keys.Escape) Then e.KeyChar = ""
@@ -95,39 +91,35 @@ Partial Class frmMain
             e.KeyChar = ""
             Ret = formattedString2(Val(sender.text), 9)
             txtFREQHILIM.Text = Ret
-            text1 = CDbl(Ret)
-            temp = Hex(text1).PadLeft(8, "0"c)
-            If Len(temp) = 7 Then
-                TempLength = 0
-                I = 1
+            Limit = CDbl(Ret)
+            LimitHex = Hex(Limit).PadLeft(8, "0"c)
+            If Len(LimitHex) = 7 Then
+                HexPos = 0
+                FirstDigits = 1
             Else
-                TempLength = 1
-                I = 2
+                HexPos = 1
+                FirstDigits = 2
             End If
-            If sendcmd(("*53" & formattedHexInt(31, 4) & formattedString(Mid(temp, 1, I), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQHI + 3, 4) & formattedString(Mid(LimitHex, 1, FirstDigits), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(30, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQHI + 2, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(29, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQHI + 1, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            TempLength = TempLength + 2
-            If sendcmd(("*53" & formattedHexInt(28, 4) & Mid(temp, TempLength, 2) & vbCr), 2, 2, 1) <> True Then
+            HexPos = HexPos + 2
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(EEFREQHI, 4) & Mid(LimitHex, HexPos, 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
             Cursor = Cursors.Default
             Refresh()
         Else
@@ -140,7 +132,7 @@ Partial Class frmMain
     ''' goes to the lowest address, 44, so "450" writes the codes 52, 53 and 48 to 44, 45 and 46.
     ''' </summary>
     Private Sub txtAFreqLow_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAFreqLow.KeyPress
-        Dim temp As String
+        Dim FreqDigits As String
         If e.KeyChar = Chr(Keys.Space) Then e.KeyChar = ""
         If e.KeyChar = Chr(Keys.Escape) Then e.KeyChar = ""
         If e.KeyChar = Chr(Keys.Back) Then Exit Sub
@@ -148,24 +140,21 @@ Partial Class frmMain
             e.KeyChar = ""
             ' Fewer than three digits are padded with zeros on the left, so "45" is written as
             ' "045" and Mid never returns the empty string that Asc raises an error on.
-            temp = formattedString(txtAFreqLow.Text, 3)
-            If sendcmd(("*53" & formattedHexInt(44, 4) & formattedHex(Asc(Mid(temp, 1, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            FreqDigits = formattedString(txtAFreqLow.Text, 3)
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ1, 4) & formattedHex(Asc(Mid(FreqDigits, 1, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            If sendcmd(("*53" & formattedHexInt(45, 4) & formattedHex(Asc(Mid(temp, 2, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ1 + 1, 4) & formattedHex(Asc(Mid(FreqDigits, 2, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            If sendcmd(("*53" & formattedHexInt(46, 4) & formattedHex(Asc(Mid(temp, 3, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ1 + 2, 4) & formattedHex(Asc(Mid(FreqDigits, 3, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
 
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
             Cursor = Cursors.Default
             Refresh()
         Else
@@ -177,30 +166,27 @@ Partial Class frmMain
     ''' Same as the lower alignment frequency, at addresses 50 to 52.
     ''' </summary>
     Private Sub txtAFreqHigh_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAFreqHigh.KeyPress
-        Dim temp As String
+        Dim FreqDigits As String
         If e.KeyChar = Chr(Keys.Space) Then e.KeyChar = ""
         If e.KeyChar = Chr(Keys.Escape) Then e.KeyChar = ""
         If e.KeyChar = Chr(Keys.Back) Then Exit Sub
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
-            temp = formattedString(txtAFreqHigh.Text, 3)
-            If sendcmd(("*53" & formattedHexInt(50, 4) & formattedHex(Asc(Mid(temp, 1, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            FreqDigits = formattedString(txtAFreqHigh.Text, 3)
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ3, 4) & formattedHex(Asc(Mid(FreqDigits, 1, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            If sendcmd(("*53" & formattedHexInt(51, 4) & formattedHex(Asc(Mid(temp, 2, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ3 + 1, 4) & formattedHex(Asc(Mid(FreqDigits, 2, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
-            If sendcmd(("*53" & formattedHexInt(52, 4) & formattedHex(Asc(Mid(temp, 3, 1)), 2) & vbCr), 2, 2, 1) <> True Then
+            If SendCmd(cmd_Wrt_RAM_w & formattedHexInt(AFREQ3 + 2, 4) & formattedHex(Asc(Mid(FreqDigits, 3, 1)), 2) & vbCr, 2, 2, 1) <> True Then
                 MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
                 Exit Sub
-            Else
             End If
 
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
             Cursor = Cursors.Default
             Refresh()
         Else
@@ -210,42 +196,42 @@ Partial Class frmMain
 
 
     Private Sub rbBand(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbVHF2.Click, rbVHF1.Click, rbUHF4.Click, rbUHF3.Click
-        Dim temp As String
-        Dim text1 As String
-        text1 = ""
+        Dim Answer As String
+        Dim BandCode As String
+        BandCode = ""
         ' The warning appears only when the choice crosses between VHF and UHF. VHFmodel changes
         ' as soon as the user accepts.
         If VHFmodel = False And (rbVHF1.Checked = True Or rbVHF2.Checked = True) Then
-            temp = MsgBox("Converting from UHF to VHF is not recommended. Do you wish to continue?", MsgBoxStyle.OkCancel, "Warning!")
-            If temp = vbCancel Then
+            Answer = MsgBox("Converting from UHF to VHF is not recommended. Do you wish to continue?", MsgBoxStyle.OkCancel, "Warning!")
+            If Answer = vbCancel Then
                 GoTo EARLYEXIT
             Else
                 VHFmodel = True
             End If
         ElseIf VHFmodel = True And (rbUHF3.Checked = True Or rbUHF4.Checked = True) Then
-            temp = MsgBox("Converting from VHF to UHF is not recommended. Do you wish to continue?", MsgBoxStyle.OkCancel, "Warning!")
-            If temp = vbCancel Then
+            Answer = MsgBox("Converting from VHF to UHF is not recommended. Do you wish to continue?", MsgBoxStyle.OkCancel, "Warning!")
+            If Answer = vbCancel Then
                 GoTo EARLYEXIT
             Else
                 VHFmodel = False
             End If
         End If
         If rbVHF1.Checked = True Then
-            text1 = "31"
+            BandCode = "31"
         ElseIf rbVHF2.Checked = True Then
-            text1 = "32"
+            BandCode = "32"
         ElseIf rbUHF3.Checked = True Then
-            text1 = "33"
+            BandCode = "33"
         ElseIf rbUHF4.Checked = True Then
-            text1 = "34"
+            BandCode = "34"
         End If
 
         ' The frame is "*53", a four-digit hex address, a two-digit hex value and CR. The band
         ' byte is at address 004E.
-        If sendcmd("*53004E" & text1 & vbCr, 2, 2, 1) <> True Then
+        If SendCmd(cmd_Wrt_RAM_w & EEModelBand & BandCode & vbCr, 2, 2, 1) <> True Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         Else
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
         End If
         Cursor = Cursors.Default
         Refresh()
@@ -267,30 +253,30 @@ EARLYEXIT:
 
 
     Private Sub rbSubBand(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbSB_A.Click, rbSB_B.Click, rbSB_G.Click, rbSB_M.Click, rbSB_0.Click
-        Dim text1 As String
-        text1 = ""
+        Dim SubBandCode As String
+        SubBandCode = ""
         If rbSB_0.Checked = True Then
-            text1 = "30"
+            SubBandCode = "30"
         ElseIf rbSB_G.Checked = True Then
-            text1 = "47"
+            SubBandCode = "47"
         ElseIf rbSB_A.Checked = True Then
-            text1 = "41"
+            SubBandCode = "41"
         ElseIf rbSB_B.Checked = True Then
-            text1 = "42"
+            SubBandCode = "42"
         ElseIf rbSB_M.Checked = True Then
-            text1 = "4D"
+            SubBandCode = "4D"
         End If
         ' A preset disables the free-entry box and hides its label. The box then shows the code
         ' just sent.
         rtbSubBand.Enabled = False
         lbl_SubBand.Visible = False
-        rtbSubBand.Text = text1
+        rtbSubBand.Text = SubBandCode
         rtbSubBand.SelectionAlignment = HorizontalAlignment.Center
         ' Sub-band byte at address 004F.
-        If sendcmd("*53004F" & text1 & vbCr, 2, 2, 1) <> True Then
+        If SendCmd(cmd_Wrt_RAM_w & EEModelSubBand & SubBandCode & vbCr, 2, 2, 1) <> True Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         Else
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
         End If
         Cursor = Cursors.Default
         Refresh()
@@ -310,8 +296,8 @@ EARLYEXIT:
             sender.MaxLength = MyLength
             ' The typed text is sent as the value byte unchanged, so it must be exactly two hex
             ' digits. The label shows that byte as a character only after a successful write.
-            If sendcmd(("*53004F" & sender.text & vbCr), 2, 2, 1) = True Then
-                sendcmd(("*04" & vbCr), 1, 2, 1)
+            If SendCmd(cmd_Wrt_RAM_w & EEModelSubBand & sender.text & vbCr, 2, 2, 1) = True Then
+                SendCmd(cmd_Update_EE, 1, 2, 1)
                 lbl_SubBand.Visible = True
                 lbl_SubBand.Text = Chr(hex2num(sender.text))
             Else
@@ -323,24 +309,24 @@ EARLYEXIT:
     End Sub
 
     Private Sub rbBandwidth(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbBW_S.Click, rbBW_N.Click, rbBW_W.Click
-        Dim text1 As String
-        text1 = ""
+        Dim BandwidthCode As String
+        BandwidthCode = ""
         If rbBW_S.Checked = True Then
-            text1 = "53"
+            BandwidthCode = "53"
         ElseIf rbBW_N.Checked = True Then
-            text1 = "4E"
+            BandwidthCode = "4E"
         ElseIf rbBW_W.Checked = True Then
-            text1 = "57"
+            BandwidthCode = "57"
         End If
         rtbBandwidth.Enabled = False
         lbl_Bandwidth.Visible = False
-        rtbBandwidth.Text = text1
+        rtbBandwidth.Text = BandwidthCode
         rtbBandwidth.SelectionAlignment = HorizontalAlignment.Center
         ' Bandwidth byte at address 0051, using the same frame as the band write.
-        If sendcmd("*530051" & text1 & vbCr, 2, 2, 1) <> True Then
+        If SendCmd(cmd_Wrt_RAM_w & EEModelChBw & BandwidthCode & vbCr, 2, 2, 1) <> True Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         Else
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
         End If
         Cursor = Cursors.Default
         Refresh()
@@ -357,8 +343,8 @@ EARLYEXIT:
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
             sender.MaxLength = MyLength
-            If sendcmd(("*530051" & sender.text & vbCr), 2, 2, 1) = True Then
-                sendcmd(("*04" & vbCr), 1, 2, 1)
+            If SendCmd(cmd_Wrt_RAM_w & EEModelChBw & sender.text & vbCr, 2, 2, 1) = True Then
+                SendCmd(cmd_Update_EE, 1, 2, 1)
                 lbl_Bandwidth.Visible = True
                 lbl_Bandwidth.Text = Chr(hex2num(sender.text))
             Else
@@ -370,24 +356,24 @@ EARLYEXIT:
     End Sub
 
     Private Sub rbCon_B_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbCon_B.Click, rbCon_M.Click, rbCon_S.Click
-        Dim text1 As String
-        text1 = ""
+        Dim ConnectorCode As String
+        ConnectorCode = ""
         If rbCon_B.Checked = True Then
-            text1 = "42"
+            ConnectorCode = "42"
         ElseIf rbCon_M.Checked = True Then
-            text1 = "4D"
+            ConnectorCode = "4D"
         ElseIf rbCon_S.Checked = True Then
-            text1 = "53"
+            ConnectorCode = "53"
         End If
         rtbConnector.Enabled = False
         lbl_Connector.Visible = False
-        rtbConnector.Text = text1
+        rtbConnector.Text = ConnectorCode
         rtbConnector.SelectionAlignment = HorizontalAlignment.Center
         ' Connector byte at address 0050.
-        If sendcmd("*530050" & text1 & vbCr, 2, 2, 1) <> True Then
+        If SendCmd(cmd_Wrt_RAM_w & EEModelConn & ConnectorCode & vbCr, 2, 2, 1) <> True Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         Else
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
         End If
         Cursor = Cursors.Default
         Refresh()
@@ -404,8 +390,8 @@ EARLYEXIT:
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
             sender.MaxLength = MyLength
-            If sendcmd(("*530050" & sender.text & vbCr), 2, 2, 1) = True Then
-                sendcmd(("*04" & vbCr), 1, 2, 1)
+            If SendCmd(cmd_Wrt_RAM_w & EEModelConn & sender.text & vbCr, 2, 2, 1) = True Then
+                SendCmd(cmd_Update_EE, 1, 2, 1)
                 lbl_Connector.Visible = True
                 lbl_Connector.Text = Chr(hex2num(sender.text))
             Else
@@ -417,24 +403,24 @@ EARLYEXIT:
     End Sub
 
     Private Sub rbPwr(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbPwr_3.Click, rbPwr_6.Click, rbPwr_9.Click
-        Dim text1 As String
-        text1 = ""
+        Dim PowerCode As String
+        PowerCode = ""
         If rbPwr_3.Checked = True Then
-            text1 = "33"
+            PowerCode = "33"
         ElseIf rbPwr_6.Checked = True Then
-            text1 = "36"
+            PowerCode = "36"
         ElseIf rbPwr_9.Checked = True Then
-            text1 = "39"
+            PowerCode = "39"
         End If
         rtbPower.Enabled = False
         lbl_Power.Visible = False
-        rtbPower.Text = text1
+        rtbPower.Text = PowerCode
         rtbPower.SelectionAlignment = HorizontalAlignment.Center
         ' Power byte at address 0052.
-        If sendcmd("*530052" & text1 & vbCr, 2, 2, 1) <> True Then
+        If SendCmd(cmd_Wrt_RAM_w & EEModelMaxPwr_Reg & PowerCode & vbCr, 2, 2, 1) <> True Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         Else
-            sendcmd(("*04" & vbCr), 1, 2, 1)
+            SendCmd(cmd_Update_EE, 1, 2, 1)
         End If
         Cursor = Cursors.Default
         Refresh()
@@ -451,8 +437,8 @@ EARLYEXIT:
         If e.KeyChar = Chr(Keys.Enter) Then
             e.KeyChar = ""
             sender.MaxLength = MyLength
-            If sendcmd(("*530052" & sender.text & vbCr), 2, 2, 1) = True Then
-                sendcmd(("*04" & vbCr), 1, 2, 1)
+            If SendCmd(cmd_Wrt_RAM_w & EEModelMaxPwr_Reg & sender.text & vbCr, 2, 2, 1) = True Then
+                SendCmd(cmd_Update_EE, 1, 2, 1)
                 lbl_Power.Visible = True
                 lbl_Power.Text = Chr(hex2num(sender.text))
             Else
@@ -465,9 +451,9 @@ EARLYEXIT:
 
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        ' The reply is not checked, so the label shows Echo as sendcmd left it, even after a
+        ' The reply is not checked, so the label shows Echo as SendCmd left it, even after a
         ' failed read. This runs on every tick while Timer2 is enabled.
-        sendcmd(("*22" & vbCr), 10, 2, 1)
+        SendCmd("*22" & vbCr, 10, 2, 1)
         lblalignTemp.Text = Echo
         Cursor = Cursors.Default
     End Sub
