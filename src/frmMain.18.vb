@@ -98,7 +98,7 @@ Partial Public Class frmMain
 
                 WritePwrTblFreq()
                 WritePwrTblPots()
-                Comm.SendChar("*04" & Chr(13), 500)
+                Comm.SendChar(cmd_Update_EE, 500)
                 ' While Reading is set, the SelectedIndexChanged handlers return at once, so
                 ' refilling the combos sends no tuning commands.
                 Reading = True
@@ -132,11 +132,11 @@ FixSkip3:
         PwrTblFreqIndex = CShort(cmbPwrTblFreq.SelectedIndex)
 
         'Enable the channel tuning ram
-        If TempRamChan = 0 Then Comm.SendCmd("*21" & Chr(13), 1, 2, 1)
+        If TempRamChan = 0 Then Comm.SendCmd(cmd_En_Tmp_Ram, 1, 2, 1)
 
         'Place radio in channel tuning mode and instruct radio to use the new freq
-        Comm.SendCmd("*09" & PwrTblFreq(cmbPwrTblFreq.SelectedIndex) & "t" & Chr(13), 1, 2, 1)
-        Comm.SendCmd("*60" & formattedHexInt((cmbPwrTblFreq.SelectedIndex), 2) & Chr(13), 1, 2, 1)
+        Comm.SendCmd(cmd_Wrt_Freq & PwrTblFreq(cmbPwrTblFreq.SelectedIndex) & "t" & Chr(13), 1, 2, 1)
+        Comm.SendCmd(cmd_Set_Freq_Idx & formattedHexInt(cmbPwrTblFreq.SelectedIndex, 2) & Chr(13), 1, 2, 1)
 
         'Highlight corresponding data grid
         If cmbPwrTblFreq.SelectedIndex > LastFreq Then
@@ -248,7 +248,7 @@ FixSkip3:
 
                 Reading = True
                 Load_PwrTbl()
-                Comm.SendChar("*04" & Chr(13), 500)
+                Comm.SendChar(cmd_Update_EE, 500)
                 Reading = False
                 Me.Cursor = Cursors.Default
             Else
@@ -285,10 +285,7 @@ FixSkippy:
         PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex) = CInt(rtbPwrTblPot.Text)
         Me.Cursor = Cursors.WaitCursor
 
-        Dim PotString As String
-
-        PotString = "*46" & formattedHexInt(CInt(CStr(rtbPwrTblPot.Text)), 2) & Chr(13)
-        Comm.SendCmd(PotString, 1, 2, 1)
+        Comm.SendCmd(cmd_Set_Pwr_Pot & formattedHexInt(CInt(rtbPwrTblPot.Text), 2) & Chr(13), 1, 2, 1)
         dgvPwrPot.Rows(cmbPwrTblFreq.SelectedIndex).Cells(cmbPwrTblPwrLvl.SelectedIndex).Value = PwrTblPot(cmbPwrTblFreq.SelectedIndex, cmbPwrTblPwrLvl.SelectedIndex)
         Me.Cursor = Cursors.Default
 
@@ -331,7 +328,7 @@ FixSkippy:
         ElseIf tcAlign.SelectedIndex = 1 Then
             tcAlignIndex = 1
         ElseIf tcAlign.SelectedIndex = 2 Then
-            Comm.SendChar("*96" & Chr(13), 300)
+            Comm.SendChar(cmd_Radio_Status, 300)
             Me.Cursor = Cursors.Default
 
             Dim RXchan As Byte
@@ -358,27 +355,27 @@ FixSkippy:
         ' The serial number is written two characters at a time to 0054 through 0057, so 12345678
         ' goes out as 12, 34, 56 and 78. The first failure stops the sequence, which leaves the
         ' earlier pieces written and skips *04.
-        If Comm.SendCmd("*02" & "0054" & Mid$(SerNum, 1, 2) & Chr(13), 2, 2, 1) = False Then
+        If Comm.SendCmd(cmd_Wrt_RAM_wRst & "0054" & Mid$(SerNum, 1, 2) & Chr(13), 2, 2, 1) = False Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             Exit Sub
         End If
 
-        If Comm.SendCmd("*02" & "0055" & Mid$(SerNum, 3, 2) & Chr(13), 2, 2, 1) = False Then
+        If Comm.SendCmd(cmd_Wrt_RAM_wRst & "0055" & Mid$(SerNum, 3, 2) & Chr(13), 2, 2, 1) = False Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             Exit Sub
         End If
 
-        If Comm.SendCmd("*02" & "0056" & Mid$(SerNum, 5, 2) & Chr(13), 2, 2, 1) = False Then
+        If Comm.SendCmd(cmd_Wrt_RAM_wRst & "0056" & Mid$(SerNum, 5, 2) & Chr(13), 2, 2, 1) = False Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             Exit Sub
         End If
 
-        If Comm.SendCmd("*02" & "0057" & Mid$(SerNum, 7, 2) & Chr(13), 2, 2, 1) = False Then
+        If Comm.SendCmd(cmd_Wrt_RAM_wRst & "0057" & Mid$(SerNum, 7, 2) & Chr(13), 2, 2, 1) = False Then
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
             Exit Sub
         End If
 
-        Comm.SendCmd("*04" & Chr(13), 1, 2, 1)
+        Comm.SendCmd(cmd_Update_EE, 1, 2, 1)
 
         Me.Cursor = Cursors.Default
         Me.Refresh()
@@ -406,8 +403,8 @@ FixSkippy:
         rtbRegulator.SelectionAlignment = HorizontalAlignment.Center
 
         ' Preset buttons write to 0053, while a typed code is written to 004F.
-        If Comm.SendCmd("*530053" & Result & Chr(13), 2, 2, 1) Then
-            Comm.SendCmd("*04" & Chr(13), 1, 2, 1)
+        If Comm.SendCmd(cmd_Wrt_RAM_w & EEModelReg & Result & Chr(13), 2, 2, 1) Then
+            Comm.SendCmd(cmd_Update_EE, 1, 2, 1)
         Else
             MsgBox("Error Writing Data!", MsgBoxStyle.Critical, "Data Write Error!")
         End If
@@ -427,8 +424,8 @@ FixSkippy:
             sender.MaxLength = MyLength
 
             ' The typed text is sent exactly as entered.
-            If Comm.SendCmd("*53" & "004F" & sender.text & Chr(13), 2, 2, 1) Then
-                Comm.SendCmd("*04" & Chr(13), 1, 2, 1)
+            If Comm.SendCmd(cmd_Wrt_RAM_w & EEModelSubBand & sender.text & Chr(13), 2, 2, 1) Then
+                Comm.SendCmd(cmd_Update_EE, 1, 2, 1)
                 lbl_Regulator.Visible = True
                 ' The label shows the character whose code is the typed hex value.
                 lbl_Regulator.Text = Chr(hex2num(sender.text))

@@ -13,7 +13,7 @@ Partial Public Class frmMain
             ' Index 2 is hardware channel selection, so the radio is asked which channel is
             ' active.
             If cmbSelectChan.SelectedIndex = 2 Then
-                SendChar("*96" & vbCr, 300)
+                SendChar(cmd_Radio_Status, 300)
                 ' Only the low three bits of reply characters 5-6 are kept, which gives a FreqCh
                 ' channel index of 0 to 7.
                 bytChan = hex2num(Mid(Echo, 5, 2)) And 7
@@ -121,35 +121,35 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub UpdateRXFreq()
-        SendChar("*96" & vbCr, 300)
+        SendChar(cmd_Radio_Status, 300)
         ' The second character of the *96 reply is read as a hex digit, and its bit 8 is tested.
         Dim bytTestTX As Byte = hex2num(Mid(Echo, 2, 1))
-        Dim sweCommand As Integer
+        Dim FreqOffset As Integer
         If (bytTestTX And 8) = 8 Then 'VPI is transmitting
             rtbRXFreq.Text = OldValue
             rtbRXFreq.SelectionAlignment = HorizontalAlignment.Center
             MsgBox("RX frequency can not be set while transmitting.", MsgBoxStyle.Critical, "Radio is Transmitting")
         Else
-            sweCommand = Val(rtbRXFreq.Text)
-            If sweCommand < 0 Then
+            FreqOffset = Val(rtbRXFreq.Text)
+            If FreqOffset < 0 Then
                 ' A negative offset sends the sign as its own character followed by the magnitude,
                 ' so -20 is formatted from 20.
-                SendCmd("*16-" & formattedString(Abs(Val(rtbRXFreq.Text)), 4) & vbCr, 1, 2, 1)
+                SendCmd(cmd_Neg_Freq_Trm & formattedString(Abs(Val(rtbRXFreq.Text)), 4) & vbCr, 1, 2, 1)
             Else
-                SendCmd("*16+" & formattedString(sweCommand, 4) & vbCr, 1, 2, 1)
+                SendCmd(cmd_Pos_Freq_Trm & formattedString(FreqOffset, 4) & vbCr, 1, 2, 1)
 
             End If
         End If
 
         'DATA  22E1=chnl  22E0=chnl
-        sweCommand = CDbl(rtbRXFreq.Text)  'LO REF save
+        FreqOffset = CDbl(rtbRXFreq.Text)  'LO REF save
         ' Both reference slots get the offset as the radio keeps it, a 16-bit word with the high
         ' byte in column 0 and the low byte in column 1. For -20 this is &HFFEC, so column 0 = 255
         ' and column 1 = 236. This also runs when the radio was transmitting. The text was reset
         ' to OldValue in that case, so the old offset is stored again.
         For bytChan = 0 To 1 ' REFFR
-            currAlignmentData.RX_FR_REF(bytChan, 0) = Int(sweCommand / 256) And 255 'ModFreq
-            currAlignmentData.RX_FR_REF(bytChan, 1) = Int(sweCommand And 255) 'ModFreq
+            currAlignmentData.RX_FR_REF(bytChan, 0) = Int(FreqOffset / 256) And 255 'ModFreq
+            currAlignmentData.RX_FR_REF(bytChan, 1) = Int(FreqOffset And 255) 'ModFreq
         Next bytChan
     End Sub
 #End Region
@@ -197,7 +197,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub UpdateADEVH()
         ' Deviation values are sent as four characters, while balance values use three.
-        SendCmd("*29" & formattedString(rtbADEVH.Text, 4) & vbCr, 10, 2, 1)
+        SendCmd(cmd_Algn_Dev_Hi & formattedString(rtbADEVH.Text, 4) & vbCr, 10, 2, 1)
         'DATA  22E4=High Devfreq 22E6=Low devfereq
         Echo2 = Echo
         Dim bytChan As Integer
@@ -209,7 +209,7 @@ Partial Public Class frmMain
                 ' The address is decimal 80 per channel plus &H88 + 54, so channel 0 gives &HBE
                 ' (the cell rtbDevCh1 writes) and channel 1 gives &H10E. A failed write leaves
                 ' through Exit Sub, so later channels and ADEVH are not updated.
-                If Not SendCmd20(formattedHexInt(bytChan * 80 + &H88 + 54, 4), formattedString(currAlignmentData.DEVIATION(bytChan, 1), 4), bytChan) Then BadWrite() : Exit Sub
+                If Not SendCmd20(formattedHexInt(bytChan * SZ_CHANNEL_STRUCT + EEChanStart + EE_DeviationOffset, 4), formattedString(currAlignmentData.DEVIATION(bytChan, 1), 4), bytChan) Then BadWrite() : Exit Sub
                 currAlignmentData.CustDEV(bytChan) = &H80
             Else
                 currAlignmentData.CustDEV(bytChan) = 0
@@ -257,13 +257,13 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub UpdateADEVL()
-        SendCmd("*27" & formattedString(rtbADEVL.Text, 4) & vbCr, 10, 2, 1)
+        SendCmd(cmd_Algn_Dev_Lo & formattedString(rtbADEVL.Text, 4) & vbCr, 10, 2, 1)
         'DATA  22E4=High Devfreq 22E6=Low devfereq
         Echo2 = Echo
         Dim bytChan As Integer
         For bytChan = 0 To 1
             If (CustDev And 2 ^ bytChan) Then
-                If Not SendCmd20(formattedHexInt(bytChan * 80 + &H88 + 54, 4), formattedString(currAlignmentData.DEVIATION(bytChan, 1), 4), bytChan) Then BadWrite() : Exit Sub
+                If Not SendCmd20(formattedHexInt(bytChan * SZ_CHANNEL_STRUCT + EEChanStart + EE_DeviationOffset, 4), formattedString(currAlignmentData.DEVIATION(bytChan, 1), 4), bytChan) Then BadWrite() : Exit Sub
                 currAlignmentData.CustDEV(bytChan) = &H80
             Else
                 currAlignmentData.CustDEV(bytChan) = 0
@@ -324,7 +324,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub UpdateAbalH()
-        SendCmd("*26" & formattedString(rtbABALH.Text, 3) & vbCr, 10, 2, 1)
+        SendCmd(cmd_Algn_BAL_Hi & formattedString(rtbABALH.Text, 3) & vbCr, 10, 2, 1)
         'DATA  25DC
         Echo2 = Echo
         Dim bytChan As Integer
@@ -334,7 +334,7 @@ Partial Public Class frmMain
             If (CustModBal And 2 ^ bytChan) Then
                 ' Channel 0 balance goes to &HBC and channel 1 to &H10C (80 per channel plus &H88
                 ' + 52).
-                If Not SendCmd19(formattedHexInt(bytChan * 80 + &H88 + 52, 4), formattedString(currAlignmentData.MODBAL(bytChan, 1), 4), bytChan) Then BadWrite()
+                If Not SendCmd19(formattedHexInt(bytChan * SZ_CHANNEL_STRUCT + EEChanStart + EE_ModBalOffset, 4), formattedString(currAlignmentData.MODBAL(bytChan, 1), 4), bytChan) Then BadWrite()
                 currAlignmentData.CustMODBAL(bytChan) = &H80
             Else
                 currAlignmentData.CustMODBAL(bytChan) = 0
@@ -392,13 +392,13 @@ Partial Public Class frmMain
         LoadBalTable()
     End Sub
     Private Sub UpdateAbalL()
-        SendCmd("*24" & formattedString(rtbABALL.Text, 3) & vbCr, 10, 2, 1)
+        SendCmd(cmd_Algn_BAL_Lo & formattedString(rtbABALL.Text, 3) & vbCr, 10, 2, 1)
         'DATA  25DC
         Echo2 = Echo
         Dim bytChan As Integer
         For bytChan = 0 To 1
             If (CustModBal And 2 ^ bytChan) Then
-                If Not SendCmd19(formattedHexInt(bytChan * 80 + &H88 + 52, 4), formattedString(currAlignmentData.MODBAL(bytChan, 1), 4), bytChan) Then BadWrite()
+                If Not SendCmd19(formattedHexInt(bytChan * SZ_CHANNEL_STRUCT + EEChanStart + EE_ModBalOffset, 4), formattedString(currAlignmentData.MODBAL(bytChan, 1), 4), bytChan) Then BadWrite()
                 currAlignmentData.CustMODBAL(bytChan) = &H80
             Else
                 currAlignmentData.CustMODBAL(bytChan) = 0
