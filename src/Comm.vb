@@ -202,7 +202,7 @@ Module Comm
 		RadioData.ModemPrefs.RP_SYSTEM_MASK = inbuf(Ram_RP_SYSTEM_MASK)
 		RadioData.ModemPrefs.RP_GROUP_MASK = inbuf(Ram_RP_GROUP_MASK)
 		RadioData.ModemPrefs.RP_UNIT_MASK = inbuf(Ram_RP_UNIT_MASK)
-		RadioData.ModemPrefs.RP_SUBNET_MASK = inbuf(Ram_RP_SUBUNET_MASK)
+		RadioData.ModemPrefs.RP_SUBUNIT_MASK = inbuf(Ram_RP_SUBUNIT_MASK)
 		
 		RadioData.ModemPrefs.RP_ProtocolCfg = inbuf(Ram_RP_ProtocolCfg)
 		' Bit 0 of byte 742 sets SyncMethod and bit 1 sets AckAftTX.
@@ -396,7 +396,7 @@ L1: Resume Next
 			outBuf(Ram_RP_SYSTEM_MASK) = RadioData.ModemPrefs.RP_SYSTEM_MASK
 			outBuf(Ram_RP_GROUP_MASK) = RadioData.ModemPrefs.RP_GROUP_MASK
 			outBuf(Ram_RP_UNIT_MASK) = RadioData.ModemPrefs.RP_UNIT_MASK
-			outBuf(Ram_RP_SUBUNET_MASK) = RadioData.ModemPrefs.RP_SUBNET_MASK
+			outBuf(Ram_RP_SUBUNIT_MASK) = RadioData.ModemPrefs.RP_SUBUNIT_MASK
 			
 			outBuf(Ram_RP_ProtocolCfg) = RadioData.ModemPrefs.RP_ProtocolCfg
 			outBuf(Ram_RP_MsgRtyLim) = RadioData.ModemPrefs.RP_MsgRtyLim

@@ -486,7 +486,7 @@ Module Globals
     Public Const Ram_RP_SYSTEM_MASK = &H2E2  '738
     Public Const Ram_RP_GROUP_MASK = &H2E3  '739
     Public Const Ram_RP_UNIT_MASK = &H2E4  '740
-    Public Const Ram_RP_SUBUNET_MASK = &H2E5  '741
+    Public Const Ram_RP_SUBUNIT_MASK = &H2E5  '741
     Public Const Ram_RP_ProtocolCfg = &H2E6  '742
     Public Const Ram_RP_MsgRtyLim = &H2E8  '744
     ''' <summary>

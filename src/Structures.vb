@@ -61,7 +61,7 @@ Module Structures
         Public RP_SYSTEM_MASK As Byte
         Public RP_GROUP_MASK As Byte
         Public RP_UNIT_MASK As Byte
-        Public RP_SUBNET_MASK As Byte
+        Public RP_SUBUNIT_MASK As Byte
         Public RP_ProtocolCfg As Byte
         Public RP_MsgRtyLim As Byte
         Public RP_TimeOutTime As Byte
@@ -136,8 +136,8 @@ Module Structures
     ''' Columns of FreqCh: TX in 0, RX in 1.
     ''' </summary>
     Public Enum Sec
-        TRansmit = 0
-        Recive = 1
+        Transmit = 0
+        Receive = 1
     End Enum
     '
     ''' <summary>

@@ -5,7 +5,7 @@ Imports System.IO.Ports
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Sub rbFRestore_CheckedClick(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub rbFRestore_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
         Handles rbFRestore.Click
         Dim model As String = ""
         Dim radioFreq As Single
@@ -493,7 +493,7 @@ Partial Public Class frmMain
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()
-            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNET_MASK, 4) & formattedHex(outBuf(Ram_RP_SUBUNET_MASK), 2) & vbCr, 300)
+            SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNIT_MASK, 4) & formattedHex(outBuf(Ram_RP_SUBUNIT_MASK), 2) & vbCr, 300)
             ProgressBar1.Value += ProgBar1Num
             ProgressBar1.Refresh()
             Refresh()

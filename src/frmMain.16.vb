@@ -233,9 +233,9 @@ Partial Public Class frmMain
                 'send data
                 Me.Cursor = Cursors.WaitCursor
                 ' Same command as the system mask, with 741 as the second field.
-                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNET_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
+                SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SUBUNIT_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
-                Structures.RadioData.ModemPrefs.RP_SUBNET_MASK = CByte(sender.Text)
+                Structures.RadioData.ModemPrefs.RP_SUBUNIT_MASK = CByte(sender.Text)
                 ChangesMade = ChangesMade Or 2048
                 Exit Sub
             End If

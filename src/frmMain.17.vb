@@ -431,12 +431,12 @@ Partial Public Class frmMain
 
         ' TabPages.Item is zero-based and counts only the tabs still shown, so indexes move after
         ' each removal.
-        TabPage1 = tcMain.TabPages.Item(Tab_Number)
+        RemovedTab = tcMain.TabPages.Item(Tab_Number)
 
         ' Keyed by tab Name. Collection.Add raises an error if a tab with the same Name is already
         ' stored.
-        colRemovedTabs.Add(TabPage1, TabPage1.Name)
-        tcMain.Controls.Remove(TabPage1)
+        colRemovedTabs.Add(RemovedTab, RemovedTab.Name)
+        tcMain.Controls.Remove(RemovedTab)
 
     End Sub
 #End Region

@@ -58,9 +58,8 @@ Partial Public Class frmMain
             Load_RadioUsage_Data()
         End If
 
-        Load_Alingment_Data()
+        Load_Alignment_Data()
 
-        Reading = Reading
 
         If debugEn = True Then
             Load_Debug()
@@ -311,7 +310,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Public Sub Load_Alingment_Data()
+    Public Sub Load_Alignment_Data()
 
         ' Any failing statement is skipped and the next one runs. A value outside a scroll bar's
         ' Minimum..Maximum leaves that bar at its old position, while its text box is still

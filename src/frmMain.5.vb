@@ -1,7 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private d As Integer
 
     ''' <summary>
     ''' Shows each channel's low power level in both the editable box and the summary label.
@@ -465,7 +464,6 @@ Partial Public Class frmMain
 
 
         'Modem Prefs
-        Reading = Reading
         ' A baud rate outside the listed values leaves the previous selection and label in place.
         Select Case RadioData.ModemPrefs.ModemBaudRate
             Case Modem_Baud_Rate.BR_38400

@@ -59,7 +59,7 @@ Partial Public Class frmMain
         rtbRP_GROUP_MASK.SelectionAlignment = System.Windows.Forms.HorizontalAlignment.Center
         rtbRP_UNIT_MASK.Text = RadioData.ModemPrefs.RP_UNIT_MASK
         rtbRP_UNIT_MASK.SelectionAlignment = System.Windows.Forms.HorizontalAlignment.Center
-        rtbRP_SUBUNIT_MASK.Text = RadioData.ModemPrefs.RP_SUBNET_MASK
+        rtbRP_SUBUNIT_MASK.Text = RadioData.ModemPrefs.RP_SUBUNIT_MASK
         rtbRP_SUBUNIT_MASK.SelectionAlignment = System.Windows.Forms.HorizontalAlignment.Center
 
         lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text

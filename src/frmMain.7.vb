@@ -123,8 +123,8 @@ Partial Public Class frmMain
         ' "146.520000".
         cmbSelectChan.Items.RemoveAt(ChanIndex - 1)
         cmbSelectChan.Items.Insert(ChanIndex - 1, "Channel " & ChanIndex & _
-                                     "    TX:   " & Format(FreqCh(ChanIndex - 1, Sec.TRansmit) / 1000000, "000.000000") & " MHz" & _
-                                     ",    RX:  " & Format(FreqCh(ChanIndex - 1, Sec.Recive) / 1000000, "000.000000") & " MHz")
+                                     "    TX:   " & Format(FreqCh(ChanIndex - 1, Sec.Transmit) / 1000000, "000.000000") & " MHz" & _
+                                     ",    RX:  " & Format(FreqCh(ChanIndex - 1, Sec.Receive) / 1000000, "000.000000") & " MHz")
     End Sub
 
     Private Sub cmbSelectChan_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbSelectChan.SelectedIndexChanged
@@ -193,16 +193,16 @@ Partial Public Class frmMain
                 Case Else
                     ' A channel with both frequencies zero is refused and the selection falls back
                     ' to entry 2, which re-enters this handler.
-                    If FreqCh(cmbSelectChan.SelectedIndex, Sec.TRansmit) = 0 And FreqCh(cmbSelectChan.SelectedIndex, Sec.Recive) = 0 Then
+                    If FreqCh(cmbSelectChan.SelectedIndex, Sec.Transmit) = 0 And FreqCh(cmbSelectChan.SelectedIndex, Sec.Receive) = 0 Then
                         MsgBox("The selected channel does not have frequency data.", 0, "No Channel Data")
                         cmbSelectChan.SelectedIndex = 2
                         LastChannel = 2
                     Else
                         Me.Cursor = Cursors.WaitCursor
                         If TempRamChan = 0 Then SendCmd(cmd_En_Tmp_Ram, 1, 2, 1)
-                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.TRansmit))
+                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Transmit))
                         SendCmd(cmd_Wrt_Freq & freqHz & "t" & vbCr, 1, 2, 1)
-                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Recive))
+                        freqHz = CStr(FreqCh(cmbSelectChan.SelectedIndex, Sec.Receive))
                         SendCmd(cmd_Wrt_Freq & freqHz & "r" & vbCr, 1, 2, 1)
                         TempRamChan = 2 'Temp Ram
                         LastChannel = cmbSelectChan.SelectedIndex

@@ -1,6 +1,5 @@
 Option Explicit On
 Imports DTXM2_PCPS.Structures
-Imports DTXM2_PCPS.FileData
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -197,7 +196,6 @@ Partial Public Class frmMain
         If Not TX_Aud_In_Mute_En Then EEFlag1_1 = EEFlag1_1 Or &H40&
         If Not RX_Aud_Out_Mute_En Then EEFlag1_1 = EEFlag1_1 Or &H80&
 
-        Echo = Echo
 
 
         ' The Init path writes both flag bytes in one "*47" command at address 0000, EEFlag1_0

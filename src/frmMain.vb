@@ -46,7 +46,7 @@ Partial Public Class frmMain
     ''' stays alive, and that page has to be disposed separately if it is never put back.
     ''' TabPages.Add appends at the end, so only Insert returns a page to its earlier position.
     ''' </summary>
-    Dim TabPage1 As TabPage
+    Dim RemovedTab As TabPage
 
     ''' <summary>
     ''' This field starts at 0 until assigned, and it is Public, so any code holding the form can
