@@ -54,8 +54,8 @@ Partial Public Class frmMain
                 lblMask.Text = rtbRP_SYSTEM_MASK.Text & "." & rtbRP_GROUP_MASK.Text & "." & rtbRP_UNIT_MASK.Text & "." & rtbRP_SUBUNIT_MASK.Text
                 'send data
                 Me.Cursor = Cursors.WaitCursor
-                ' cmd_Wrt_RAM_w is the text "*53", so every command here begins
-                ' "*53" and ends with a carriage return; only the second field and the value
+                ' Every command here begins with cmd_Wrt_RAM_w ("*53") and ends with a carriage
+                ' return; only the second field and the value
                 ' differ between the four boxes.
                 SendChar(cmd_Wrt_RAM_w & formattedHexInt(Ram_RP_SYSTEM_MASK, 4) & formattedHex(CByte(sender.Text), 2) & ControlChars.Cr, 300)
                 Me.Cursor = Cursors.Default
