@@ -298,6 +298,7 @@ Partial Public Class frmMain
                 e.KeyChar = ""
                 sender.MaxLength = MyLength
                 hsABALH.Value = rtbABALH.Text
+                OldValue = rtbABALH.Text
                 Cursor = Cursors.WaitCursor
                 UpdateAbalH()
                 ChangesMade = ChangesMade Or 256
@@ -354,6 +355,7 @@ Partial Public Class frmMain
                 e.KeyChar = ""
                 sender.MaxLength = MyLength
                 hsABALL.Value = rtbABALL.Text
+                OldValue = rtbABALL.Text
                 Cursor = Cursors.WaitCursor
                 UpdateAbalL()
                 ChangesMade = ChangesMade Or 256

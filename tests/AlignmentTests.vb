@@ -69,11 +69,14 @@ Public Class AlignmentTests
 					   Dim f = Align(0)
 					   KeepCustom()
 					   f.cmbSelectChan.SelectedIndex = 3
-					   Dim abal = f.rtbABALL.Text, was = TestUi.RadioImage()(55)
+					   Dim abal = f.rtbABALL.Text, accepted = CStr(CInt(abal) - 10)
+					   Press(f.rtbABALL, accepted)
 					   Press(f.rtbABALL, "256")
-					   Assert.Equal(abal, f.rtbABALL.Text)
+					   Assert.Equal(accepted, f.rtbABALL.Text)
 					   f.cmdCommitROM.PerformClick()
-					   Assert.Equal(was, TestUi.RadioImage()(55))
+					   Assert.Equal(CInt(accepted), CInt(TestUi.RadioImage()(55)))
+					   Press(f.rtbABALL, abal)
+					   f.cmdCommitROM.PerformClick()
 				   End Sub)
 	End Sub
 
